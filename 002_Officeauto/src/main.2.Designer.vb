@@ -1,0 +1,55 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents lbl_karbar As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents شروعToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents کاربرToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents مدیریتکاربرانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents تغییررمزورودToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents عملیاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents امنیتاطلاعاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents تهیهنسخهپشتیبانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents بازسازیاطلاعاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ایجادنامهصادرهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ارسالپیامToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents تنظیماتمحیطToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents مدیریتبرچسبهاToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_moshakhasat_id As System.Windows.Forms.Label
+    Friend WithEvents chk_dide_nashode As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_baz_shode As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_baygani As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_virayesh As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ersal As System.Windows.Forms.CheckBox
+    Friend WithEvents گزارشاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents جستجویسریعنامهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents گزارشکارهایتاخیریToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chk_peygiri As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_time As System.Windows.Forms.Label
+    Friend WithEvents lbl_date As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ثبتنامهواردهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_permission As System.Windows.Forms.Label
+    Friend WithEvents BindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents خروجکاربرToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_ferestande As System.Windows.Forms.Label
+    Friend WithEvents lbl_girande As System.Windows.Forms.Label
+    Friend WithEvents lbl_sum_kar As System.Windows.Forms.Label
+    Friend WithEvents lbl_con_str As System.Windows.Forms.Label
+    Friend WithEvents lbl_onvan As System.Windows.Forms.Label
+    Friend WithEvents lbl_mafogh As System.Windows.Forms.Label
+    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_peygiri_id As System.Windows.Forms.Label
+    Friend WithEvents پیگیریهایارسالشدهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BindingSource2 As System.Windows.Forms.BindingSource
+    Friend WithEvents جستجویبرچسبخوردههاToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents آپدیتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_semat As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents تعییناطلاعاتپایهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_sherkat_name As System.Windows.Forms.Label
+    Friend WithEvents BindingSource3 As System.Windows.Forms.BindingSource
+    Friend WithEvents lbl_grp As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents up As System.Windows.Forms.Label
+    Friend WithEvents timer_filter_close As System.Windows.Forms.Timer
+    Friend WithEvents Panel_filter As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Combo_filter_barchasb As System.Windows.Forms.ComboBox
+    Friend WithEvents txt_filter_date2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txt_filter_date1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btn_refresh As System.Windows.Forms.Button
+    Friend WithEvents Timer_load_data As System.Windows.Forms.Timer
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents حالتکمینهشدنToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents کمینهدرتاسکبارToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents کمینهدرنوتیفیکشنبارToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents گزارشاتمدیریتیToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents کارکردپرسنلToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents تالارگفتگوToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents لیستگروههاوسمتهاToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents لیستنامههایفاقدبرچسبToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents دفترچهیادداشتویادآورهایروزانهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents دربارهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents خروجکاربرToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents دفترتلفنToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ارسالیادداشتبرایدیگرانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents پیامهایارسالشدهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents آییننگارشToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents لیستورودوخروجپرسنلToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_file_size As System.Windows.Forms.Label
+    Friend WithEvents چاپکارپوشهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

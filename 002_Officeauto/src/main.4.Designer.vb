@@ -1,0 +1,57 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ارسالیادداشتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents گفتگویآنلاینToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents timer_chat As System.Windows.Forms.Timer
+    Friend WithEvents lbl_chat_vaziyat As System.Windows.Forms.Label
+    Friend WithEvents تعیینجانشینToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chk_refresh As System.Windows.Forms.CheckBox
+    Friend WithEvents سایرمحصولاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ارجاعاتارسالشدهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_day As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents BtnInOut As System.Windows.Forms.Button
+    Friend WithEvents BtnGrups As System.Windows.Forms.Button
+    Friend WithEvents BtnKarkerd As System.Windows.Forms.Button
+    Friend WithEvents BtnSentMsg As System.Windows.Forms.Button
+    Friend WithEvents BtnDoneP As System.Windows.Forms.Button
+    Friend WithEvents BtnSentP As System.Windows.Forms.Button
+    Friend WithEvents BtnSentE As System.Windows.Forms.Button
+    Friend WithEvents BtnNoMarked As System.Windows.Forms.Button
+    Friend WithEvents BtnMarked As System.Windows.Forms.Button
+    Friend WithEvents BtnSrchPapr As System.Windows.Forms.Button
+    Friend WithEvents BtnPrintKar As System.Windows.Forms.Button
+    Friend WithEvents BtnNavigation As System.Windows.Forms.Button
+    Friend WithEvents BtnTaskBar As System.Windows.Forms.Button
+    Friend WithEvents BtnBeginInfo As System.Windows.Forms.Button
+    Friend WithEvents BtnMarks As System.Windows.Forms.Button
+    Friend WithEvents BtnPhoneBook As System.Windows.Forms.Button
+    Friend WithEvents BtnOnlineCht As System.Windows.Forms.Button
+    Friend WithEvents BtnSndRmind As System.Windows.Forms.Button
+    Friend WithEvents BtnRmindr As System.Windows.Forms.Button
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents BtnChekBoxHide As System.Windows.Forms.Button
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_name As System.Windows.Forms.Label
+    Friend WithEvents lbl_family As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents BtnUsers1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnChangePass1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnLogOff1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnJaneshin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnBackup1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents تهیهپشتیبانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnRestore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+End Class
