@@ -185,8 +185,8 @@ Public Class link
         ' Access follows whether the tag-management menu item is enabled on the main form.
         If main.مدیریتبرچسبهاToolStripMenuItem.Enabled = True Then
 
-            set_link.Show()
-            set_link.Focus()
+            set_links.Show()
+            set_links.Focus()
 
         Else
             MessageBox.Show("شما مجوز دسترسی به این قسمت را ندارید، با مدیر سیستم تماس بگیرید", msg_str.title_msg_info)

@@ -501,8 +501,8 @@ Partial Public Class main
     End Sub
 
     Private Sub BtnMarks_Click(sender As Object, e As EventArgs) Handles BtnMarks.Click
-        set_link.ShowDialog()
-        set_link.Focus()
+        set_links.ShowDialog()
+        set_links.Focus()
     End Sub
 
     Private Sub BtnBeginInfo_Click(sender As Object, e As EventArgs) Handles BtnBeginInfo.Click

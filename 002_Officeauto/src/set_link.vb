@@ -5,7 +5,7 @@ Imports PersianDate.Standard
 ''' Lets the user whose id is in login.txt_user.Text list, add, rename and delete their own rows in
 ''' tbl_barchasb.
 ''' </summary>
-Public Class set_link
+Public Class set_links
     ''' <summary>
     ''' One connection is shared by every handler. SqlConnection refuses a new ConnectionString
     ''' while open, so each handler must close it, even on failure, before connect() runs again.
