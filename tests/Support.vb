@@ -1,0 +1,163 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the programs' code on one UI thread: their default form instances (My.Forms) belong to the thread
+''' that first asks for them. Message boxes block under Mono, so a timer on that thread answers each one
+''' (with Answer) and keeps its text in Messages; Expect runs a step on a form once it is open.
+''' </summary>
+Public Module Ui
+    Private host As Form
+    Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.Yes
+    Private ReadOnly waiting As New List(Of KeyValuePair(Of String, Action(Of Form)))
+
+    Private Sub Start()
+        If host IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                host = New Form()
+                                Dim h = host.Handle
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler timer.Tick, AddressOf Tick
+                                timer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim text = String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                    Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f))))
+                Messages.Add(f.Text & ": " & text)
+                Dim buttons = f.Controls.OfType(Of Button)().ToList()
+                Dim b = If(buttons.FirstOrDefault(Function(x) x.DialogResult = Answer), buttons.FirstOrDefault())
+                If b IsNot Nothing Then b.PerformClick() Else f.Close()
+            ElseIf f.Visible Then
+                Dim w = waiting.FirstOrDefault(Function(x) x.Key = f.Name)
+                If w.Value IsNot Nothing Then
+                    waiting.Remove(w)
+                    w.Value(f)
+                End If
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs the step on the UI thread and waits for it; an exception comes back to the test.</summary>
+    Public Sub Run(action As Action)
+        Start()
+        Dim err As Exception = Nothing
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              action()
+                                          Catch ex As Exception
+                                              err = ex
+                                          End Try
+                                      End Sub))
+        If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
+    End Sub
+
+    Public Function [Get](Of T)(f As Func(Of T)) As T
+        Dim r As T
+        Run(Sub() r = f())
+        Return r
+    End Function
+
+    ''' <summary>Clicks a control that has no PerformClick (a label, a picture box), through its Click event.</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>When a form of this name is shown (also inside ShowDialog), runs the step on it.</summary>
+    Public Sub Expect(formName As String, action As Action(Of Form))
+        Run(Sub() waiting.Add(New KeyValuePair(Of String, Action(Of Form))(formName, action)))
+    End Sub
+
+    ''' <summary>Lets the UI thread work (timers, message boxes) for a while.</summary>
+    Public Sub Wait(Optional ms As Integer = 300)
+        Thread.Sleep(ms)
+        Run(Sub() Application.DoEvents())
+    End Sub
+
+    ''' <summary>The messages shown since the last call.</summary>
+    Public Function TakeMessages() As String
+        Dim s As String = ""
+        Run(Sub()
+                s = String.Join(Environment.NewLine, Messages)
+                Messages.Clear()
+            End Sub)
+        Return s
+    End Function
+
+    ''' <summary>Closes every open form but the host, as a user ending the job would.</summary>
+    Public Sub CloseAll()
+        Run(Sub()
+                waiting.Clear()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f IsNot host Then f.Hide()
+                Next
+            End Sub)
+    End Sub
+End Module
+
+''' <summary>
+''' The database: the stand-in SQL Server (started by tests/run.sh on this machine's default port) and the
+''' schema built once by the setup program's own button, then set activated as an activated install has.
+''' </summary>
+Public Module Db
+    Public CreatorLog As String
+    Public CreatorErrors As String
+    Public CreatorProgress As Integer
+    Private built As Boolean
+
+    Public Sub Ready()
+        If built Then Return
+        Ui.Run(Sub()
+                   Dim f = database_creator.My.Forms.Form1
+                   f.Show()
+                   f.Button1.PerformClick()
+                   CreatorLog = f.txt_amaliyat.Text
+                   CreatorErrors = f.txt_errore.Text
+                   CreatorProgress = f.ProgressBar1.Value
+                   f.Hide()
+               End Sub)
+        built = True
+        Exec("update tbl_base_data set vaz='ok'")
+    End Sub
+
+    Public ReadOnly Property ConStr As String
+        Get
+            Return "Data Source=.;Initial Catalog=office_auto;user id=" & Office_auto.My.Settings.userid & ";password=" & Office_auto.My.Settings.pass
+        End Get
+    End Property
+
+    Public Function Table(sql As String, ParamArray args() As Object) As DataTable
+        Using con As New SqlConnection(ConStr), cmd As New SqlCommand(sql, con)
+            For i = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, args(i))
+            Next
+            Dim dt As New DataTable()
+            Call New SqlDataAdapter(cmd).Fill(dt)
+            Return dt
+        End Using
+    End Function
+
+    Public Function Scalar(sql As String, ParamArray args() As Object) As Object
+        Dim dt = Table(sql, args)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    Public Sub Exec(sql As String, ParamArray args() As Object)
+        Table(sql, args)
+    End Sub
+End Module
