@@ -1620,6 +1620,38 @@ Partial Public Class ersale_name
 
         End Try
     End Sub
+    ''' <summary>
+    ''' Writes the signature chosen by emza to temp\emza.jpg and inserts it at the end of the letter
+    ''' temp\&lt;id&gt;.docx. Without a stored signature Retrieve_emza has already told the user and
+    ''' vojood_emza stays 0. emza is reset, so this button alone inserts the user's own signature.
+    ''' </summary>
+    Private Sub btn_darj_emza_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            vojood_emza = 0
+            Save_emza()
+            If vojood_emza = 1 Then
+                Dim wrdApp = New Word.Application
+                Dim wrdDoc As Word.Document
+                wrdDoc = wrdApp.Documents.Open(My.Application.Info.DirectoryPath & "\temp\" & lbl_id.Text & ".docx")
+                wrdDoc.Content.InlineShapes.AddPicture(My.Application.Info.DirectoryPath & "\temp\emza.jpg")
+                wrdDoc.Save()
+                wrdDoc.Close()
+                wrdApp.Quit()
+                MessageBox.Show("امضا با موفقیت در نامه درج شد", title_msg_info)
+            End If
+        Catch ex As Exception
+            MessageBox.Show("خطای زیر در ارتباط با مایکروسافت ورد یافت شد ،مجددا تلاش نمایید" & Environment.NewLine & ex.Message, title_msg_info)
+        End Try
+        emza = 0
+    End Sub
+
+    ''' <summary>
+    ''' A substitute inserts the sender's signature: emza 1 makes Retrieve_emza read the sender's.
+    ''' </summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        emza = 1
+        btn_darj_emza_Click_1(sender, e)
+    End Sub
 
     Private Sub btn_add_peyvast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_add_peyvast.Click
         ersale_name_add_peyvast.lbl_moshakhasat_id.Text = lbl_id.Text

@@ -210,8 +210,7 @@ Public Class olgoo
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Dim guid = New Guid("000209FF-0000-0000-C000-000000000046")
-            Dim app As Word.Application = Activator.CreateInstance(Type.GetTypeFromCLSID(guid))
+            Dim app As New Word.Application
 
             ' Word always opens this copy and never the template itself. The fixed name means
             ' every run overwrites the previous copy.
