@@ -24,7 +24,7 @@ Public Class barchasb_nakhorde
         ' yet.
         comm.CommandText = _
         "SELECT  dbo.tbl_name_moshakhasat.ID, dbo.tbl_name_moshakhasat.mozoo, dbo.tbl_name_moshakhasat.sh_name, dbo.tbl_name_moshakhasat.date_name, dbo.tbl_name_moshakhasat.sh_dabir_khane, dbo.tbl_name_moshakhasat.date_dabir_khane, dbo.tbl_name_moshakhasat.ferestande, dbo.tbl_name_moshakhasat.ferestande_id, dbo.tbl_name_moshakhasat.ferestande_onvan, dbo.tbl_name_moshakhasat.girande, dbo.tbl_name_moshakhasat.girande_onvan, " & _
- "dbo.tbl_name_moshakhasat.noe_name, dbo.tbl_barchasb_sabt.barchasb_onvan, dbo.tbl_name_erja.tbl_karbar_id FROM dbo.tbl_name_erja INNER JOIN dbo.tbl_name_moshakhasat ON dbo.tbl_name_erja.tbl_name_moshakhasat_id = dbo.tbl_name_moshakhasat.ID LEFT OUTER JOIN dbo.tbl_barchasb_sabt ON dbo.tbl_name_erja.tbl_karbar_id = dbo.tbl_barchasb_sabt.tbl_users_id AND dbo.tbl_name_moshakhasat.ID = dbo.tbl_barchasb_sabt.tbl_name_moshakhasat_id WHERE     (dbo.tbl_barchasb_sabt.barchasb_onvan IS NULL) AND (dbo.tbl_name_erja.tbl_karbar_id = @user_id)"
+ "dbo.tbl_name_moshakhasat.noe_name, dbo.tbl_barchasb_sabt.barchasb_onvan, dbo.tbl_name_erja.tbl_karbar_id, dbo.tbl_name_erja.ID AS erja_id FROM dbo.tbl_name_erja INNER JOIN dbo.tbl_name_moshakhasat ON dbo.tbl_name_erja.tbl_name_moshakhasat_id = dbo.tbl_name_moshakhasat.ID LEFT OUTER JOIN dbo.tbl_barchasb_sabt ON dbo.tbl_name_erja.tbl_karbar_id = dbo.tbl_barchasb_sabt.tbl_users_id AND dbo.tbl_name_moshakhasat.ID = dbo.tbl_barchasb_sabt.tbl_name_moshakhasat_id WHERE     (dbo.tbl_barchasb_sabt.barchasb_onvan IS NULL) AND (dbo.tbl_name_erja.tbl_karbar_id = @user_id)"
 
         comm.Parameters.Clear()
         ' The user id is taken from the login form's text box and sent as a parameter, not joined
@@ -53,6 +53,7 @@ Public Class barchasb_nakhorde
             .Columns(11).Visible = False
             .Columns(12).Visible = False
             .Columns(13).Visible = False
+            .Columns(14).Visible = False
 
             .Columns(1).FillWeight = 150
             .Columns(1).HeaderText = "موضوع"
@@ -186,7 +187,7 @@ Size, FontStyle.Italic)
                 open_work.btn_link.Enabled = True
                 open_work.btn_peyvast.Enabled = True
 
-                open_work.lbl_id.Text = DataGridView1.Item(0, k).Value
+                open_work.lbl_id.Text = DataGridView1.Item(14, k).Value
                 open_work.Text = DataGridView1.Item(4, k).Value
                 open_work.lbl_name_name.Text = DataGridView1.Item(1, k).Value
                 open_work.Show()

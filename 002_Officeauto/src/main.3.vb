@@ -480,4 +480,52 @@ Partial Public Class main
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Opens the letter of the double-clicked row in open_work (a message in payam_view), with its
+    ''' buttons enabled by the referral state in column 2, as search does.
+    ''' </summary>
+    Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        Try
+            Dim x As Integer = Me.DataGridView1.CurrentRow.Index
+            lbl_moshakhasat_id.Text = DataGridView1.Item(3, x).Value
+            If DataGridView1.Item(4, x).Value = "PA" Then
+                payam_view.RichTextBox1.Text = DataGridView1.Item(13, x).Value
+                payam_view.lbl_id.Text = DataGridView1.Item(12, x).Value
+                payam_view.lbl_moshakhasat_id.Text = DataGridView1.Item(3, x).Value
+                payam_view.lbl_ferestande.Text = DataGridView1.Item(6, x).Value
+                payam_view.lbl_mozoo.Text = DataGridView1.Item(5, x).Value
+                payam_view.Show()
+                Exit Sub
+            End If
+            Select Case DataGridView1.Item(2, x).Value.ToString
+                Case "DN", "BS"
+                    open_work.btn_link.Enabled = True
+                    open_work.btn_erja.Enabled = True
+                    open_work.btn_view.Enabled = True
+                    open_work.btn_baygani.Enabled = True
+                    open_work.btn_save.Enabled = True
+                    open_work.btn_peyvast.Enabled = True
+                Case "VI"
+                    open_work.btn_edit.Enabled = True
+                    open_work.btn_peygiri.Enabled = False
+                    open_work.btn_save.Enabled = True
+                    open_work.btn_peyvast.Enabled = True
+                Case "ER", "BA"
+                    open_work.btn_save.Enabled = True
+                    open_work.btn_view.Enabled = True
+                    open_work.btn_erja.Enabled = True
+                    open_work.btn_link.Enabled = True
+                    open_work.btn_peyvast.Enabled = True
+            End Select
+            If login.txt_user.Text = 1 And DataGridView1.Item(4, x).Value = "SA" Then open_work.btn_edit.Enabled = True
+            open_work.lbl_moshakhasat_id.Text = DataGridView1.Item(3, x).Value
+            open_work.lbl_id.Text = DataGridView1.Item(12, x).Value
+            open_work.Text = DataGridView1.Item(5, x).Value
+            open_work.lbl_name_name.Text = DataGridView1.Item(5, x).Value
+            open_work.Show()
+        Catch ex As Exception
+
+        End Try
+    End Sub
 End Class
