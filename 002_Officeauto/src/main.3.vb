@@ -348,27 +348,6 @@ Partial Public Class main
 
         Panel_filter.Width = 202
 
-        Try
-            Select Case Now.DayOfWeek
-                Case DayOfWeek.Sunday
-                    lbl_day.Text = "یکشنبه"
-                Case DayOfWeek.Monday
-                    lbl_day.Text = "دوشنبه"
-                Case DayOfWeek.Tuesday
-                    lbl_day.Text = "سه شنبه"
-                Case DayOfWeek.Wednesday
-                    lbl_day.Text = "چهارشنبه"
-                Case DayOfWeek.Thursday
-                    lbl_day.Text = "پنج شنبه"
-                Case DayOfWeek.Friday
-                    lbl_day.Text = "جمعه"
-                Case DayOfWeek.Saturday
-                    lbl_day.Text = "شنبه"
-            End Select
-        Catch ex As Exception
-
-
-        End Try
 
 
         timer1_event()
@@ -381,7 +360,10 @@ Partial Public Class main
         chk_virayesh.Checked = True
         chk_baz_shode.Checked = True
 
-        format_data_grid_view()
+        ' The work folder and today's reminders are loaded once here, after the boxes above have
+        ' built the filter; from now on lbl_con_str.TextChanged reloads on every box change.
+        load_data()
+        load_yaddasht()
         timer_filter_close.Start()
         Try
             ' ShowDialog blocks, so the sign-in is recorded and notifications are checked only
@@ -479,5 +461,67 @@ Partial Public Class main
             con.Close()
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Opens the item like search and barchasb_nakhorde do: a message (noe_name PA) in payam_view,
+    ''' anything else in open_work. Columns: 2 vaziyat, 3 tbl_name_moshakhasat_id, 4 noe_name,
+    ''' 5 mozoo (format_data_grid_view prefixes a message's), 6 ferestande, 12 the referral id,
+    ''' 13 tozih (a message's text); column 0 is the icon.
+    ''' </summary>
+    Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        Try
+            DataGridView1_CellClick(sender, e)
+            Dim k As Integer = DataGridView1.CurrentRow.Index
+            Dim vaziyat As String = DataGridView1.Item(2, k).Value
+
+            If DataGridView1.Item(4, k).Value = "PA" Then
+                payam_view.RichTextBox1.Text = DataGridView1.Item(13, k).Value
+                payam_view.lbl_id.Text = DataGridView1.Item(12, k).Value
+                payam_view.lbl_moshakhasat_id.Text = DataGridView1.Item(3, k).Value
+                payam_view.lbl_ferestande.Text = DataGridView1.Item(6, k).Value
+                payam_view.lbl_mozoo.Text = Replace(DataGridView1.Item(5, k).Value, "پیام:", "")
+                payam_view.Show()
+            Else
+                If vaziyat = "DN" Or vaziyat = "BS" Then open_work.btn_baygani.Enabled = True
+                If vaziyat = "VI" Then
+                    open_work.btn_edit.Enabled = True
+                    open_work.btn_peygiri.Enabled = False
+                End If
+                open_work.btn_save.Enabled = True
+                open_work.btn_view.Enabled = True
+                open_work.btn_erja.Enabled = True
+                open_work.btn_link.Enabled = True
+                open_work.btn_peyvast.Enabled = True
+
+                open_work.lbl_moshakhasat_id.Text = DataGridView1.Item(3, k).Value
+                open_work.lbl_id.Text = DataGridView1.Item(12, k).Value
+                open_work.Text = DataGridView1.Item(5, k).Value
+                open_work.lbl_name_name.Text = DataGridView1.Item(5, k).Value
+                open_work.Show()
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the answer window for the follow-up (View_karpooshe_peygiri row: 0 ferestande, 1 semat,
+    ''' 2 mozoo, 5 peygiri_date, 6 mohlat_date, 7 tozihate_peygiri, 10 tbl_name_moshakhasat_id,
+    ''' 11 id). peygiri_pasokh enables main again when it closes.
+    ''' </summary>
+    Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
+        Try
+            Dim k As Integer = DataGridView2.CurrentRow.Index
+            lbl_moshakhasat_id.Text = DataGridView2.Item(10, k).Value
+            peygiri_pasokh.lbl_id.Text = DataGridView2.Item(11, k).Value
+            peygiri_pasokh.lbl_peygiri_konande.Text = DataGridView2.Item(0, k).Value & " - " & DataGridView2.Item(1, k).Value
+            peygiri_pasokh.lbl_mozoo.Text = DataGridView2.Item(2, k).Value
+            peygiri_pasokh.lbl_date_peygiri.Text = DataGridView2.Item(5, k).Value
+            peygiri_pasokh.lbl_mohlat.Text = DataGridView2.Item(6, k).Value
+            peygiri_pasokh.RichTextBox_matn.Text = DataGridView2.Item(7, k).Value & ""
+            Me.Enabled = False
+            peygiri_pasokh.Show()
+        Catch ex As Exception
+        End Try
     End Sub
 End Class

@@ -16,7 +16,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub PictureBox6_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Panel_filter.Show()
         ' The first 7 characters of the date label plus "01" give the first day of its month. For
         ' example, "YYYY/MM/17" becomes "YYYY/MM/01", so the default range runs from the start of
@@ -276,12 +276,6 @@ Partial Public Class main
         About.ShowDialog()
     End Sub
 
-    Private Sub خروجکاربرToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles خروجکاربرToolStripMenuItem1.Click
-        ' The form closes before the login dialog is shown modally.
-        Me.Close()
-        login.ShowDialog()
-    End Sub
-
     Private Sub دفترتلفنToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles دفترتلفنToolStripMenuItem.Click
         phone_book.ShowDialog()
         phone_book.Focus()
@@ -403,6 +397,29 @@ Partial Public Class main
         janeshin.Focus()
     End Sub
 
+    ''' <summary>
+    ''' Rebuilds the work folder's status filter (put into load_data's and chap_karpooshe's query)
+    ''' from the six boxes; '' and SA rows are always shown.
+    ''' </summary>
+    Private Sub chk_vaziyat_CheckedChanged(sender As Object, e As EventArgs) Handles chk_dide_nashode.CheckedChanged, chk_baz_shode.CheckedChanged, chk_virayesh.CheckedChanged, chk_baygani.CheckedChanged, chk_ersal.CheckedChanged, chk_peygiri.CheckedChanged
+        Dim con_str As String = "vaziyat = N'' or vaziyat = N'SA'"
+        If chk_dide_nashode.Checked Then con_str &= " or vaziyat = N'DN'"
+        If chk_baz_shode.Checked Then con_str &= " or vaziyat = N'BS'"
+        If chk_virayesh.Checked Then con_str &= " or vaziyat = N'VI'"
+        If chk_baygani.Checked Then con_str &= " or vaziyat = N'BA'"
+        If chk_ersal.Checked Then con_str &= " or vaziyat = N'ER'"
+        If chk_peygiri.Checked Then con_str &= " or vaziyat = N'PE'"
+        lbl_con_str.Text = con_str
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the grid on a filter change. Until main_Load's first load_data binds the grid, the
+    ''' box changes made in main_Load only build the filter.
+    ''' </summary>
+    Private Sub lbl_con_str_TextChanged(sender As Object, e As EventArgs) Handles lbl_con_str.TextChanged
+        If DataGridView1.DataSource IsNot Nothing Then load_data()
+    End Sub
+
     Private Sub chk_refresh_CheckedChanged(sender As Object, e As EventArgs) Handles chk_refresh.CheckedChanged
         If chk_refresh.Checked = False Then
             btn_refresh.Visible = True
@@ -419,7 +436,7 @@ Partial Public Class main
         btn_refresh.PerformClick()
     End Sub
 
-    Private Sub BtnSendMsg_Click(sender As Object, e As EventArgs) Handles BtnSendMsg.Click
+    Private Sub BtnSendMsg_Click(sender As Object, e As EventArgs) Handles BtnSendMsg.Click, ارسالپیامToolStripMenuItem.Click, PictureBox5.Click
         ersal_payam.Show()
         ersal_payam.Focus()
     End Sub
@@ -431,7 +448,7 @@ Partial Public Class main
         chap_karpooshe.Focus()
     End Sub
 
-    Private Sub BtnSrchPapr_Click(sender As Object, e As EventArgs) Handles BtnSrchPapr.Click
+    Private Sub BtnSrchPapr_Click(sender As Object, e As EventArgs) Handles BtnSrchPapr.Click, جستجویسریعنامهToolStripMenuItem.Click
         search.ShowDialog()
         search.Focus()
     End Sub
@@ -441,7 +458,7 @@ Partial Public Class main
         barchasb_nakhorde.Focus()
     End Sub
 
-    Private Sub BtnMarked_Click(sender As Object, e As EventArgs) Handles BtnMarked.Click
+    Private Sub BtnMarked_Click(sender As Object, e As EventArgs) Handles BtnMarked.Click, جستجویبرچسبخوردههاToolStripMenuItem.Click
         barchasb.ShowDialog()
         barchasb.Focus()
     End Sub
@@ -451,14 +468,14 @@ Partial Public Class main
         rep_list_erjaat.Focus()
     End Sub
 
-    Private Sub BtnSentP_Click(sender As Object, e As EventArgs) Handles BtnSentP.Click
+    Private Sub BtnSentP_Click(sender As Object, e As EventArgs) Handles BtnSentP.Click, پیگیریهایارسالشدهToolStripMenuItem.Click
         Try
             peygiri_ersali.Show()
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub BtnDoneP_Click(sender As Object, e As EventArgs) Handles BtnDoneP.Click
+    Private Sub BtnDoneP_Click(sender As Object, e As EventArgs) Handles BtnDoneP.Click, گزارشکارهایتاخیریToolStripMenuItem.Click
         peygiri_eghdam_shode.ShowDialog()
     End Sub
 
@@ -500,12 +517,12 @@ Partial Public Class main
         phone_book.Focus()
     End Sub
 
-    Private Sub BtnMarks_Click(sender As Object, e As EventArgs) Handles BtnMarks.Click
+    Private Sub BtnMarks_Click(sender As Object, e As EventArgs) Handles BtnMarks.Click, مدیریتبرچسبهاToolStripMenuItem.Click
         set_links.ShowDialog()
         set_links.Focus()
     End Sub
 
-    Private Sub BtnBeginInfo_Click(sender As Object, e As EventArgs) Handles BtnBeginInfo.Click
+    Private Sub BtnBeginInfo_Click(sender As Object, e As EventArgs) Handles BtnBeginInfo.Click, تعییناطلاعاتپایهToolStripMenuItem.Click
         base_data.ShowDialog()
         base_data.Focus()
     End Sub
@@ -533,12 +550,12 @@ Partial Public Class main
         yaddasht.Focus()
     End Sub
 
-    Private Sub BtnUsers1_Click(sender As Object, e As EventArgs) Handles BtnUsers1.Click
+    Private Sub BtnUsers1_Click(sender As Object, e As EventArgs) Handles BtnUsers1.Click, مدیریتکاربرانToolStripMenuItem.Click
         user_manage.ShowDialog()
         user_manage.Focus()
     End Sub
 
-    Private Sub BtnChangePass1_Click(sender As Object, e As EventArgs) Handles BtnChangePass1.Click
+    Private Sub BtnChangePass1_Click(sender As Object, e As EventArgs) Handles BtnChangePass1.Click, تغییررمزورودToolStripMenuItem.Click
         change_password.ShowDialog()
     End Sub
 
@@ -551,11 +568,11 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub تهیهپشتیبانToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles تهیهپشتیبانToolStripMenuItem.Click
+    Private Sub تهیهپشتیبانToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles تهیهپشتیبانToolStripMenuItem.Click, تهیهنسخهپشتیبانToolStripMenuItem.Click
         backup_restore.ShowDialog()
     End Sub
 
-    Private Sub بازیابیاطلاعاتToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BtnRestore.Click
+    Private Sub بازیابیاطلاعاتToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BtnRestore.Click, بازسازیاطلاعاتToolStripMenuItem.Click
         Dim open As New OpenFileDialog
         Dim add As String
         open.Title = "انتخاب فایل پشتیبان"
@@ -592,7 +609,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub بهروزرسانینرمافزارToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles بهروزرسانینرمافزارToolStripMenuItem.Click
+    Private Sub بهروزرسانینرمافزارToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles بهروزرسانینرمافزارToolStripMenuItem.Click, آپدیتToolStripMenuItem.Click
         Dim p As New Process
         p.StartInfo.FileName = "https://officeauto.Jallemex.example/"
         p.Start()
@@ -610,7 +627,7 @@ Partial Public Class main
         About.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles BtnCreatePaper.Click
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles BtnCreatePaper.Click, ایجادنامهصادرهToolStripMenuItem.Click
         ' Both timers stop while a letter is being written. Nothing here starts them again.
         Me.TopMost = False
         ersale_name.Show()
@@ -618,7 +635,7 @@ Partial Public Class main
         Timer1.Stop()
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles BtnSavePaper.Click
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles BtnSavePaper.Click, ثبتنامهواردهToolStripMenuItem.Click, PictureBox3.Click
         name_varede.Show()
         ' Minimizing also runs main_Resize, so with min = 1 the window goes to the tray.
         Me.WindowState = FormWindowState.Minimized
@@ -627,11 +644,10 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' The password is cleared so the next sign-in must enter it again.
+    ''' Sign-out: main_FormClosed clears the password and shows login again (only when the user
+    ''' confirms the close).
     ''' </summary>
-    Private Sub BtnLogOff1_Click(sender As Object, e As EventArgs) Handles BtnLogOff1.Click
+    Private Sub BtnLogOff1_Click(sender As Object, e As EventArgs) Handles BtnLogOff1.Click, خروجکاربرToolStripMenuItem.Click, خروجکاربرToolStripMenuItem1.Click
         Me.Close()
-        login.Show()
-        login.txt_pass.Text = ""
     End Sub
 End Class
