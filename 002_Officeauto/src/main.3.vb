@@ -348,27 +348,6 @@ Partial Public Class main
 
         Panel_filter.Width = 202
 
-        Try
-            Select Case Now.DayOfWeek
-                Case DayOfWeek.Sunday
-                    lbl_day.Text = "یکشنبه"
-                Case DayOfWeek.Monday
-                    lbl_day.Text = "دوشنبه"
-                Case DayOfWeek.Tuesday
-                    lbl_day.Text = "سه شنبه"
-                Case DayOfWeek.Wednesday
-                    lbl_day.Text = "چهارشنبه"
-                Case DayOfWeek.Thursday
-                    lbl_day.Text = "پنج شنبه"
-                Case DayOfWeek.Friday
-                    lbl_day.Text = "جمعه"
-                Case DayOfWeek.Saturday
-                    lbl_day.Text = "شنبه"
-            End Select
-        Catch ex As Exception
-
-
-        End Try
 
 
         timer1_event()
@@ -381,7 +360,10 @@ Partial Public Class main
         chk_virayesh.Checked = True
         chk_baz_shode.Checked = True
 
-        format_data_grid_view()
+        ' The work folder and today's reminders are loaded once here, after the boxes above have
+        ' built the filter; from now on lbl_con_str.TextChanged reloads on every box change.
+        load_data()
+        load_yaddasht()
         timer_filter_close.Start()
         Try
             ' ShowDialog blocks, so the sign-in is recorded and notifications are checked only
@@ -494,7 +476,7 @@ Partial Public Class main
                 payam_view.lbl_id.Text = DataGridView1.Item(12, x).Value
                 payam_view.lbl_moshakhasat_id.Text = DataGridView1.Item(3, x).Value
                 payam_view.lbl_ferestande.Text = DataGridView1.Item(6, x).Value
-                payam_view.lbl_mozoo.Text = DataGridView1.Item(5, x).Value
+                payam_view.lbl_mozoo.Text = Replace(DataGridView1.Item(5, x).Value, "پیام:", "")
                 payam_view.Show()
                 Exit Sub
             End If
@@ -526,6 +508,27 @@ Partial Public Class main
             open_work.Show()
         Catch ex As Exception
 
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the answer window for the follow-up (View_karpooshe_peygiri row: 0 ferestande, 1 semat,
+    ''' 2 mozoo, 5 peygiri_date, 6 mohlat_date, 7 tozihate_peygiri, 10 tbl_name_moshakhasat_id,
+    ''' 11 id). peygiri_pasokh enables main again when it closes.
+    ''' </summary>
+    Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
+        Try
+            Dim k As Integer = DataGridView2.CurrentRow.Index
+            lbl_moshakhasat_id.Text = DataGridView2.Item(10, k).Value
+            peygiri_pasokh.lbl_id.Text = DataGridView2.Item(11, k).Value
+            peygiri_pasokh.lbl_peygiri_konande.Text = DataGridView2.Item(0, k).Value & " - " & DataGridView2.Item(1, k).Value
+            peygiri_pasokh.lbl_mozoo.Text = DataGridView2.Item(2, k).Value
+            peygiri_pasokh.lbl_date_peygiri.Text = DataGridView2.Item(5, k).Value
+            peygiri_pasokh.lbl_mohlat.Text = DataGridView2.Item(6, k).Value
+            peygiri_pasokh.RichTextBox_matn.Text = DataGridView2.Item(7, k).Value & ""
+            Me.Enabled = False
+            peygiri_pasokh.Show()
+        Catch ex As Exception
         End Try
     End Sub
 End Class
