@@ -47,7 +47,7 @@ Public Module Ui
                 Dim w = waiting.FirstOrDefault(Function(x) x.Key = f.Name)
                 If w.Value IsNot Nothing Then
                     waiting.Remove(w)
-                    w.Value(f)
+                    host.BeginInvoke(w.Value, f)
                 End If
             End If
         Next
@@ -57,13 +57,16 @@ Public Module Ui
     Public Sub Run(action As Action)
         Start()
         Dim err As Exception = Nothing
-        host.Invoke(New MethodInvoker(Sub()
-                                          Try
-                                              action()
-                                          Catch ex As Exception
-                                              err = ex
-                                          End Try
-                                      End Sub))
+        Dim done = host.BeginInvoke(New MethodInvoker(Sub()
+                                                          Try
+                                                              action()
+                                                          Catch ex As Exception
+                                                              err = ex
+                                                          End Try
+                                                      End Sub))
+        If Not done.AsyncWaitHandle.WaitOne(60000) Then
+            Throw New TimeoutException("UI step blocked; open windows: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Visible, "*", ""))))
+        End If
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
     End Sub
 
@@ -89,6 +92,15 @@ Public Module Ui
         Run(Sub() Application.DoEvents())
     End Sub
 
+    ''' <summary>Lets the UI thread work until the condition holds (at most 10 s).</summary>
+    Public Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        For i = 1 To 100
+            If [Get](condition) Then Return True
+            Thread.Sleep(100)
+        Next
+        Return False
+    End Function
+
     ''' <summary>The messages shown since the last call.</summary>
     Public Function TakeMessages() As String
         Dim s As String = ""
@@ -99,12 +111,12 @@ Public Module Ui
         Return s
     End Function
 
-    ''' <summary>Closes every open form but the host, as a user ending the job would.</summary>
+    ''' <summary>Hides every window but main and login, as a user ending a job would.</summary>
     Public Sub CloseAll()
         Run(Sub()
                 waiting.Clear()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If f IsNot host Then f.Hide()
+                    If f IsNot host AndAlso f.Name <> "main" AndAlso f.Name <> "login" Then f.Hide()
                 Next
             End Sub)
     End Sub
@@ -132,7 +144,11 @@ Public Module Db
                    f.Hide()
                End Sub)
         built = True
-        Exec("update tbl_base_data set vaz='ok'")
+        Try
+            Exec("update tbl_base_data set vaz='ok'")
+        Catch ex As Exception
+            Throw New Exception(ex.Message & Environment.NewLine & CreatorErrors, ex)
+        End Try
     End Sub
 
     Public ReadOnly Property ConStr As String
@@ -142,6 +158,7 @@ Public Module Db
     End Property
 
     Public Function Table(sql As String, ParamArray args() As Object) As DataTable
+        Ready()
         Using con As New SqlConnection(ConStr), cmd As New SqlCommand(sql, con)
             For i = 0 To args.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, args(i))
@@ -157,7 +174,40 @@ Public Module Db
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
     End Function
 
+    ''' <summary>A user as user_manage makes one (with the admin's picture); returns its ID.</summary>
+    Public Function NewUser(name As String, pass As String, Optional permission As String = "00000000000000000000") As String
+        Exec("insert into tbl_users (name,family,semat,mafogh_id,pass,permission,grp,picture) select @p0,N'آزمون',N'کارشناس','000',@p1,@p2,'0',picture from tbl_users where id=1", name, pass, permission)
+        Return CStr(Scalar("select max(id) from tbl_users"))
+    End Function
+
     Public Sub Exec(sql As String, ParamArray args() As Object)
         Table(sql, args)
+    End Sub
+End Module
+
+''' <summary>Signs in and out through the program's own login form and main's sign-out button.</summary>
+Public Module Session
+    Public Sub SignIn(Optional user As String = "1", Optional pass As String = "1")
+        Db.Ready()
+        Dim signedIn = Ui.Get(Function() Office_auto.My.Forms.main.Visible AndAlso Office_auto.My.Forms.login.txt_user.Text = user)
+        If signedIn Then Return
+        SignOut()
+        Ui.Expect("peygiri_ersali", Sub(f) f.Close())
+        Ui.Run(Sub()
+                   Dim l = Office_auto.My.Forms.login
+                   l.Show()
+                   l.txt_server_address.Text = "."
+                   l.txt_user.Text = user
+                   l.txt_pass.Text = pass
+                   l.Button1.PerformClick()
+               End Sub)
+        Ui.WaitFor(Function() Not Office_auto.My.Forms.login.Visible OrElse Ui.Messages.Count > 0 OrElse Office_auto.My.Forms.act.Visible)
+    End Sub
+
+    Public Sub SignOut()
+        Ui.CloseAll()
+        If Not Ui.Get(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Name = "main" AndAlso f.Visible)) Then Return
+        Ui.Run(Sub() Office_auto.My.Forms.main.BtnLogOff1.PerformClick())
+        If Not Ui.WaitFor(Function() Office_auto.My.Forms.login.Visible) Then Throw New Exception("sign-out failed: " & Ui.TakeMessages())
     End Sub
 End Module

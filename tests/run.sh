@@ -9,8 +9,10 @@ bash stubs/sqlserver.sh up 1433 "$data"
 trap 'bash stubs/sqlserver.sh down' EXIT
 out=tests/bin/Debug/net48
 set +e
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" -noshadow -parallel none "$@" | tee /tmp/officeauto-tests.log
-rc=${PIPESTATUS[0]}
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" -noshadow -noappdomain -parallel none -xml "$out/results.xml" "$@"
 set -e
-awk '/Total: [0-9]+/ { gsub(",", ""); for (i = 1; i <= NF; i++) { if ($i == "Total:") t = $(i+1); if ($i == "Failed:") f = $(i+1); if ($i == "Errors:") e = $(i+1) } print t - f - e " passed, " f + e " failed" }' /tmp/officeauto-tests.log
-exit $rc
+# The closing line from the results file: the runner may die in Mono's finalizers after writing it.
+passed=$(grep -o '<assembly [^>]*' "$out/results.xml" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')
+failed=$(grep -o '<assembly [^>]*' "$out/results.xml" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')
+echo "$passed passed, $failed failed"
+[ "$failed" = 0 ] && [ "$passed" -gt 0 ]
