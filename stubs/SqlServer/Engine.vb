@@ -314,7 +314,12 @@ Friend Class DbSession
             For Each t In Tsql.Lex(sql).Where(Function(x) x.Kind = TK.Param).Select(Function(x) x.Text).Distinct()
                 If t.StartsWith("@@") Then Continue For
                 If pars Is Nothing OrElse Not pars.ContainsKey(t) Then Throw New DbError(137, "Must declare the scalar variable """ & t & """.", 15)
-                cmd.Parameters.AddWithValue(t, If(pars(t), DBNull.Value))
+                Dim v = If(pars(t), DBNull.Value)
+                ' SQL Server compares an int with a numeric string as numbers; SQLite does so only where a column
+                ' gives it that affinity, so a whole number passed as text is bound as a number (text columns
+                ' turn it back into text).
+                If TypeOf v Is String AndAlso Text.RegularExpressions.Regex.IsMatch(v, "^(0|-?[1-9][0-9]{0,17})$") Then v = Long.Parse(v)
+                cmd.Parameters.AddWithValue(t, v)
             Next
             Using r = cmd.ExecuteReader()
                 If r.FieldCount > 0 Then
