@@ -72,10 +72,10 @@ Public Class erjaat_name
         With DataGridView1
             .Columns(0).Visible = False
             .Columns(3).Visible = False
-            .Columns(0).Width = 0
+            .Columns(0).Width = .Columns(0).MinimumWidth
             .Columns(1).Width = 60
             .Columns(2).Width = 60
-            .Columns(3).Width = 0
+            .Columns(3).Width = .Columns(3).MinimumWidth
             .Columns(4).Width = 60
             .Columns(5).Width = 60
             .Columns(6).Width = 100

@@ -1,0 +1,259 @@
+Imports System.Reflection
+Imports Xunit
+Imports Office_auto.My
+
+''' <summary>J17 one letter's window (open_work) and its buttons; J19 tag lists and tag management; J20 referrals I sent.</summary>
+Public Class WorkTests
+
+    ''' <summary>A letter with its main text (A4.docx) referred unseen (DN) by the admin to user; returns the referral id.</summary>
+    Private Shared Function Seed(Optional user As String = "1", Optional noe As String = "SA") As String
+        Db.Exec("insert into tbl_name_moshakhasat (user_id,mozoo,sh_name,date_name,sh_dabir_khane,date_dabir_khane,ferestande,ferestande_onvan,girande,girande_onvan,noe_name) values ('1',N'نامه آزمون','10','1403/01/01','D-7','1403/01/02',N'مدیر',N'مدیرعامل',N'گیرنده',N'مدیر فنی',@p0)", noe)
+        Dim m = CStr(Db.Scalar("select max(id) from tbl_name_moshakhasat"))
+        Db.Exec("insert into tbl_name_zamime (tbl_name_moshakhasat_id,noe_sanad,name_sanad,File_sanad) values (@p0,N'متن اصلی نامه','a.docx',@p1)", m, Docx)
+        Db.Exec("insert into tbl_name_erja (tbl_name_moshakhasat_id,tbl_karbar_id,date_erja,time_erja,tozih,vaziyat,erja_dahande_id) values (@p0,@p1,'1403/01/02','10:00',N'-','DN',1)", m, user)
+        Return CStr(Db.Scalar("select max(id) from tbl_name_erja"))
+    End Function
+
+    Private Shared ReadOnly Property Docx As Byte()
+        Get
+            Return IO.File.ReadAllBytes(IO.Path.Combine(Office_auto.My.Application.Info.DirectoryPath, "patterns", "A4.docx"))
+        End Get
+    End Property
+
+    Private Shared Function Letter(erja As String) As String
+        Return CStr(Db.Scalar("select tbl_name_moshakhasat_id from tbl_name_erja where id=@p0", erja))
+    End Function
+
+    ''' <summary>Double-clicks the referral's row in main's work folder, as the user does.</summary>
+    Private Shared Sub Open(erja As String)
+        Session.SignIn()
+        Ui.Run(Sub()
+                   If Application.OpenForms("open_work") IsNot Nothing Then Forms.open_work.Close()
+                   Dim m = Forms.main
+                   m.load_data()
+                   Dim g = m.DataGridView1
+                   Dim row = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(12).Value) = erja)
+                   g.CurrentCell = row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                   m.GetType().GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {g, New DataGridViewCellEventArgs(5, row.Index)})
+               End Sub)
+        Assert.True(Ui.Get(Function() Forms.open_work.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Opening_an_unseen_referral_marks_it_seen_and_closing_shows_main_grid()
+        Dim erja = Seed()
+        Open(erja)
+        Dim r = Db.Table("select vaziyat,o_date,o_time from tbl_name_erja where id=@p0", erja).Rows(0)
+        Assert.True("BS" = CStr(r(0)), Ui.TakeMessages())
+        Assert.Equal(Ui.Get(Function() Forms.main.lbl_date.Text), r(1))
+        Assert.NotEqual("", r(2).ToString())
+        Assert.Equal("D-7", Ui.Get(Function() Forms.open_work.lbl_shomare_dabirkhane.Text))
+        Ui.Run(Sub()
+                   Forms.main.DataGridView1.Visible = False
+                   Forms.open_work.Close()
+               End Sub)
+        Assert.True(Ui.Get(Function() Forms.main.DataGridView1.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub View_and_save_copy_write_the_main_text()
+        Dim erja = Seed()
+        Open(erja)
+        Dim m = Letter(erja)
+        Dim viewed = IO.Path.Combine(Office_auto.My.Application.Info.DirectoryPath, "temp", m & "22.docx")
+        IO.File.Delete(viewed)
+        Ui.Run(Sub() Forms.open_work.btn_view.PerformClick())
+        Assert.Equal(Docx, IO.File.ReadAllBytes(viewed))
+        Dim copy = IO.Path.GetTempFileName()
+        Ui.Run(Sub() Forms.open_work.write_name(copy))
+        Assert.Equal(Docx, IO.File.ReadAllBytes(copy))
+        Ui.TakeMessages()
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Attachments_are_listed_and_opened_and_an_incoming_letter_shows_its_page()
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Open(erja)
+        Ui.Run(Sub() Forms.open_work.btn_peyvast.PerformClick())
+        Dim z = CStr(Db.Scalar("select id from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", m))
+        Dim file = IO.Path.Combine(Office_auto.My.Application.Info.DirectoryPath, "temp", z & "a.docx")
+        IO.File.Delete(file)
+        Ui.Run(Sub()
+                   Dim t = Forms.open_table_payvast
+                   Assert.Equal("متن اصلی نامه", t.DataGridView1.Item(2, 0).Value)
+                   t.DataGridView1.CurrentCell = t.DataGridView1.Item(2, 0)
+                   t.GetType().GetMethod("DataGridView1_CellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.DataGridView1, New DataGridViewCellMouseEventArgs(2, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+                   t.Close()
+               End Sub)
+        Assert.Equal(Docx, IO.File.ReadAllBytes(file))
+        Assert.True(Ui.Get(Function() Forms.open_work.Visible))
+        ' An incoming letter (VA) is viewed as its scanned page.
+        Dim va = Seed(noe:="VA")
+        Dim png As New IO.MemoryStream()
+        Using b As New Drawing.Bitmap(20, 30)
+            b.Save(png, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Db.Exec("update tbl_name_zamime set File_sanad=@p0 where tbl_name_moshakhasat_id=@p1", png.ToArray(), Letter(va))
+        Open(va)
+        Ui.Run(Sub() Forms.open_work.btn_view.PerformClick())
+        Assert.Equal(New Drawing.Size(20, 30), Ui.Get(Function() Forms.open_peyvast.PictureBox1.Image.Size))
+        Ui.TakeMessages()
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Referring_sends_a_DN_referral_with_a_canned_text()
+        Dim user = Db.NewUser("رضا", "3")
+        Ui.Run(Sub()
+                   Forms.add_erja_matn.Show()
+                   Forms.add_erja_matn.txt_name.Text = "جهت اقدام فوری"
+                   Forms.add_erja_matn.btn_save.PerformClick()
+                   Forms.add_erja_matn.Close()
+               End Sub)
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Open(erja)
+        Ui.Run(Sub()
+                   Forms.open_work.btn_erja.PerformClick()
+                   Forms.erja_name.Button1.PerformClick()
+                   Dim s = Forms.user_search
+                   s.ComboBox1.SelectedValue = "جهت اقدام فوری"
+                   Dim row = s.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = user)
+                   s.DataGridView1.CurrentCell = row.Cells(1)
+                   s.GetType().GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index)})
+                   Forms.erja_name.btn_erja.PerformClick()
+               End Sub)
+        Dim shown = Ui.TakeMessages()
+        Assert.True(shown.Contains("همه ارجاعات با موفقیت ارسال شد"), shown)
+        Dim r2 = Db.Table("select vaziyat,tozih,erja_dahande_id from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", m, user)
+        Assert.Equal(1, r2.Rows.Count)
+        Assert.Equal({"DN", "جهت اقدام فوری", "1"}, r2.Rows(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Tagging_saves_the_chosen_tag_and_archiving_closes_as_BA()
+        Db.Exec("insert into tbl_barchasb (tbl_users_id,barchasb) values (1,N'قراردادها')")
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Open(erja)
+        Ui.Run(Sub()
+                   Forms.open_work.btn_link.PerformClick()
+                   Dim l = Forms.link
+                   l.TreeView1.SelectedNode = l.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "قراردادها")
+                   l.btn_save.PerformClick()
+                   l.Close()
+               End Sub)
+        Assert.Equal(1, CInt(Db.Scalar("select count(*) from tbl_barchasb_sabt where tbl_users_id=1 and tbl_name_moshakhasat_id=@p0 and barchasb_onvan=N'قراردادها'", m)))
+        Ui.Run(Sub() Forms.open_work.btn_baygani.PerformClick())
+        Assert.Equal("BA", Db.Scalar("select vaziyat from tbl_name_erja where id=@p0", erja))
+        Assert.False(Ui.Get(Function() Application.OpenForms("open_work") IsNot Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub Editing_the_draft_opens_ersale_name_on_its_text()
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Open(erja)
+        Ui.Run(Sub() Forms.open_work.btn_edit.PerformClick())
+        Assert.True(Ui.Get(Function() Forms.ersale_name.Visible), Ui.TakeMessages())
+        Assert.Equal({m, "نامه آزمون", "گیرنده", "مدیر فنی"}, Ui.Get(Function() {Forms.ersale_name.lbl_id.Text, Forms.ersale_name.txt_mozoo.Text, Forms.ersale_name.txt_girande.Text, Forms.ersale_name.txt_onvan.Text}))
+        Assert.Equal(Docx, IO.File.ReadAllBytes(IO.Path.Combine(Office_auto.My.Application.Info.DirectoryPath, "temp", m & ".docx")))
+        Ui.TakeMessages()
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Follow_up_is_saved_for_the_chosen_person()
+        Dim user = Db.NewUser("سارا", "4")
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Open(erja)
+        Ui.Run(Sub()
+                   Forms.open_work.btn_peygiri.PerformClick()
+                   Dim p = Forms.peygiri_set
+                   p.lbl_peygir_shavande_id.Text = user
+                   p.PersianDateTimePicker1.Value = New FreeControls.PersianDate(1403, 2, 5)
+                   p.RichTextBox1.Text = "تا هفته بعد"
+                   p.Button2.PerformClick()
+               End Sub)
+        Dim r = Db.Table("select peygir_shode_id,peygir_shavande_id,mohlat_date,tozihate_peygiri,vaziyat from tbl_peygiri where tbl_name_moshakhasat_id=@p0", m).Rows(0)
+        Assert.Equal({"1", user, "1403/02/05", "تا هفته بعد", "ACT"}, r.ItemArray.Select(Function(x) x.ToString()).ToArray())
+        Ui.TakeMessages()
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Actions_are_saved_and_printed_and_history_lists_the_referrals()
+        Dim erja = Seed()
+        Open(erja)
+        Ui.Run(Sub()
+                   Forms.open_work.btn_eghdamat.PerformClick()
+                   Forms.eghdamat.txt_matn.Text = "تماس گرفته شد"
+                   Forms.eghdamat.Button1.PerformClick()
+                   Forms.eghdamat.Button3.PerformClick()
+               End Sub)
+        Assert.Contains(msg_str_save, Ui.TakeMessages())
+        Dim rows = Ui.Get(Function() Forms.eghdamat_name.eghdamatBindingSource.Cast(Of DataRowView)().Select(Function(v) CStr(v("matn_eghdam"))).ToArray())
+        Assert.Equal({"تماس گرفته شد"}, rows)
+        Ui.Run(Sub()
+                   Forms.eghdamat_name.Close()
+                   Forms.eghdamat.Close()
+                   Forms.open_work.btn_erjaat.PerformClick()
+               End Sub)
+        Assert.Equal({"BS"}, Ui.Get(Function() Forms.erjaat_name.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(3).Value)).ToArray()))
+        Ui.Run(Sub() Forms.erjaat_name.Button1.PerformClick())
+        Assert.Equal({erja}, Ui.Get(Function() Forms.erjaat_name_print.View_erjaatBindingSource.Cast(Of DataRowView)().Select(Function(v) v("id").ToString()).ToArray()))
+        Ui.Run(Sub()
+                   Forms.erjaat_name_print.Close()
+                   Forms.erjaat_name.Close()
+               End Sub)
+        Ui.CloseAll()
+    End Sub
+
+    Private Shared ReadOnly Property msg_str_save As String
+        Get
+            Return Office_auto.msg_str.save_msg
+        End Get
+    End Property
+
+    <Fact>
+    Public Sub Related_letter_is_linked()
+        Dim other = Letter(Seed())
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Open(erja)
+        Ui.Run(Sub()
+                   Forms.open_work.btn_mortabet.PerformClick()
+                   Forms.mortabet.lbl_moshakhasat_id.Text = other
+                   Forms.mortabet.Button2.PerformClick()
+               End Sub)
+        Assert.Equal(other, Db.Scalar("select mortabet_id from tbl_mortabet where moshakhasat_id=@p0", m).ToString())
+        Ui.Run(Sub() Forms.mortabet.Close())
+        Ui.TakeMessages()
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Fax_puts_the_ticked_file_in_the_outbox()
+        Dim outbox = IO.Path.Combine(IO.Path.GetTempPath(), "fax" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OFFICEAUTO_FAX_OUTBOX", outbox)
+        Db.Exec("update tbl_fax_setting set phone='2', phone2='3', kaver='c', noe='1', ip_fax_server='127.0.0.1', address=N'تهران'")
+        Dim erja = Seed()
+        Open(erja)
+        Ui.Run(Sub()
+                   Forms.open_work.btn_fax.PerformClick()
+                   Dim f = Forms.FAX
+                   f.LBL_GIRANDE_NO.Text = "02155"
+                   f.lbl_girande.Text = "دفتر"
+                   f.DataGridView1.Item(0, 0).Value = True
+                   f.Button1.PerformClick()
+               End Sub)
+        Assert.Equal(Docx, IO.File.ReadAllBytes(IO.Directory.GetFiles(outbox, "*0a.docx").Single()))
+        Assert.Contains("02155", IO.File.ReadAllText(IO.Directory.GetFiles(outbox, "*.txt").Single()))
+        Ui.TakeMessages()
+        Ui.CloseAll()
+    End Sub
+End Class
