@@ -39,6 +39,14 @@ Public Class WorkTests
         Assert.True(Ui.Get(Function() Forms.open_work.Visible))
     End Sub
 
+    ''' <summary>Double-clicks the user's row in the open user_search.</summary>
+    Private Shared Sub Pick(user As String)
+        Dim s = Forms.user_search
+        Dim row = s.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = user)
+        s.DataGridView1.CurrentCell = row.Cells(1)
+        s.GetType().GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index)})
+    End Sub
+
     <Fact>
     Public Sub Opening_an_unseen_referral_marks_it_seen_and_closing_shows_main_grid()
         Dim erja = Seed()
@@ -118,11 +126,8 @@ Public Class WorkTests
         Ui.Run(Sub()
                    Forms.open_work.btn_erja.PerformClick()
                    Forms.erja_name.Button1.PerformClick()
-                   Dim s = Forms.user_search
-                   s.ComboBox1.SelectedValue = "جهت اقدام فوری"
-                   Dim row = s.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = user)
-                   s.DataGridView1.CurrentCell = row.Cells(1)
-                   s.GetType().GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index)})
+                   Forms.user_search.ComboBox1.SelectedValue = "جهت اقدام فوری"
+                   Pick(user)
                    Forms.erja_name.btn_erja.PerformClick()
                End Sub)
         Dim shown = Ui.TakeMessages()
@@ -174,7 +179,8 @@ Public Class WorkTests
         Ui.Run(Sub()
                    Forms.open_work.btn_peygiri.PerformClick()
                    Dim p = Forms.peygiri_set
-                   p.lbl_peygir_shavande_id.Text = user
+                   p.Button1.PerformClick()
+                   Pick(user)
                    p.PersianDateTimePicker1.Value = New FreeControls.PersianDate(1403, 2, 5)
                    p.RichTextBox1.Text = "تا هفته بعد"
                    p.Button2.PerformClick()
