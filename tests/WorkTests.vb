@@ -262,4 +262,98 @@ Public Class WorkTests
         Ui.TakeMessages()
         Ui.CloseAll()
     End Sub
+
+    Private Shared Function Cells(g As DataGridView, col As Integer) As String()
+        Return g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) "" & r.Cells(col).Value.ToString()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Untagged_list_shows_the_letter_until_tagged_and_opens_it()
+        Dim erja = Seed()
+        Dim m = Letter(erja)
+        Session.SignIn()
+        Dim listed As String() = Nothing
+        Ui.Expect("barchasb_nakhorde", Sub(f)
+                                           Dim b = DirectCast(f, Office_auto.barchasb_nakhorde)
+                                           listed = Cells(b.DataGridView1, 0)
+                                           Dim row = b.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value.ToString() = m)
+                                           b.DataGridView1.CurrentCell = row.Cells(1)
+                                           b.DataGridView1_CelldoubleClick(b.DataGridView1, Nothing)
+                                           If f.Visible Then f.Close()
+                                       End Sub)
+        Ui.Run(Sub() Forms.main.لیستنامههایفاقدبرچسبToolStripMenuItem.PerformClick())
+        Assert.Contains(m, listed)
+        Assert.Equal(erja, Ui.Get(Function() Forms.open_work.lbl_id.Text))
+        Db.Exec("insert into tbl_barchasb_sabt (tbl_users_id,tbl_name_moshakhasat_id,barchasb_onvan) values (1,@p0,N'مالی')", m)
+        Ui.Expect("barchasb_nakhorde", Sub(f)
+                                           listed = Cells(DirectCast(f, Office_auto.barchasb_nakhorde).DataGridView1, 0)
+                                           f.Close()
+                                       End Sub)
+        Ui.Run(Sub() Forms.main.لیستنامههایفاقدبرچسبToolStripMenuItem.PerformClick())
+        Assert.DoesNotContain(m, listed)
+        Ui.CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub Tagged_list_shows_the_letters_of_the_chosen_tag()
+        Db.Exec("insert into tbl_barchasb (tbl_users_id,barchasb) values (1,N'پروژه')")
+        Dim m = Letter(Seed())
+        Db.Exec("insert into tbl_barchasb_sabt (tbl_users_id,tbl_name_moshakhasat_id,barchasb_onvan) values (1,@p0,N'پروژه')", m)
+        Session.SignIn()
+        Dim listed As String() = Nothing
+        Ui.Expect("barchasb", Sub(f)
+                                  Dim b = DirectCast(f, Office_auto.barchasb)
+                                  b.TreeView1.SelectedNode = b.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "پروژه")
+                                  listed = Cells(b.DataGridView1, 1)
+                                  f.Close()
+                              End Sub)
+        Ui.Run(Sub() Forms.main.جستجویبرچسبخوردههاToolStripMenuItem.PerformClick())
+        Assert.Equal({m}, listed)
+    End Sub
+
+    <Fact>
+    Public Sub Tag_management_adds_renames_and_deletes_own_tags()
+        Session.SignIn()
+        Ui.Expect("set_link", Sub(f)
+                                   Dim t = DirectCast(f, Office_auto.set_links)
+                                   t.txt_barchasb.Text = "موقت"
+                                   t.btn_save.PerformClick()
+                                   Dim row = t.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "موقت")
+                                   t.DataGridView1.CurrentCell = row.Cells(2)
+                                   t.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.DataGridView1, New DataGridViewCellEventArgs(2, row.Index)})
+                                   t.txt_barchasb.Text = "دائم"
+                                   t.btn_edit.PerformClick()
+                                   f.Close()
+                               End Sub)
+        Ui.Run(Sub() Forms.main.مدیریتبرچسبهاToolStripMenuItem.PerformClick())
+        Dim id = Db.Scalar("select id from tbl_barchasb where tbl_users_id=1 and barchasb=N'دائم'")
+        Assert.True(id IsNot Nothing, Ui.TakeMessages())
+        Ui.Expect("set_link", Sub(f)
+                                   Dim t = DirectCast(f, Office_auto.set_links)
+                                   Dim row = t.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "دائم")
+                                   t.DataGridView1.CurrentCell = row.Cells(2)
+                                   t.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.DataGridView1, New DataGridViewCellEventArgs(2, row.Index)})
+                                   t.btn_del.PerformClick()
+                                   f.Close()
+                               End Sub)
+        Ui.Run(Sub() Forms.main.مدیریتبرچسبهاToolStripMenuItem.PerformClick())
+        Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_barchasb where id=@p0", id)))
+        Ui.TakeMessages()
+    End Sub
+
+    <Fact>
+    Public Sub Sent_referrals_list_the_receiver_and_state()
+        Dim user = Db.NewUser("نیما", "5")
+        Dim erja = Seed(user)
+        Session.SignIn()
+        Dim row As String() = Nothing
+        Ui.Expect("rep_list_erjaat", Sub(f)
+                                         Dim g = DirectCast(f, Office_auto.rep_list_erjaat).DataGridView1
+                                         row = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value.ToString() = erja).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()).ToArray()
+                                         f.Close()
+                                     End Sub)
+        Ui.Run(Sub() Forms.main.ارجاعاتارسالشدهToolStripMenuItem.PerformClick())
+        Assert.Equal("نیما آزمون  کارشناس", row(5))
+        Assert.Equal("دیده نشده", row(6))
+    End Sub
 End Class
