@@ -10,7 +10,7 @@ Public Class CreatorTests
         Assert.Equal(230, CreatorProgress)
         Assert.Contains("جدول tbl_base_data ایجاد شد", CreatorLog)
         Assert.Equal("admin", CStr(Db.Scalar("select name from tbl_users where id=1")))
-        Assert.Equal(0, Db.Table("select * from View_karpooshe").Rows.Count)
+        Assert.True(Db.Table("select * from View_karpooshe").Columns.Contains("vaziyat"))
         Assert.Equal("7.2", CStr(Db.Scalar("select ver from tbl_update")))
     End Sub
 
