@@ -23,6 +23,9 @@ Public Class user_manage
             con.Close()
             DataGridView1.DataSource = sdt
             DataGridView1.DataMember = "tbl_users"
+            ' Mono makes no column for a byte() field: the picture column is put at its place (5) here.
+            If DataGridView1.Columns.Contains("picture") Then DataGridView1.Columns.Remove("picture")
+            DataGridView1.Columns.Insert(5, New DataGridViewImageColumn With {.Name = "picture", .DataPropertyName = "picture"})
             With DataGridView1
                 .Columns(0).FillWeight = 90
                 .Columns(1).FillWeight = 120
