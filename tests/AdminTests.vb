@@ -32,6 +32,12 @@ Public Class AdminTests
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(0, row)})
     End Sub
 
+    ''' <summary>Double-clicks a grid cell (CurrentCell, then CellDoubleClick).</summary>
+    Private Shared Sub DoubleClick(g As DataGridView, col As Integer, row As Integer)
+        g.CurrentCell = g.Item(col, row)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(col, row)})
+    End Sub
+
     Private Shared Function RowOf(g As DataGridView, id As String) As Integer
         Return Enumerable.Range(0, g.RowCount).First(Function(i) CStr(g.Item(0, i).Value) = id)
     End Function
@@ -180,20 +186,20 @@ Public Class AdminTests
               End Sub)
         Assert.Equal(y, CStr(Db.Scalar("select user_id from tbl_user_erja where user_set_id=@p0", x)))
         Dim listed = 0
+        Ui.TakeMessages()
         Dialog("janeshin", Sub() Forms.main.BtnJaneshin.PerformClick(),
                Sub(f)
                    Dim j = DirectCast(f, Office_auto.janeshin)
+                   j.btn_save.PerformClick()
                    j.btn_ferestande.PerformClick()
                    Dim g = Forms.user_search.DataGridView1
-                   Dim r = Enumerable.Range(0, g.RowCount).First(Function(i) CStr(g.Item(1, i).Value) = y)
-                   g.CurrentCell = g.Item(1, r)
-                   GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(1, r)})
+                   DoubleClick(g, 1, Enumerable.Range(0, g.RowCount).First(Function(i) CStr(g.Item(1, i).Value) = y))
                    j.btn_save.PerformClick()
                    listed = j.DataGridView1.RowCount
-                   j.DataGridView1.CurrentCell = j.DataGridView1.Item(1, 0)
-                   GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(j.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
+                   DoubleClick(j.DataGridView1, 1, 0)
                End Sub)
         Assert.Equal(1, listed)
+        Assert.Contains("بصورت کامل", Ui.TakeMessages())
         Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_janeshin where karbar_id='1'")))
     End Sub
 
@@ -270,8 +276,7 @@ Public Class AdminTests
                  p.txt_name.Text = "دفتر مرکزی" : p.txt_phone.Text = "0211" : p.txt_fax.Text = "0212" : p.txt_mobile.Text = "a@b.ir"
                  p.btn_save.PerformClick()
                  id = CStr(Db.Scalar("select max(id) from tbl_phonebook"))
-                 p.DataGridView1.CurrentCell = p.DataGridView1.Item(2, RowOf(p.DataGridView1, id))
-                 GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.DataGridView1, {New DataGridViewCellEventArgs(2, p.DataGridView1.CurrentRow.Index)})
+                 DoubleClick(p.DataGridView1, 2, RowOf(p.DataGridView1, id))
                  p.txt_phone.Text = "0219"
                  p.btn_edit.PerformClick()
              End Sub)
@@ -280,14 +285,12 @@ Public Class AdminTests
         Session.SignIn(other, "h")
         Ui.TakeMessages()
         Book(Sub(p)
-                 p.DataGridView1.CurrentCell = p.DataGridView1.Item(2, RowOf(p.DataGridView1, id))
-                 GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.DataGridView1, {New DataGridViewCellEventArgs(2, p.DataGridView1.CurrentRow.Index)})
+                 DoubleClick(p.DataGridView1, 2, RowOf(p.DataGridView1, id))
              End Sub)
         Assert.Contains("مجوز لازم", Ui.TakeMessages())
         Session.SignIn()
         Book(Sub(p)
-                 p.DataGridView1.CurrentCell = p.DataGridView1.Item(2, RowOf(p.DataGridView1, id))
-                 GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.DataGridView1, {New DataGridViewCellEventArgs(2, p.DataGridView1.CurrentRow.Index)})
+                 DoubleClick(p.DataGridView1, 2, RowOf(p.DataGridView1, id))
                  p.btn_del.PerformClick()
              End Sub)
         Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_phonebook where id=@p0", id)))

@@ -60,7 +60,7 @@ Public Class janeshin
     End Sub
 
     Private Sub Btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
-        If lbl_ferestande_id.Text = "" Then
+        If lbl_ferestande_id.Text = "----" Then
             MessageBox.Show("لطفا اطلاعات را بصورت کامل وارد نمایید", msg_str.title_msg_buzz)
         Else
             Try
