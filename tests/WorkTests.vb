@@ -356,4 +356,65 @@ Public Class WorkTests
         Assert.Equal("نیما آزمون  کارشناس", row(5))
         Assert.Equal("دیده نشده", row(6))
     End Sub
+
+    <Fact>
+    Public Sub Email_sends_the_ticked_file_to_a_local_mail_server()
+        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "mail" & Guid.NewGuid().ToString("N"))).FullName
+        Dim ssl = Process.Start(New ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -keyout k.pem -out c.pem -days 1 -subj /CN=localhost") With {.UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardError = True})
+        ssl.StandardError.ReadToEnd()
+        ssl.WaitForExit()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        ' Mono's SmtpClient offers only TLS 1.0 on STARTTLS, which OpenSSL 3 refuses unless at security level 0;
+        ' the program sends AUTH (it always sets Credentials), so the server's default "always fail" login accepts any.
+        IO.File.WriteAllText(IO.Path.Combine(dir, "tls.cnf"), "openssl_conf=c" & vbLf & "[c]" & vbLf & "ssl_conf=s" & vbLf & "[s]" & vbLf & "system_default=d" & vbLf & "[d]" & vbLf & "CipherString=DEFAULT@SECLEVEL=0" & vbLf)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "anylogin.py"), "import aiosmtpd.smtp" & vbLf & "from aiosmtpd.handlers import Debugging" & vbLf & "aiosmtpd.smtp.login_always_fail = lambda *a: True" & vbLf)
+        Dim got As New Text.StringBuilder()
+        Dim psi As New ProcessStartInfo("/usr/bin/python3", "-u -m aiosmtpd -n -c anylogin.Debugging -l 127.0.0.1:" & port & " --tlscert c.pem --tlskey k.pem") With {.UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("PYTHONPATH") = dir
+        psi.EnvironmentVariables("OPENSSL_CONF") = IO.Path.Combine(dir, "tls.cnf")
+        Dim server = Process.Start(psi)
+        AddHandler server.OutputDataReceived, Sub(o, e)
+                                                  SyncLock got
+                                                      got.AppendLine(e.Data)
+                                                  End SyncLock
+                                              End Sub
+        server.BeginOutputReadLine()
+        Dim accept = Net.ServicePointManager.ServerCertificateValidationCallback
+        Try
+            Assert.True(Ui.WaitFor(Function()
+                                       Try
+                                           Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+                                           End Using
+                                           Return True
+                                       Catch
+                                           Return False
+                                       End Try
+                                   End Function))
+            Net.ServicePointManager.ServerCertificateValidationCallback = Function() True
+            Db.Exec("update tbl_mail_setting set mail='office@example.com', pass='x', smtp='127.0.0.1', port=@p0", port.ToString())
+            Open(Seed())
+            Ui.Run(Sub()
+                       Forms.open_work.btn_email.PerformClick()
+                       Dim f = Forms.email
+                       f.LBL_GIRANDE_NO.Text = "boss@example.com"
+                       f.DataGridView1.Item(0, 0).Value = True
+                       f.Button1.PerformClick()
+                   End Sub)
+            Assert.Equal("ارسال موفقیت آمیز بود", Ui.Get(Function() Forms.email.RichTextBox1.Text))
+            Assert.True(Ui.WaitFor(Function()
+                                       SyncLock got
+                                           Return got.ToString().Contains("filename=0a.docx")
+                                       End SyncLock
+                                   End Function), got.ToString())
+            Assert.Contains("boss@example.com", got.ToString())
+        Finally
+            Net.ServicePointManager.ServerCertificateValidationCallback = accept
+            server.Kill()
+            Ui.TakeMessages()
+            Ui.CloseAll()
+        End Try
+    End Sub
 End Class
