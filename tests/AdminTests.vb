@@ -329,7 +329,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J35_backup_writes_the_database_file()
+    Public Sub J35_backup_is_written_and_restore_brings_the_database_back_to_it()
         Session.SignIn()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "office_auto_test.bck")
         IO.File.Delete(path)
@@ -337,5 +337,11 @@ Public Class AdminTests
         Dialog("backup_restore", Sub() Forms.main.تهیهپشتیبانToolStripMenuItem.PerformClick(), Sub(f) DirectCast(f, Office_auto.backup_restore).backup(path))
         Assert.Contains("با موفقیت", Ui.TakeMessages())
         Assert.True(New IO.FileInfo(path).Length > 0)
+        Dim after = Db.NewUser("پس از پشتیبان", "9")
+        Ui.ChooseFile(path)
+        Ui.Run(Sub() Forms.main.بازسازیاطلاعاتToolStripMenuItem.PerformClick())
+        Assert.Contains("بازسازی اطلاعات موفقیت آمیز بود", Ui.TakeMessages())
+        Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_users where id=@p0", after)))
+        Session.SignOut()
     End Sub
 End Class

@@ -44,7 +44,7 @@ Public Module Ui
                 Dim b = If(buttons.FirstOrDefault(Function(x) x.DialogResult = Answer), buttons.FirstOrDefault())
                 If b IsNot Nothing Then b.PerformClick() Else f.Close()
             ElseIf f.Visible Then
-                Dim w = waiting.FirstOrDefault(Function(x) x.Key = f.Name)
+                Dim w = waiting.FirstOrDefault(Function(x) x.Key = f.Name OrElse x.Key = f.GetType().Name)
                 If w.Value IsNot Nothing Then
                     waiting.Remove(w)
                     host.BeginInvoke(w.Value, f)
@@ -84,6 +84,14 @@ Public Module Ui
     ''' <summary>When a form of this name is shown (also inside ShowDialog), runs the step on it.</summary>
     Public Sub Expect(formName As String, action As Action(Of Form))
         Run(Sub() waiting.Add(New KeyValuePair(Of String, Action(Of Form))(formName, action)))
+    End Sub
+
+    ''' <summary>Answers the next file dialog (Mono's DialogForm) as a user typing the path and pressing Open/Save.</summary>
+    Public Sub ChooseFile(path As String)
+        Expect("DialogForm", Sub(f)
+                                 f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).Last().Text = path
+                                 f.Controls.OfType(Of Button)().First(Function(b) b.Text <> "Cancel" AndAlso b.Text <> "Help").PerformClick()
+                             End Sub)
     End Sub
 
     ''' <summary>Lets the UI thread work (timers, message boxes) for a while.</summary>
