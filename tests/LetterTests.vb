@@ -33,6 +33,22 @@ Public Class LetterTests
         Handler(s, "DataGridView1_CellDoubleClick", s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index))
     End Sub
 
+    ''' <summary>When a file dialog opens (Mono's, no name), types the path and presses Open.</summary>
+    Private Shared Sub ChooseFile(file As String)
+        Ui.Expect("", Sub(f)
+                          Dim all As New List(Of Control)
+                          Dim walk As Action(Of Control) = Sub(c)
+                                                               all.Add(c)
+                                                               For Each k As Control In c.Controls
+                                                                   walk(k)
+                                                               Next
+                                                           End Sub
+                          walk(f)
+                          all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                          all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                      End Sub)
+    End Sub
+
     ''' <summary>main's "new letter", the A4 template filled, the draft saved; returns the letter id.</summary>
     Private Shared Function Draft(subject As String) As String
         Ui.Run(Sub()
@@ -89,5 +105,57 @@ Public Class LetterTests
         Assert.DoesNotContain("{", doc.Replace("{http", ""))
         Assert.Equal("DN", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", id, other)))
         Assert.Equal("ER", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id='1'", id)))
+    End Sub
+
+    <Fact>
+    Public Sub Incoming_letter_is_registered_with_date_file_and_scan_and_referred()
+        Dim other = Db.NewUser("نرگس", "n")
+        Session.SignIn("1", "1")
+        Dim dir = Path.Combine(Path.GetTempPath(), "tletters")
+        Directory.CreateDirectory(dir)
+        Dim attached = Path.Combine(dir, "matn.pdf"), page = Path.Combine(dir, "page.jpg")
+        File.WriteAllText(attached, "متن نامه")
+        File.WriteAllBytes(page, Jpeg())
+        Ui.TakeMessages()
+        Ui.Run(Sub()
+                   Forms.main.BtnSavePaper.PerformClick()
+                   Dim f = Forms.name_varede
+                   f.txt_mozoo.Text = "درخواست همکاری"
+                   f.txt_ferestande.Text = "شرکت الف"
+                   f.txt_sh_name.Text = "1234"
+                   f.PersianDateTimePicker1.Value = New FreeControls.PersianDate(1402, 3, 5)
+                   f.btn_girande.PerformClick()
+                   PickUser(other)
+                   f.btn_sabt.PerformClick()
+               End Sub)
+        ChooseFile(attached)
+        Ui.Run(Sub()
+                   Forms.name_varede.btn_add_file.PerformClick()
+                   Forms.name_varede.btn_tasvir.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Forms.add_picture.Visible))
+        ' The scanner's file picker (WIA stand-in) is cancelled with the page already at temp\SCAN.jpg,
+        ' where add_picture reads the scan after a failed acquisition.
+        Ui.Expect("", Sub(f)
+                          File.Copy(page, Path.Combine(Application.Info.DirectoryPath, "temp", "SCAN.jpg"), True)
+                          f.Close()
+                      End Sub)
+        Ui.Run(Sub()
+                   Forms.add_picture.Button1.PerformClick()
+                   Forms.add_picture.Button4.PerformClick()
+                   Forms.name_varede.btn_erja.PerformClick()
+               End Sub)
+        Dim shown = Ui.TakeMessages()
+        Dim id = CStr(Db.Scalar("select max(id) from tbl_name_moshakhasat where noe_name='VA'"))
+        Dim row = Db.Table("select * from tbl_name_moshakhasat where id=@p0", id).Rows(0)
+        Assert.Equal("درخواست همکاری", CStr(row("mozoo")))
+        Assert.Equal("1402/03/05", CStr(row("date_name")))
+        Assert.Equal("1234", CStr(row("sh_name")))
+        Dim files = Db.Table("select name_sanad,File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0 order by id", id)
+        Assert.True(files.Rows.Count = 2, shown)
+        Assert.Equal(File.ReadAllBytes(attached), DirectCast(files.Rows(0)("File_sanad"), Byte()))
+        Assert.Equal("PIC.JPG", CStr(files.Rows(1)("name_sanad")))
+        Assert.Equal(other, CStr(Db.Scalar("select tbl_karbar_id from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and vaziyat='DN'", id)))
+        Assert.Equal(1, CInt(Db.Scalar("select count(*) from tbl_name_erja where tbl_name_moshakhasat_id=@p0", id)))
     End Sub
 End Class

@@ -28,8 +28,8 @@ Public Class add_picture
         ' shown; if there is none, the error is swallowed and Button4 stays disabled.
         Try
             Label1.Visible = False
-            ' Image.FromFile keeps SCAN.jpg open for as long as this image lives.
-            PictureBox1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\temp\SCAN.jpg")
+            ' Read through System.IO: Mono's Image.FromFile hands the backslashed path to libgdiplus.
+            PictureBox1.Image = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(My.Application.Info.DirectoryPath & "\temp\SCAN.jpg")))
 
             Dim imgWidth As Integer = PictureBox1.Image.Width
             Dim imgHeight As Integer = PictureBox1.Image.Height
@@ -61,7 +61,9 @@ Public Class add_picture
             lbl_path.Text = My.Application.Info.DirectoryPath & "\temp\SCAN.jpg"
             ' Button4 stores img.jpg, not SCAN.jpg, so it is enabled only after this save
             ' succeeds.
-            PictureBox1.Image.Save(My.Application.Info.DirectoryPath & "\temp\img.jpg")
+            Using img_file As IO.Stream = IO.File.Create(My.Application.Info.DirectoryPath & "\temp\img.jpg")
+                PictureBox1.Image.Save(img_file, Imaging.ImageFormat.Png)
+            End Using
             Button4.Enabled = True
         Catch ex As Exception
 

@@ -369,9 +369,9 @@ Public Class name_varede
         Catch ex As Exception
 
         End Try
-        ' بارگذاری فقط اولین سطر و حذف کردن آن، تا نوبت به سطر بعدی برسد
+        ' حذف سطر خالی جدول، سپس ارجاع به هر سطر
         Try
-            DataGridView2.Rows.Remove(DataGridView2.Rows(0))
+            DataGridView2.Rows.Remove(DataGridView2.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value Is Nothing))
             For i As Integer = 1 To DataGridView2.RowCount Step 1
 
                 Dim moassesekhas_id As String = lbl_moshakhasat_id.Text
