@@ -33,16 +33,6 @@ Public Class LetterTests
         Handler(s, "DataGridView1_CellDoubleClick", s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index))
     End Sub
 
-    ''' <summary>When a file dialog opens (Mono's, no name), types the path and presses Open.</summary>
-    Private Shared Sub ChooseFile(file As String)
-        Ui.Expect("", Sub(f)
-                          Dim all As New List(Of Control)
-                          Dim walk As Action(Of Control) = Sub(c)
-                                                               all.Add(c)
-                                                               For Each k As Control In c.Controls
-                                                                   walk(k)
-                                                               Next
-                                                           End Sub
                           walk(f)
                           all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                           all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
@@ -128,7 +118,7 @@ Public Class LetterTests
                    PickUser(other)
                    f.btn_sabt.PerformClick()
                End Sub)
-        ChooseFile(attached)
+        Ui.ChooseFile(attached)
         Ui.Run(Sub()
                    Forms.name_varede.btn_add_file.PerformClick()
                    Forms.name_varede.btn_tasvir.PerformClick()
