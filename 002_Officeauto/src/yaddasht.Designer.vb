@@ -65,6 +65,7 @@ Partial Class yaddasht
         Me.PersianDateTimePicker1.Size = New System.Drawing.Size(151, 25)
         Me.PersianDateTimePicker1.TabIndex = 44
         Me.PersianDateTimePicker1.Text = "PersianDateTimePicker1"
+        Me.PersianDateTimePicker1.Value = CType(resources.GetObject("PersianDateTimePicker1.Value"), FreeControls.PersianDate)
         '
         'txt_date
         '

@@ -100,6 +100,7 @@ Partial Class yaddasht_send
         Me.PersianDateTimePicker1.Size = New System.Drawing.Size(151, 25)
         Me.PersianDateTimePicker1.TabIndex = 50
         Me.PersianDateTimePicker1.Text = "PersianDateTimePicker1"
+        Me.PersianDateTimePicker1.Value = CType(resources.GetObject("PersianDateTimePicker1.Value"), FreeControls.PersianDate)
         '
         'txt_date
         '
