@@ -33,12 +33,6 @@ Public Class LetterTests
         Handler(s, "DataGridView1_CellDoubleClick", s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index))
     End Sub
 
-                          walk(f)
-                          all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                          all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
-                      End Sub)
-    End Sub
-
     ''' <summary>main's "new letter", the A4 template filled, the draft saved; returns the letter id.</summary>
     Private Shared Function Draft(subject As String) As String
         Ui.Run(Sub()
