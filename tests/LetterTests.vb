@@ -25,12 +25,16 @@ Public Class LetterTests
         End Using
     End Function
 
+    ''' <summary>The grid row holding value in column col made current, then the form's handler called on it.</summary>
+    Private Shared Sub PickRow(form As Object, grid As DataGridView, col As Integer, value As String, handlerName As String)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(col).Value) = value)
+        grid.CurrentCell = row.Cells(col)
+        Handler(form, handlerName, grid, New DataGridViewCellEventArgs(col, row.Index))
+    End Sub
+
     ''' <summary>A grid row of user_search for this user, double-clicked.</summary>
     Private Shared Sub PickUser(id As String)
-        Dim s = Forms.user_search
-        Dim row = s.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = id)
-        s.DataGridView1.CurrentCell = row.Cells(1)
-        Handler(s, "DataGridView1_CellDoubleClick", s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index))
+        PickRow(Forms.user_search, Forms.user_search.DataGridView1, 1, id, "DataGridView1_CellDoubleClick")
     End Sub
 
     ''' <summary>main's "new letter", the A4 template filled, the draft saved; returns the letter id.</summary>
@@ -120,7 +124,7 @@ Public Class LetterTests
         Assert.True(Ui.WaitFor(Function() Forms.add_picture.Visible))
         ' The scanner's file picker (WIA stand-in) is cancelled with the page already at temp\SCAN.jpg,
         ' where add_picture reads the scan after a failed acquisition.
-        Ui.Expect("", Sub(f)
+        Ui.Expect("DialogForm", Sub(f)
                           File.Copy(page, Path.Combine(Application.Info.DirectoryPath, "temp", "SCAN.jpg"), True)
                           f.Close()
                       End Sub)
@@ -141,5 +145,89 @@ Public Class LetterTests
         Assert.Equal("PIC.JPG", CStr(files.Rows(1)("name_sanad")))
         Assert.Equal(other, CStr(Db.Scalar("select tbl_karbar_id from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and vaziyat='DN'", id)))
         Assert.Equal(1, CInt(Db.Scalar("select count(*) from tbl_name_erja where tbl_name_moshakhasat_id=@p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub Template_is_added_test_filled_downloaded_grouped_and_deleted()
+        Session.SignIn("1", "1")
+        Db.Exec("insert into tbl_group (grp,sh_name,sh_name2) values (N'الگوهای اداری','a','b')")
+        Dim gid = CStr(Db.Scalar("select max(id) from tbl_group"))
+        Dim dir = Path.Combine(Path.GetTempPath(), "tletters2")
+        Directory.CreateDirectory(dir)
+        Dim a4 = Path.Combine(Application.Info.DirectoryPath, "patterns", "A4.docx")
+        Dim picked = Path.Combine(dir, "olgoo.docx"), saved = Path.Combine(dir, "saved.docx")
+        File.Copy(a4, picked, True)
+        File.Delete(saved)
+        Ui.Expect("base_data", Sub(f)
+                                   Forms.base_data.Button4.PerformClick()
+                                   f.Close()
+                               End Sub)
+        Ui.Run(Sub() Forms.main.تعییناطلاعاتپایهToolStripMenuItem.PerformClick())
+        Ui.ChooseFile(picked)
+        Ui.Run(Sub()
+                   Forms.add_olgoo.btn_olgoo.PerformClick()
+                   Forms.add_olgoo.TextBox1.Text = "الگوی آزمون"
+                   Forms.add_olgoo.Button1.PerformClick()
+               End Sub)
+        Dim tid = CStr(Db.Scalar("select id from tbl_olgoo where olgoo_name=@p0", "الگوی آزمون"))
+        Assert.True(tid <> "", Ui.TakeMessages())
+        Assert.Equal(File.ReadAllBytes(a4), DirectCast(Db.Scalar("select File_sanad from tbl_olgoo where id=@p0", tid), Byte()))
+        Try ' the test-fill ends in Process.Start of the filled copy, which always fails here
+            Ui.Run(Sub() Forms.add_olgoo.Button2.PerformClick())
+        Catch ex As Exception
+        End Try
+        Dim doc = Docx(File.ReadAllBytes(Path.Combine(Application.Info.DirectoryPath, "tempolgoo.docx")))
+        For Each s In {"نام فرستنده ی نامه", "عنوان گیرنده ی نامه", "موضوع نامه", "شماره نامه", "تاریخ نامه"}
+            Assert.Contains(s, doc)
+        Next
+        Assert.DoesNotContain("{موضوع}", doc)
+        Ui.ChooseFile(saved)
+        Ui.Run(Sub()
+                   Dim f = Forms.add_olgoo
+                   PickRow(f, f.DataGridView1, 0, tid, "DataGridView1_CellClick")
+                   f.Button3.PerformClick()
+                   f.Button4.PerformClick()
+                   PickRow(Forms.group_olgoo, Forms.group_olgoo.DataGridView1, 0, gid, "DataGridView1_CellContentClick")
+                   PickRow(f, f.DataGridView1, 0, tid, "DataGridView1_CellContentClick")
+               End Sub)
+        Assert.Equal(File.ReadAllBytes(a4), File.ReadAllBytes(saved))
+        Assert.Equal(tid, CStr(Db.Scalar("select olgoo from tbl_grp_olgoo where grp=@p0", gid)))
+        Assert.Equal("الگوی آزمون", Ui.Get(Function() CStr(Forms.group_olgoo.DataGridView2.Item(4, 0).Value)))
+        Ui.Run(Sub()
+                   Forms.group_olgoo.Button1.PerformClick()
+                   PickRow(Forms.add_olgoo, Forms.add_olgoo.DataGridView1, 0, tid, "DataGridView1_CellClick")
+                   Forms.add_olgoo.btn_del.PerformClick()
+               End Sub)
+        Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_olgoo where id=@p0", tid)))
+    End Sub
+
+    <Fact>
+    Public Sub Quick_search_finds_the_users_letter_by_number_and_opens_its_referral()
+        Dim user = Db.NewUser("مینا", "m")
+        Dim erja As String = Nothing, id As String = Nothing
+        For Each karbar In {user, "1"}
+            Db.Exec("insert into tbl_name_moshakhasat (noe_name,mozoo,ferestande,ferestande_onvan,girande,girande_onvan,sh_name,date_name,sh_dabir_khane,date_dabir_khane,user_id) values ('VA',N'استعلام بها',N'شرکت ب',N'مدیر',N'ما',N'دبیر','S-77','1402/01/01','D-1','1402/01/02','1')")
+            id = If(id, CStr(Db.Scalar("select max(id) from tbl_name_moshakhasat")))
+            Db.Exec("insert into tbl_name_erja (tbl_name_moshakhasat_id,tbl_karbar_id,vaziyat,erja_dahande_id,date_erja,time_erja,tozih) values ((select max(id) from tbl_name_moshakhasat),@p0,'DN','1','1402/01/02','10:00',N'بررسی')", karbar)
+            erja = If(erja, CStr(Db.Scalar("select max(id) from tbl_name_erja")))
+        Next
+        Session.SignIn(user, "m")
+        Dim found = 0
+        Ui.Expect("search", Sub(f)
+                                Dim s = Forms.search
+                                s.TextBox4.Text = "S-77"
+                                found = s.DataGridView1.RowCount
+                                Try
+                                PickRow(s, s.DataGridView1, 4, "استعلام بها", "DataGridView1_CellClick")
+                                Catch ex As Exception
+                                    Ui.Messages.Add(ex.ToString() & Db.Table("select * from View_karpooshe").Rows.Count & Forms.login.txt_user.Text & s.lbl_con_str.Text & s.Label1.Text)
+                                End Try
+                                f.Close()
+                            End Sub)
+        Ui.Run(Sub() Forms.main.جستجویسریعنامهToolStripMenuItem.PerformClick())
+        Assert.True(found = 1, Ui.TakeMessages())
+        Assert.True(Ui.Get(Function() Forms.open_work.Visible), Ui.TakeMessages())
+        Assert.Equal(erja, Ui.Get(Function() Forms.open_work.lbl_id.Text))
+        Assert.Equal(id, Ui.Get(Function() Forms.open_work.lbl_moshakhasat_id.Text))
     End Sub
 End Class
