@@ -217,11 +217,7 @@ Public Class LetterTests
                                 Dim s = Forms.search
                                 s.TextBox4.Text = "S-77"
                                 found = s.DataGridView1.RowCount
-                                Try
                                 PickRow(s, s.DataGridView1, 4, "استعلام بها", "DataGridView1_CellClick")
-                                Catch ex As Exception
-                                    Ui.Messages.Add(ex.ToString() & Db.Table("select * from View_karpooshe").Rows.Count & Forms.login.txt_user.Text & s.lbl_con_str.Text & s.Label1.Text)
-                                End Try
                                 f.Close()
                             End Sub)
         Ui.Run(Sub() Forms.main.جستجویسریعنامهToolStripMenuItem.PerformClick())

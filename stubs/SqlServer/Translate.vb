@@ -222,6 +222,7 @@ Friend Module Tsql
             res.Add(t)
             i += 1
         End While
+        OrderByColumn(res)
         If limit IsNot Nothing Then
             res.Add(New Tok(TK.Ws, " "))
             res.Add(New Tok(TK.Word, "LIMIT"))
@@ -230,6 +231,26 @@ Friend Module Tsql
         End If
         Return res
     End Function
+
+    ''' <summary>
+    ''' ORDER BY a bare name: SQL Server takes the select-list column of that name (t.id), SQLite finds it
+    ''' ambiguous when several joined tables have it; it gets the qualifier of the first t.name before it.
+    ''' </summary>
+    Private Sub OrderByColumn(res As List(Of Tok))
+        For i = 0 To res.Count - 1
+            If Not res(i).IsIdent Then Continue For
+            Dim solid = res.Take(i).Where(Function(t) t.Kind <> TK.Ws).ToList()
+            If solid.Count < 2 OrElse Not solid(solid.Count - 1).IsWord("BY") OrElse Not solid(solid.Count - 2).IsWord("ORDER") Then Continue For
+            Dim j = NextSolid(res, i + 1)
+            If j < res.Count AndAlso res(j).Text = "." Then Continue For
+            For k = 2 To i - 1
+                If res(k).IsIdent AndAlso res(k).Name.Equals(res(i).Name, StringComparison.OrdinalIgnoreCase) AndAlso res(k - 1).Text = "." AndAlso res(k - 2).IsIdent Then
+                    res.InsertRange(i, {res(k - 2), res(k - 1)})
+                    Exit Sub
+                End If
+            Next
+        Next
+    End Sub
 
     ''' <summary>Splits the tokens on the commas at parenthesis depth 0.</summary>
     Function SplitCommas(toks As List(Of Tok)) As List(Of List(Of Tok))
