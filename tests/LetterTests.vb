@@ -226,4 +226,33 @@ Public Class LetterTests
         Assert.Equal(erja, Ui.Get(Function() Forms.open_work.lbl_id.Text))
         Assert.Equal(id, Ui.Get(Function() Forms.open_work.lbl_moshakhasat_id.Text))
     End Sub
+
+    <Fact>
+    Public Sub Letter_from_a_saved_template_goes_to_the_sender_for_approval()
+        Dim sender = Db.NewUser("کاوه", "k")
+        Dim a4 = File.ReadAllBytes(Path.Combine(Application.Info.DirectoryPath, "patterns", "A4.docx"))
+        Db.Exec("insert into tbl_olgoo (olgoo_name,File_sanad) values (N'الگوی ذخیره',@p0)", a4)
+        Dim tid = CStr(Db.Scalar("select max(id) from tbl_olgoo"))
+        Session.SignIn("1", "1")
+        Ui.Run(Sub()
+                   Forms.main.BtnCreatePaper.PerformClick()
+                   Dim f = Forms.ersale_name
+                   f.txt_mozoo.Text = "تمدید قرارداد"
+                   f.btn_ferestande.PerformClick()
+                   PickUser(sender)
+                   f.btn_load_olgoo.PerformClick()
+                   Forms.olgoo.Button1.PerformClick()
+                   PickRow(Forms.olgoo, Forms.olgoo.DataGridView1, 0, tid, "DataGridView1_Cell_Click")
+               End Sub)
+        Assert.Equal(a4, File.ReadAllBytes(Path.Combine(Application.Info.DirectoryPath, "temp", tid & ".docx")))
+        Ui.Run(Sub() Forms.ersale_name.btn_pishnevis.PerformClick())
+        Dim id = Ui.Get(Function() Forms.ersale_name.lbl_id.Text)
+        Assert.True(Ui.Get(Function() Forms.ersale_name.btn_ersal_be_karpooshe.Enabled AndAlso Not Forms.ersale_name.btn_sabt_nahaey.Enabled), Ui.TakeMessages())
+        Ui.Run(Sub() Forms.ersale_name.btn_ersal_be_karpooshe.PerformClick())
+        Assert.Contains("برای تایید", Ui.TakeMessages())
+        Assert.Equal("VI", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", id, sender)))
+        Dim doc = Docx(DirectCast(Db.Scalar("select File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", id), Byte()))
+        Assert.Contains("تمدید قرارداد", doc)
+        Assert.Contains("کاوه آزمون", doc)
+    End Sub
 End Class

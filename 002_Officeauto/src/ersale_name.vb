@@ -930,9 +930,8 @@ Partial Public Class ersale_name
                 End If
                 btn_darj_emza.Enabled = True
 
-                ' File.Copy without overwrite throws if temp\<id>.docx already exists, and the
-                ' empty Catch below ignores it.
-                System.IO.File.Copy(My.Application.Info.DirectoryPath & "\temp\word2.docx", My.Application.Info.DirectoryPath & "\temp\" & lbl_id.Text & ".docx")
+                ' Overwrites: a saved template of the same id may have been written there by olgoo.
+                System.IO.File.Copy(My.Application.Info.DirectoryPath & "\temp\word2.docx", My.Application.Info.DirectoryPath & "\temp\" & lbl_id.Text & ".docx", True)
             End If
         Catch ex As Exception
         End Try
