@@ -119,12 +119,12 @@ Public Module Ui
         Return s
     End Function
 
-    ''' <summary>Hides every window but main and login, as a user ending a job would.</summary>
+    ''' <summary>Closes every window but main and login, as a user ending a job would.</summary>
     Public Sub CloseAll()
         Run(Sub()
                 waiting.Clear()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If f IsNot host AndAlso f.Name <> "main" AndAlso f.Name <> "login" Then f.Hide()
+                    If f IsNot host AndAlso f.Name <> "main" AndAlso f.Name <> "login" AndAlso f.GetType().Assembly IsNot GetType(Ui).Assembly Then f.Close()
                 Next
             End Sub)
     End Sub
@@ -197,6 +197,7 @@ End Module
 Public Module Session
     Public Sub SignIn(Optional user As String = "1", Optional pass As String = "1")
         Db.Ready()
+        Ui.CloseAll()
         Dim signedIn = Ui.Get(Function() Office_auto.My.Forms.main.Visible AndAlso Office_auto.My.Forms.login.txt_user.Text = user)
         If signedIn Then Return
         SignOut()

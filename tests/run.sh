@@ -1,18 +1,22 @@
 #!/usr/bin/env bash
-# The test command: builds everything, starts the stand-in SQL Server (stubs/sqlserver.sh) on a fresh data folder,
-# and runs the xUnit tests under Mono and Xvfb with the runner copied beside them.
+# The test command: builds everything, then for each test class starts the stand-in SQL Server (stubs/sqlserver.sh)
+# on a fresh data folder and runs that class's xUnit tests under Mono and Xvfb, with the runner copied beside them.
+# Each class gets its own program process and database, as a user's session would. Arguments go to the runner.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build Office_auto.slnx -nologo -v q
-data=$(mktemp -d)
-bash stubs/sqlserver.sh up 1433 "$data"
-trap 'bash stubs/sqlserver.sh down' EXIT
 out=tests/bin/Debug/net48
-set +e
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" -noshadow -noappdomain -parallel none -xml "$out/results.xml" "$@"
-set -e
-# The closing line from the results file: the runner may die in Mono's finalizers after writing it.
-passed=$(grep -o '<assembly [^>]*' "$out/results.xml" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')
-failed=$(grep -o '<assembly [^>]*' "$out/results.xml" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')
+passed=0; failed=0
+for class in $(grep -ho 'Public Class [A-Za-z]*Tests' tests/*.vb | awk '{print $3}'); do
+  bash stubs/sqlserver.sh up 1433 "$(mktemp -d)" >/dev/null
+  rm -f "$out/results.xml"
+  MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" \
+    -noshadow -noappdomain -parallel none -class "Officeauto.Tests.$class" -xml "$out/results.xml" "$@" || true
+  bash stubs/sqlserver.sh down
+  # Counted from the results file: the runner may die in Mono's finalizers after writing it.
+  p=$(grep -o '<assembly [^>]*' "$out/results.xml" 2>/dev/null | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*' || echo 0)
+  f=$(grep -o '<assembly [^>]*' "$out/results.xml" 2>/dev/null | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*' || echo 1)
+  passed=$((passed + p)); failed=$((failed + f))
+done
 echo "$passed passed, $failed failed"
 [ "$failed" = 0 ] && [ "$passed" -gt 0 ]
