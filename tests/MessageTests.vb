@@ -13,11 +13,6 @@ Public Class MessageTests
     End Sub
 
     ''' <summary>Presses a button of main's tab pages, with its tab selected as the user does.</summary>
-    Private Shared Sub Press(b As Button)
-        Forms.main.TabControl1.SelectedTab = DirectCast(b.Parent, TabPage)
-        b.PerformClick()
-    End Sub
-
     Private Shared Function RowOf(grid As DataGridView, col As Integer, value As Object) As Integer
         Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(col).Value) = CStr(value)).Index
     End Function

@@ -76,6 +76,12 @@ Public Module Ui
         Return r
     End Function
 
+    ''' <summary>Clicks a button on one of main's tab pages: it acts only while its page is selected.</summary>
+    Public Sub Press(b As Button)
+        DirectCast(b.Parent.Parent, TabControl).SelectedTab = DirectCast(b.Parent, TabPage)
+        b.PerformClick()
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick (a label, a picture box), through its Click event.</summary>
     Public Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
