@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # The test command: builds everything, then for each test class starts the stand-in SQL Server (stubs/sqlserver.sh)
 # on a fresh data folder and runs that class's xUnit tests under Mono and Xvfb, with the runner copied beside them.
-# Each class gets its own program process and database, as a user's session would. Arguments go to the runner.
+# Each class gets its own program process, database and home folder (Mono keeps the file dialog's last folder there).
+# Arguments go to the runner.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build Office_auto.slnx -nologo -v q
@@ -10,7 +11,7 @@ passed=0; failed=0
 for class in $(grep -ho 'Public Class [A-Za-z]*Tests' tests/*.vb | awk '{print $3}'); do
   bash stubs/sqlserver.sh up 1433 "$(mktemp -d)" >/dev/null
   rm -f "$out/results.xml"
-  MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" \
+  HOME=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" \
     -noshadow -noappdomain -parallel none -class "Officeauto.Tests.$class" -xml "$out/results.xml" "$@" || true
   bash stubs/sqlserver.sh down
   # Counted from the results file: the runner may die in Mono's finalizers after writing it.
