@@ -96,13 +96,14 @@ Public Class LetterTests
     End Sub
 
     <Fact>
-    Public Sub Incoming_letter_is_registered_with_date_and_file_and_referred()
+    Public Sub Incoming_letter_is_registered_with_date_file_and_scan_and_referred()
         Dim other = Db.NewUser("نرگس", "n")
         Session.SignIn("1", "1")
         Dim dir = Path.Combine(Path.GetTempPath(), "tletters")
         Directory.CreateDirectory(dir)
-        Dim attached = Path.Combine(dir, "matn.pdf")
+        Dim attached = Path.Combine(dir, "matn.pdf"), page = Path.Combine(dir, "page.jpg")
         File.WriteAllText(attached, "متن نامه")
+        File.WriteAllBytes(page, Jpeg())
         Ui.TakeMessages()
         Ui.Run(Sub()
                    Forms.main.BtnSavePaper.PerformClick()
@@ -118,8 +119,13 @@ Public Class LetterTests
         Ui.ChooseFile(attached)
         Ui.Run(Sub()
                    Forms.name_varede.btn_add_file.PerformClick()
+                   Forms.name_varede.btn_tasvir.PerformClick()
                End Sub)
+        Assert.True(Ui.WaitFor(Function() Forms.add_picture.Visible))
+        Ui.ChooseFile(page) ' the scanner stand-in's picker: this page stands for the scan
         Ui.Run(Sub()
+                   Forms.add_picture.Button1.PerformClick()
+                   Forms.add_picture.Button4.PerformClick()
                    Forms.name_varede.btn_erja.PerformClick()
                End Sub)
         Dim shown = Ui.TakeMessages()
@@ -129,8 +135,10 @@ Public Class LetterTests
         Assert.Equal("1402/03/05", CStr(row("date_name")))
         Assert.Equal("1234", CStr(row("sh_name")))
         Dim files = Db.Table("select name_sanad,File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0 order by id", id)
-        Assert.True(files.Rows.Count = 1, shown)
+        Assert.True(files.Rows.Count = 2, shown)
         Assert.Equal(File.ReadAllBytes(attached), DirectCast(files.Rows(0)("File_sanad"), Byte()))
+        Assert.Equal("PIC.JPG", CStr(files.Rows(1)("name_sanad")))
+        Assert.Equal(40, New Drawing.Bitmap(New MemoryStream(DirectCast(files.Rows(1)("File_sanad"), Byte()))).Width)
         Assert.Equal(other, CStr(Db.Scalar("select tbl_karbar_id from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and vaziyat='DN'", id)))
         Assert.Equal(1, CInt(Db.Scalar("select count(*) from tbl_name_erja where tbl_name_moshakhasat_id=@p0", id)))
     End Sub

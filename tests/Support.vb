@@ -94,10 +94,20 @@ Public Module Ui
 
     ''' <summary>Answers the next file dialog (Mono's DialogForm) as a user typing the path and pressing Open/Save.</summary>
     Public Sub ChooseFile(path As String)
-        Expect("DialogForm", Sub(f)
-                                 f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).Last().Text = path
-                                 f.Controls.OfType(Of Button)().First(Function(b) b.Text <> "Cancel" AndAlso b.Text <> "Help").PerformClick()
-                             End Sub)
+        ' Mono's dialog draws thumbnails of the images in its folder on a thread that waits for the UI thread,
+        ' and pressing Open meanwhile deadlocks; so the answer comes once the dialog has been open a second.
+        Dim opened As Date = Nothing
+        Dim answer As Action(Of Form) = Nothing
+        answer = Sub(f)
+                     If opened = Nothing Then opened = Now
+                     If Now < opened.AddSeconds(1) Then
+                         waiting.Insert(0, New KeyValuePair(Of String, Action(Of Form))("DialogForm", answer))
+                         Return
+                     End If
+                     f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).Last().Text = path
+                     f.Controls.OfType(Of Button)().First(Function(b) b.Text <> "Cancel" AndAlso b.Text <> "Help").PerformClick()
+                 End Sub
+        Expect("DialogForm", answer)
     End Sub
 
     ''' <summary>Lets the UI thread work (timers, message boxes) for a while.</summary>
