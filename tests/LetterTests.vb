@@ -37,6 +37,15 @@ Public Class LetterTests
         PickRow(Forms.user_search, Forms.user_search.DataGridView1, 1, id, "DataGridView1_CellDoubleClick")
     End Sub
 
+    ''' <summary>main's "new letter" with this subject and another user picked as its sender, the template list opened.</summary>
+    Private Shared Sub NewLetterFrom(sender As String, subject As String)
+        Forms.main.BtnCreatePaper.PerformClick()
+        Forms.ersale_name.txt_mozoo.Text = subject
+        Forms.ersale_name.btn_ferestande.PerformClick()
+        PickUser(sender)
+        Forms.ersale_name.btn_load_olgoo.PerformClick()
+    End Sub
+
     ''' <summary>main's "new letter", the A4 template filled, the draft saved; returns the letter id.</summary>
     Private Shared Function Draft(subject As String) As String
         Ui.Run(Sub()
@@ -231,12 +240,7 @@ Public Class LetterTests
         Dim tid = CStr(Db.Scalar("select max(id) from tbl_olgoo"))
         Session.SignIn("1", "1")
         Ui.Run(Sub()
-                   Forms.main.BtnCreatePaper.PerformClick()
-                   Dim f = Forms.ersale_name
-                   f.txt_mozoo.Text = "تمدید قرارداد"
-                   f.btn_ferestande.PerformClick()
-                   PickUser(sender)
-                   f.btn_load_olgoo.PerformClick()
+                   NewLetterFrom(sender, "تمدید قرارداد")
                    Forms.olgoo.Button1.PerformClick()
                    PickRow(Forms.olgoo, Forms.olgoo.DataGridView1, 0, tid, "DataGridView1_Cell_Click")
                End Sub)
@@ -250,5 +254,40 @@ Public Class LetterTests
         Dim doc = Docx(DirectCast(Db.Scalar("select File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", id), Byte()))
         Assert.Contains("تمدید قرارداد", doc)
         Assert.Contains("کاوه آزمون", doc)
+    End Sub
+
+    <Fact>
+    Public Sub Deputy_signs_numbers_and_refers_the_letter_for_its_sender()
+        Dim sender = Db.NewUser("بهرام", "b"), other = Db.NewUser("سارا", "s")
+        Db.Exec("delete from tbl_emza where user_id='1'") ' only the sender has a signature
+        Db.Exec("insert into tbl_emza (user_id,PIC) values (@p0,@p1)", sender, Jpeg())
+        Db.Exec("insert into tbl_janeshin (karbar_id,janeshin_id) values (@p0,'1')", sender)
+        Session.SignIn("1", "1")
+        Ui.Run(Sub()
+                   NewLetterFrom(sender, "پرداخت صورتحساب")
+                   Forms.olgoo.btn_A4.PerformClick()
+                   Forms.ersale_name.btn_pishnevis.PerformClick()
+               End Sub)
+        Dim id = Ui.Get(Function() Forms.ersale_name.lbl_id.Text)
+        Assert.True(Ui.Get(Function() Forms.ersale_name.Button3.Visible AndAlso Forms.ersale_name.Button4.Visible), Ui.TakeMessages())
+        Dim answer = Ui.Answer
+        Ui.Answer = DialogResult.Cancel ' no printing
+        Try
+            Ui.Run(Sub()
+                       Dim f = Forms.ersale_name
+                       f.Button4.PerformClick()
+                       f.CheckBox2.Checked = True
+                       f.btn_girande.PerformClick()
+                       PickUser(other)
+                       f.Button3.PerformClick()
+                   End Sub)
+        Finally
+            Ui.Answer = answer
+        End Try
+        Assert.Contains("امضا با موفقیت", Ui.TakeMessages())
+        Assert.Matches("^\d{5}_", CStr(Db.Scalar("select sh_name from tbl_name_moshakhasat where id=@p0", id)))
+        Dim doc = Docx(DirectCast(Db.Scalar("select File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", id), Byte()))
+        Assert.Contains("word/media/", doc)
+        Assert.Equal("DN", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", id, other)))
     End Sub
 End Class

@@ -67,12 +67,7 @@ Public Class MessageTests
                End Sub)
         Dim m = CStr(Db.Scalar("select id from tbl_name_moshakhasat where mozoo=N'موضوع۲۳' and noe_name='PA' and user_id='1'"))
         Assert.Equal(m, Ui.Get(Function() Forms.ersal_payam.lbl_moshakhasat_id.Text))
-        Ui.Expect("", Sub(f)
-                          Dim d As FileDialog = Forms.ersal_payam.OpenFileDialog1
-                          Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d)
-                          DirectCast(field("fileNameComboBox"), ComboBox).Text = file
-                          DirectCast(field("openSaveButton"), Button).PerformClick()
-                      End Sub)
+        Ui.ChooseFile(file)
         Ui.Run(Sub() Forms.ersal_payam.Button3.PerformClick())
         Assert.Equal("peyvast23.txt", Ui.Get(Function() Forms.ersal_payam.DataGridView2.Item(3, 0).Value))
         Ui.Run(Sub()
