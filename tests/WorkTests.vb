@@ -113,7 +113,7 @@ Public Class WorkTests
 
     <Fact>
     Public Sub Referring_sends_a_DN_referral_with_a_canned_text()
-        Dim user = Db.NewUser("رضا", "3")
+        Dim user = Db.NewUser("رضا", "3"), second = Db.NewUser("مریم", "4")
         Ui.Run(Sub()
                    Forms.add_erja_matn.Show()
                    Forms.add_erja_matn.txt_name.Text = "جهت اقدام فوری"
@@ -128,10 +128,13 @@ Public Class WorkTests
                    Forms.erja_name.Button1.PerformClick()
                    Forms.user_search.ComboBox1.SelectedValue = "جهت اقدام فوری"
                    Pick(user)
+                   Forms.erja_name.Button1.PerformClick() ' a second pick adds a row beside the first
+                   Pick(second)
                    Forms.erja_name.btn_erja.PerformClick()
                End Sub)
         Dim shown = Ui.TakeMessages()
         Assert.True(shown.Contains("همه ارجاعات با موفقیت ارسال شد"), shown)
+        Assert.Equal("DN", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", m, second)))
         Dim r2 = Db.Table("select vaziyat,tozih,erja_dahande_id from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", m, user)
         Assert.Equal(1, r2.Rows.Count)
         Assert.Equal({"DN", "جهت اقدام فوری", "1"}, r2.Rows(0).ItemArray.Select(Function(x) x.ToString()).ToArray())

@@ -21,10 +21,9 @@ Partial Public Class erja_name
     Private Sub btn_erja_Click(sender As Object, e As EventArgs) Handles btn_erja.Click
         Try
 
-            ' The blank slot row (first after user_search's sort under .NET, last under Mono) is
-            ' removed before saving and never inserted; on an empty grid this throws and the catch
-            ' shows the error.
-            DataGridView1.Rows.Remove(DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value & "" = ""))
+            ' The first grid row is removed before saving and never inserted; on an empty grid
+            ' this throws and the catch shows the error.
+            DataGridView1.Rows.Remove(DataGridView1.Rows(0))
 
             ' RowCount is read once at loop start; h is the zero-based row, so three rows give h =
             ' 0, 1, 2.

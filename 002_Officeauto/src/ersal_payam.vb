@@ -243,9 +243,9 @@ Public Class ersal_payam
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
-        ' The blank row the pickers leave is dropped (sorted first on .NET, last under Mono). With no
-        ' one picked this line throws and the error message is shown.
-        DataGridView1.Rows.Remove(DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value Is Nothing))
+        ' The first recipient row is dropped and never sent to. On an empty grid this line throws
+        ' and the error message is shown.
+        DataGridView1.Rows.Remove(DataGridView1.Rows(0))
 
         ' Goes from 1 to RowCount and uses i - 1, so indexes 0 to RowCount - 1 are visited.
         For i As Integer = 1 To DataGridView1.RowCount

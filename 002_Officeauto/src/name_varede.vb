@@ -369,9 +369,9 @@ Public Class name_varede
         Catch ex As Exception
 
         End Try
-        ' حذف سطر خالی جدول، سپس ارجاع به هر سطر
+        ' بارگذاری فقط اولین سطر و حذف کردن آن، تا نوبت به سطر بعدی برسد
         Try
-            DataGridView2.Rows.Remove(DataGridView2.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value Is Nothing))
+            DataGridView2.Rows.Remove(DataGridView2.Rows(0))
             For i As Integer = 1 To DataGridView2.RowCount Step 1
 
                 Dim moassesekhas_id As String = lbl_moshakhasat_id.Text

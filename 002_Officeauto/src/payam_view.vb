@@ -207,7 +207,7 @@ Public Class payam_view
 
 
             ersal_payam.DataGridView1.AllowUserToAddRows = False
-            ersal_payam.DataGridView1.Sort(ersal_payam.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+            user_search.sort_slot_first(ersal_payam.DataGridView1)
         Catch ex As Exception
 
         End Try

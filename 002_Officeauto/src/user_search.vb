@@ -14,6 +14,25 @@ Public Class user_search
         con.ConnectionString = connectiondb.con_str
 
     End Sub
+
+    ''' <summary>
+    ''' Sorts a target grid on column 0 with the empty slot row first, where the next pick is written:
+    ''' .NET's column sort puts empty cells first, Mono's puts them last.
+    ''' </summary>
+    Public Shared Sub sort_slot_first(ByVal grid As DataGridView)
+        grid.Sort(New slot_first_comparer)
+    End Sub
+
+    Private Class slot_first_comparer
+        Implements IComparer
+
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Dim a As String = Convert.ToString(DirectCast(x, DataGridViewRow).Cells(0).Value)
+            Dim b As String = Convert.ToString(DirectCast(y, DataGridViewRow).Cells(0).Value)
+            If a = "" OrElse b = "" Then Return (a <> "").CompareTo(b <> "")
+            Return String.Compare(a, b)
+        End Function
+    End Class
     ''' <summary>
     ''' The three Try blocks are independent: the person search, the referral-text list and the
     ''' column layout. Each reports its failure with code 17, 171 or 172 in front of the message,
@@ -240,7 +259,7 @@ Public Class user_search
                 erja_name.DataGridView1.Rows.Add(1)
                 erja_name.DataGridView1.AllowUserToAddRows = False
 
-                erja_name.DataGridView1.Sort(erja_name.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                user_search.sort_slot_first(erja_name.DataGridView1)
             End If
 
             If name_varede.Visible = True Then
@@ -258,7 +277,7 @@ Public Class user_search
                     name_varede.DataGridView2.Item(3, 0).Value = DataGridView1.Item(4, myrowindex).Value
                     name_varede.DataGridView2.Rows.Add(1)
                     name_varede.DataGridView2.AllowUserToAddRows = False
-                    name_varede.DataGridView2.Sort(name_varede.DataGridView2.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                    user_search.sort_slot_first(name_varede.DataGridView2)
                 Else
                     If name_varede.DataGridView2.RowCount = 1 Then
                         name_varede.DataGridView2.Rows.Add(1)
@@ -270,7 +289,7 @@ Public Class user_search
                     name_varede.DataGridView2.Item(3, 0).Value = DataGridView1.Item(4, myrowindex).Value
                     name_varede.DataGridView2.Rows.Add(1)
                     name_varede.DataGridView2.AllowUserToAddRows = False
-                    name_varede.DataGridView2.Sort(name_varede.DataGridView2.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                    user_search.sort_slot_first(name_varede.DataGridView2)
                     name_varede.lbl_girande_id.Text = DataGridView1.Item(1, myrowindex).Value
                     name_varede.lbl_girande_name.Text = DataGridView1.Item(2, myrowindex).Value & " " & DataGridView1.Item(3, myrowindex).Value
                     name_varede.lbl_girande_onvan.Text = DataGridView1.Item(4, myrowindex).Value
@@ -292,7 +311,7 @@ Public Class user_search
                 ersal_payam.DataGridView1.Item(2, 0).Value = DataGridView1.Item(3, myrowindex).Value
                 ersal_payam.DataGridView1.Rows.Add(1)
                 ersal_payam.DataGridView1.AllowUserToAddRows = False
-                ersal_payam.DataGridView1.Sort(ersal_payam.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                user_search.sort_slot_first(ersal_payam.DataGridView1)
             End If
             ' lbl_entekhab picks the ersale_name mode. With 3, lbl_ferestande is filled and
             ' LOAD_ferestande runs. With 2, a row with the ComboBox1 text is appended to
@@ -319,7 +338,7 @@ Public Class user_search
                 ersale_name.DataGridView2.Rows.Add(1)
                 ersale_name.DataGridView2.AllowUserToAddRows = False
 
-                ersale_name.DataGridView2.Sort(ersale_name.DataGridView2.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                user_search.sort_slot_first(ersale_name.DataGridView2)
                 ersale_name.janeshin_check()
             End If
             If ersale_name.Visible = True And ersale_name.lbl_entekhab.Text = 1 Then
@@ -339,7 +358,7 @@ Public Class user_search
                 ersale_name.DataGridView2.Rows.Add(1)
                 ersale_name.DataGridView2.AllowUserToAddRows = False
 
-                ersale_name.DataGridView2.Sort(ersale_name.DataGridView2.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                user_search.sort_slot_first(ersale_name.DataGridView2)
                 ersale_name.janeshin_check()
             End If
             If user_group.Visible = True Then
@@ -389,7 +408,7 @@ Public Class user_search
                         erja_name.DataGridView1.Rows.Add(1)
                         erja_name.DataGridView1.AllowUserToAddRows = False
 
-                        erja_name.DataGridView1.Sort(erja_name.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                        user_search.sort_slot_first(erja_name.DataGridView1)
                     End If
 
                     If ersal_payam.Visible = True Then
@@ -402,7 +421,7 @@ Public Class user_search
                         ersal_payam.DataGridView1.Item(2, 0).Value = DataGridView1.Item(3, i).Value
                         ersal_payam.DataGridView1.Rows.Add(1)
                         ersal_payam.DataGridView1.AllowUserToAddRows = False
-                        ersal_payam.DataGridView1.Sort(ersal_payam.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                        user_search.sort_slot_first(ersal_payam.DataGridView1)
                     End If
                     If name_varede.Visible = True Then
                         If name_varede.DataGridView2.RowCount = 1 Then
@@ -416,7 +435,7 @@ Public Class user_search
                         name_varede.DataGridView2.Rows.Add(1)
                         name_varede.DataGridView2.AllowUserToAddRows = False
 
-                        name_varede.DataGridView2.Sort(name_varede.DataGridView2.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                        user_search.sort_slot_first(name_varede.DataGridView2)
                     End If
 
 
@@ -434,7 +453,7 @@ Public Class user_search
                         ersale_name.DataGridView2.AllowUserToAddRows = False
 
 
-                        ersale_name.DataGridView2.Sort(ersale_name.DataGridView2.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                        user_search.sort_slot_first(ersale_name.DataGridView2)
                     End If
 
                     If user_group.Visible = True Then
@@ -449,7 +468,7 @@ Public Class user_search
                         user_group.DataGridView1.Item(3, 0).Value = DataGridView1.Item(4, i).Value
                         user_group.DataGridView1.Rows.Add(1)
                         user_group.DataGridView1.AllowUserToAddRows = False
-                        user_group.DataGridView1.Sort(user_group.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                        user_search.sort_slot_first(user_group.DataGridView1)
                     End If
                 Catch ex As Exception
                 End Try
