@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Xunit
 Imports Office_auto.My
 
@@ -26,22 +25,6 @@ Public Class AdminTests
         If errors.Count > 0 Then Throw New Exception(errors(0).ToString(), errors(0))
     End Sub
 
-    ''' <summary>Selects a grid row as a click on it does (CurrentCell, then CellClick).</summary>
-    Private Shared Sub Pick(g As DataGridView, row As Integer)
-        g.CurrentCell = g.Item(0, row)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(0, row)})
-    End Sub
-
-    ''' <summary>Double-clicks a grid cell (CurrentCell, then CellDoubleClick).</summary>
-    Private Shared Sub DoubleClick(g As DataGridView, col As Integer, row As Integer)
-        g.CurrentCell = g.Item(col, row)
-        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(col, row)})
-    End Sub
-
-    Private Shared Function RowOf(g As DataGridView, id As String) As Integer
-        Return Enumerable.Range(0, g.RowCount).First(Function(i) CStr(g.Item(0, i).Value) = id)
-    End Function
-
     Private Shared Sub Choose(c As ComboBox, id As String)
         c.SelectedIndex = Enumerable.Range(0, c.Items.Count).First(Function(i) CStr(CType(c.Items(i), DataRowView)(c.ValueMember)) = id)
     End Sub
@@ -49,12 +32,6 @@ Public Class AdminTests
     Private Shared Function Width(bytes As Object) As Integer
         Return Image.FromStream(New IO.MemoryStream(CType(bytes, Byte()))).Width
     End Function
-
-    ''' <summary>Clicks a button of main's tab page (0-3) as a user does: the page first.</summary>
-    Private Shared Sub Press(page As Integer, b As Button)
-        Forms.main.TabControl1.SelectedIndex = page
-        b.PerformClick()
-    End Sub
 
     Private Shared Sub Users(stepOn As Action(Of Office_auto.user_manage))
         Dialog("user_manage", Sub() Forms.main.BtnUsers1.PerformClick(), Sub(f) stepOn(DirectCast(f, Office_auto.user_manage)))
@@ -72,14 +49,14 @@ Public Class AdminTests
                   u.PictureBox1.Image = New Bitmap(40, 30)
                   u.btn_save.PerformClick()
                   id = CStr(Db.Scalar("select max(id) from tbl_users"))
-                  Pick(u.DataGridView1, RowOf(u.DataGridView1, id))
+                  Ui.ClickCell(u.DataGridView1, 0, Ui.RowOf(u.DataGridView1, 0, id))
                   u.txt_semat.Text = "مدیر"
                   u.btn_edit.PerformClick()
                   edited = CStr(Db.Scalar("select semat from tbl_users where id=@p0", id))
                   u.Button7.PerformClick()
                   printed = Forms.users_print.tbl_usersBindingSource.Count
                   Forms.users_print.Close()
-                  Pick(u.DataGridView1, RowOf(u.DataGridView1, id))
+                  Ui.ClickCell(u.DataGridView1, 0, Ui.RowOf(u.DataGridView1, 0, id))
                   u.btn_disable.PerformClick()
               End Sub)
         Assert.Contains(Office_auto.msg_str.save_msg, Ui.TakeMessages())
@@ -89,7 +66,7 @@ Public Class AdminTests
         Assert.Equal(CInt(Db.Scalar("select count(*) from tbl_users")), printed)
         Assert.Equal("", CStr(Db.Scalar("select pass from tbl_users where id=@p0", id)))
         Users(Sub(u)
-                  Pick(u.DataGridView1, RowOf(u.DataGridView1, id))
+                  Ui.ClickCell(u.DataGridView1, 0, Ui.RowOf(u.DataGridView1, 0, id))
                   u.btn_del.PerformClick()
               End Sub)
         Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_users where id=@p0", id)))
@@ -115,7 +92,7 @@ Public Class AdminTests
                   u.Button3.PerformClick()
                   Dim s = Forms.sabt_emza
                   For Each w In {20, 30}
-                      Pick(s.DataGridView1, RowOf(s.DataGridView1, user))
+                      Ui.ClickCell(s.DataGridView1, 0, Ui.RowOf(s.DataGridView1, 0, user))
                       s.PictureBox1.Image = New Bitmap(w, 10)
                       s.Button1.PerformClick()
                       sizes.Add(Width(Db.Scalar("select pic from tbl_emza where user_id=@p0", user)))
@@ -140,7 +117,7 @@ Public Class AdminTests
                              g.txt_group.Text = "اداری" : g.txt_sh_name.Text = "E"
                              g.btn_save.PerformClick()
                              grp = CStr(Db.Scalar("select id from tbl_group where grp=@p0", "اداری"))
-                             Pick(g.DataGridView1, RowOf(g.DataGridView1, grp))
+                             Ui.ClickCell(g.DataGridView1, 0, Ui.RowOf(g.DataGridView1, 0, grp))
                              g.txt_group.Text = "اداری۲"
                              g.btn_edit.PerformClick()
                          End Sub)
@@ -161,7 +138,7 @@ Public Class AdminTests
         Assert.Equal("," & grp & ",", CStr(Db.Scalar("select grp from tbl_users where id=@p0", a)))
         Assert.Equal("0", CStr(Db.Scalar("select grp from tbl_users where id=@p0", b)))
         Dim rows = -1
-        Dialog("group_post", Sub() Press(2, Forms.main.BtnGrups),
+        Dialog("group_post", Sub() Ui.Press(Forms.main.BtnGrups),
                Sub(f)
                    Dim p = DirectCast(f, Office_auto.group_post)
                    Choose(p.ComboBox2, grp)
@@ -175,7 +152,7 @@ Public Class AdminTests
         Session.SignIn()
         Dim x = Db.NewUser("محدود", "x"), y = Db.NewUser("مجاز", "y")
         Users(Sub(u)
-                  Pick(u.DataGridView1, RowOf(u.DataGridView1, x))
+                  Ui.ClickCell(u.DataGridView1, 0, Ui.RowOf(u.DataGridView1, 0, x))
                   u.CheckBox15.Checked = False
                   u.Button6.PerformClick()
                   Forms.user_erja.Button1.PerformClick()
@@ -193,10 +170,10 @@ Public Class AdminTests
                    j.btn_save.PerformClick()
                    j.btn_ferestande.PerformClick()
                    Dim g = Forms.user_search.DataGridView1
-                   DoubleClick(g, 1, Enumerable.Range(0, g.RowCount).First(Function(i) CStr(g.Item(1, i).Value) = y))
+                   Ui.ClickCell(g, 1, Ui.RowOf(g, 1, y), "OnCellDoubleClick")
                    j.btn_save.PerformClick()
                    listed = j.DataGridView1.RowCount
-                   DoubleClick(j.DataGridView1, 1, 0)
+                   Ui.ClickCell(j.DataGridView1, 1, 0, "OnCellDoubleClick")
                End Sub)
         Assert.Equal(1, listed)
         Assert.Contains("بصورت کامل", Ui.TakeMessages())
@@ -207,7 +184,7 @@ Public Class AdminTests
     Public Sub J31_base_data_mail_and_fax_settings_saved()
         Session.SignIn()
         Dim smtp = ""
-        Dialog("base_data", Sub() Press(3, Forms.main.BtnBeginInfo),
+        Dialog("base_data", Sub() Ui.Press(Forms.main.BtnBeginInfo),
                Sub(f)
                    Dim b = DirectCast(f, Office_auto.base_data)
                    b.txt_f_sh_name.Text = "ND" : b.txt_name.Text = "شرکت نمونه" : b.NumericUpDown1.Value = 7
@@ -236,20 +213,20 @@ Public Class AdminTests
     Public Sub J32_outside_contacts_added_edited_deleted_and_picked_by_search()
         Session.SignIn()
         Dim id As String = Nothing, edited = "", picked = ""
-        Dialog("base_data", Sub() Press(3, Forms.main.BtnBeginInfo),
+        Dialog("base_data", Sub() Ui.Press(Forms.main.BtnBeginInfo),
                Sub(f)
                    DirectCast(f, Office_auto.base_data).Button2.PerformClick()
                    Dim g = Forms.girandegan
                    g.txt_name.Text = "کامران" : g.txt_family.Text = "بیرونی" : g.txt_semat.Text = "مدیرعامل"
                    g.btn_save.PerformClick()
                    id = CStr(Db.Scalar("select max(id) from tbl_girandegan"))
-                   Pick(g.DataGridView1, RowOf(g.DataGridView1, id))
+                   Ui.ClickCell(g.DataGridView1, 0, Ui.RowOf(g.DataGridView1, 0, id))
                    g.txt_semat.Text = "رئیس هیئت مدیره"
                    g.btn_edit.PerformClick()
                    edited = CStr(Db.Scalar("select semat from tbl_girandegan where id=@p0", id))
                    g.txt_name.Text = "موقت" : g.txt_family.Text = "حذفی"
                    g.btn_save.PerformClick()
-                   Pick(g.DataGridView1, RowOf(g.DataGridView1, CStr(Db.Scalar("select max(id) from tbl_girandegan"))))
+                   Ui.ClickCell(g.DataGridView1, 0, Ui.RowOf(g.DataGridView1, 0, CStr(Db.Scalar("select max(id) from tbl_girandegan"))))
                    g.btn_del.PerformClick()
                    g.Close()
                End Sub)
@@ -260,7 +237,7 @@ Public Class AdminTests
                    Dim s = Forms.search_girandegan
                    s.Show()
                    s.txt_family.Text = "بیرون"
-                   Pick(s.DataGridView1, 0)
+                   Ui.ClickCell(s.DataGridView1, 0, 0)
                    picked = Forms.name_varede.txt_ferestande.Text & "|" & Forms.name_varede.txt_ferestande_onvan.Text
                    Forms.name_varede.Hide()
                End Sub)
@@ -270,13 +247,13 @@ Public Class AdminTests
     <Fact>
     Public Sub J33_phone_book_entry_saved_edited_deleted_and_guarded()
         Session.SignIn()
-        Dim Book = Sub(stepOn As Action(Of Office_auto.phone_book)) Dialog("phone_book", Sub() Press(3, Forms.main.BtnPhoneBook), Sub(f) stepOn(DirectCast(f, Office_auto.phone_book)))
+        Dim Book = Sub(stepOn As Action(Of Office_auto.phone_book)) Dialog("phone_book", Sub() Ui.Press(Forms.main.BtnPhoneBook), Sub(f) stepOn(DirectCast(f, Office_auto.phone_book)))
         Dim id As String = Nothing
         Book(Sub(p)
                  p.txt_name.Text = "دفتر مرکزی" : p.txt_phone.Text = "0211" : p.txt_fax.Text = "0212" : p.txt_mobile.Text = "a@b.ir"
                  p.btn_save.PerformClick()
                  id = CStr(Db.Scalar("select max(id) from tbl_phonebook"))
-                 DoubleClick(p.DataGridView1, 2, RowOf(p.DataGridView1, id))
+                 Ui.ClickCell(p.DataGridView1, 2, Ui.RowOf(p.DataGridView1, 0, id), "OnCellDoubleClick")
                  p.txt_phone.Text = "0219"
                  p.btn_edit.PerformClick()
              End Sub)
@@ -285,12 +262,12 @@ Public Class AdminTests
         Session.SignIn(other, "h")
         Ui.TakeMessages()
         Book(Sub(p)
-                 DoubleClick(p.DataGridView1, 2, RowOf(p.DataGridView1, id))
+                 Ui.ClickCell(p.DataGridView1, 2, Ui.RowOf(p.DataGridView1, 0, id), "OnCellDoubleClick")
              End Sub)
         Assert.Contains("مجوز لازم", Ui.TakeMessages())
         Session.SignIn()
         Book(Sub(p)
-                 DoubleClick(p.DataGridView1, 2, RowOf(p.DataGridView1, id))
+                 Ui.ClickCell(p.DataGridView1, 2, Ui.RowOf(p.DataGridView1, 0, id), "OnCellDoubleClick")
                  p.btn_del.PerformClick()
              End Sub)
         Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_phonebook where id=@p0", id)))
@@ -306,7 +283,7 @@ Public Class AdminTests
         Session.SignIn()
         Dim today = Ui.Get(Function() Forms.main.lbl_date.Text)
         Dim counts = "", log = ""
-        Dialog("karkard", Sub() Press(2, Forms.main.BtnKarkerd),
+        Dialog("karkard", Sub() Ui.Press(Forms.main.BtnKarkerd),
                Sub(f)
                    Dim k = DirectCast(f, Office_auto.karkard)
                    k.MaskedTextBox1.Text = "14020301" : k.MaskedTextBox2.Text = "14020330"
@@ -316,7 +293,7 @@ Public Class AdminTests
                    Next
                End Sub)
         Assert.Equal("2نامه صادره;1نامه وارده;", counts)
-        Dialog("login_list", Sub() Press(2, Forms.main.BtnInOut),
+        Dialog("login_list", Sub() Ui.Press(Forms.main.BtnInOut),
                Sub(f)
                    Dim l = DirectCast(f, Office_auto.login_list)
                    l.MaskedTextBox1.Text = today.Replace("/", "") : l.MaskedTextBox2.Text = today.Replace("/", "")

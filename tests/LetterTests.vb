@@ -32,17 +32,12 @@ Public Class LetterTests
         Handler(form, handlerName, grid, New DataGridViewCellEventArgs(col, row.Index))
     End Sub
 
-    ''' <summary>A grid row of user_search for this user, double-clicked.</summary>
-    Private Shared Sub PickUser(id As String)
-        PickRow(Forms.user_search, Forms.user_search.DataGridView1, 1, id, "DataGridView1_CellDoubleClick")
-    End Sub
-
     ''' <summary>main's "new letter" with this subject and another user picked as its sender, the template list opened.</summary>
     Private Shared Sub NewLetterFrom(sender As String, subject As String)
         Forms.main.BtnCreatePaper.PerformClick()
         Forms.ersale_name.txt_mozoo.Text = subject
         Forms.ersale_name.btn_ferestande.PerformClick()
-        PickUser(sender)
+        Ui.PickUser(sender)
         Forms.ersale_name.btn_load_olgoo.PerformClick()
     End Sub
 
@@ -81,7 +76,7 @@ Public Class LetterTests
                        f.btn_darj_emza.PerformClick()
                        f.CheckBox2.Checked = True
                        f.btn_girande.PerformClick()
-                       PickUser(other)
+                       Ui.PickUser(other)
                        f.CheckBox3.Checked = True
                        f.btn_sabt_nahaey.PerformClick()
                    End Sub)
@@ -122,7 +117,7 @@ Public Class LetterTests
                    f.txt_sh_name.Text = "1234"
                    f.PersianDateTimePicker1.Value = New FreeControls.PersianDate(1402, 3, 5)
                    f.btn_girande.PerformClick()
-                   PickUser(other)
+                   Ui.PickUser(other)
                    f.btn_sabt.PerformClick()
                End Sub)
         Ui.ChooseFile(attached)
@@ -278,7 +273,7 @@ Public Class LetterTests
                        f.Button4.PerformClick()
                        f.CheckBox2.Checked = True
                        f.btn_girande.PerformClick()
-                       PickUser(other)
+                       Ui.PickUser(other)
                        f.Button3.PerformClick()
                    End Sub)
         Finally

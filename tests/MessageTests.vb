@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Xunit
 Imports Office_auto.My
 
@@ -6,16 +5,10 @@ Imports Office_auto.My
 ''' J25 sent messages, J26 notes and reminders.</summary>
 Public Class MessageTests
 
-    ''' <summary>Makes the row current and raises a grid cell event (OnCellClick, OnCellDoubleClick) as a click would.</summary>
+    ''' <summary>Raises a grid cell event (OnCellClick, OnCellDoubleClick) on the row's first visible cell.</summary>
     Private Shared Sub Raise(grid As DataGridView, row As Integer, Optional evt As String = "OnCellDoubleClick")
-        grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-        GetType(DataGridView).GetMethod(evt, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, row)})
+        Ui.ClickCell(grid, grid.Rows(row).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible).ColumnIndex, row, evt)
     End Sub
-
-    ''' <summary>Presses a button of main's tab pages, with its tab selected as the user does.</summary>
-    Private Shared Function RowOf(grid As DataGridView, col As Integer, value As Object) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(col).Value) = CStr(value)).Index
-    End Function
 
     ''' <summary>Answers the next InputBox (Mono's: an unnamed form with a text box and OK).</summary>
     Private Shared Sub AnswerInputBox(text As String)
@@ -160,14 +153,14 @@ Public Class MessageTests
         Assert.Equal("دوباره بررسی شود", CStr(Db.Scalar("select tozihate_peygiri from tbl_peygiri where id=@p0", answered)))
         Ui.Run(Sub()
                    Dim f = Forms.peygiri_ersali
-                   Raise(f.DataGridView2, RowOf(f.DataGridView2, 0, overdue), "OnCellClick")
+                   Raise(f.DataGridView2, Ui.RowOf(f.DataGridView2, 0, overdue), "OnCellClick")
                    f.Button3.PerformClick()
                End Sub)
         Assert.Equal("DAC", vazOf(overdue))
         Dim since = Now.AddSeconds(-1)
         Ui.Run(Sub()
                    Dim f = Forms.peygiri_ersali
-                   Raise(f.DataGridView3, RowOf(f.DataGridView3, 0, pending), "OnCellClick")
+                   Raise(f.DataGridView3, Ui.RowOf(f.DataGridView3, 0, pending), "OnCellClick")
                    f.Button5.PerformClick()
                    Forms.peygiri_ersali = Nothing
                End Sub)
@@ -210,7 +203,7 @@ Public Class MessageTests
         Ui.CloseAll()
         Dim open = Sub()
                        Forms.main.load_data()
-                       Raise(Forms.main.DataGridView1, RowOf(Forms.main.DataGridView1, 12, e))
+                       Raise(Forms.main.DataGridView1, Ui.RowOf(Forms.main.DataGridView1, 12, e))
                    End Sub
         Ui.Run(Sub()
                    open()
@@ -257,7 +250,7 @@ Public Class MessageTests
         Dim seen As New List(Of String)
         Ui.Expect("payam_ersal_shode", Sub(f)
                                            Dim p = DirectCast(f, Office_auto.payam_ersal_shode)
-                                           Raise(p.DataGridView1, RowOf(p.DataGridView1, 0, m), "OnCellClick")
+                                           Raise(p.DataGridView1, Ui.RowOf(p.DataGridView1, 0, m), "OnCellClick")
                                            seen.Add(String.Join(",", p.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells(0).Value)).OrderBy(Function(x) x)))
                                            seen.Add(p.lbl_mozoo.Text & "|" & p.lbl_matn.Text)
                                            p.Button2.PerformClick()

@@ -82,6 +82,23 @@ Public Module Ui
         b.PerformClick()
     End Sub
 
+    ''' <summary>Makes the cell current and raises the grid's cell event (OnCellClick, OnCellDoubleClick) as a click does.</summary>
+    Public Sub ClickCell(g As DataGridView, col As Integer, row As Integer, Optional evt As String = "OnCellClick")
+        g.CurrentCell = g.Item(col, row)
+        GetType(DataGridView).GetMethod(evt, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(col, row)})
+    End Sub
+
+    ''' <summary>The index of the first grid row whose cell in column col reads value.</summary>
+    Public Function RowOf(g As DataGridView, col As Integer, value As Object) As Integer
+        Return g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(col).Value) = CStr(value)).Index
+    End Function
+
+    ''' <summary>Double-clicks this user's row (id in column 1) in the open user_search.</summary>
+    Public Sub PickUser(id As String)
+        Dim g = Office_auto.My.Forms.user_search.DataGridView1
+        ClickCell(g, 1, RowOf(g, 1, id), "OnCellDoubleClick")
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick (a label, a picture box), through its Click event.</summary>
     Public Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})

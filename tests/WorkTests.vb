@@ -39,14 +39,6 @@ Public Class WorkTests
         Assert.True(Ui.Get(Function() Forms.open_work.Visible))
     End Sub
 
-    ''' <summary>Double-clicks the user's row in the open user_search.</summary>
-    Private Shared Sub Pick(user As String)
-        Dim s = Forms.user_search
-        Dim row = s.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = user)
-        s.DataGridView1.CurrentCell = row.Cells(1)
-        s.GetType().GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {s.DataGridView1, New DataGridViewCellEventArgs(1, row.Index)})
-    End Sub
-
     <Fact>
     Public Sub Opening_an_unseen_referral_marks_it_seen_and_closing_shows_main_grid()
         Dim erja = Seed()
@@ -127,9 +119,9 @@ Public Class WorkTests
                    Forms.open_work.btn_erja.PerformClick()
                    Forms.erja_name.Button1.PerformClick()
                    Forms.user_search.ComboBox1.SelectedValue = "جهت اقدام فوری"
-                   Pick(user)
+                   Ui.PickUser(user)
                    Forms.erja_name.Button1.PerformClick() ' a second pick adds a row beside the first
-                   Pick(second)
+                   Ui.PickUser(second)
                    Forms.erja_name.btn_erja.PerformClick()
                End Sub)
         Dim shown = Ui.TakeMessages()
@@ -183,7 +175,7 @@ Public Class WorkTests
                    Forms.open_work.btn_peygiri.PerformClick()
                    Dim p = Forms.peygiri_set
                    p.Button1.PerformClick()
-                   Pick(user)
+                   Ui.PickUser(user)
                    p.PersianDateTimePicker1.Value = New FreeControls.PersianDate(1403, 2, 5)
                    p.RichTextBox1.Text = "تا هفته بعد"
                    p.Button2.PerformClick()
@@ -321,9 +313,7 @@ Public Class WorkTests
                                    Dim t = DirectCast(f, Office_auto.set_links)
                                    t.txt_barchasb.Text = "موقت"
                                    t.btn_save.PerformClick()
-                                   Dim row = t.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "موقت")
-                                   t.DataGridView1.CurrentCell = row.Cells(2)
-                                   t.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.DataGridView1, New DataGridViewCellEventArgs(2, row.Index)})
+                                   Ui.ClickCell(t.DataGridView1, 2, Ui.RowOf(t.DataGridView1, 2, "موقت"))
                                    t.txt_barchasb.Text = "دائم"
                                    t.btn_edit.PerformClick()
                                    f.Close()
@@ -333,9 +323,7 @@ Public Class WorkTests
         Assert.True(id IsNot Nothing, Ui.TakeMessages())
         Ui.Expect("set_link", Sub(f)
                                    Dim t = DirectCast(f, Office_auto.set_links)
-                                   Dim row = t.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "دائم")
-                                   t.DataGridView1.CurrentCell = row.Cells(2)
-                                   t.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.DataGridView1, New DataGridViewCellEventArgs(2, row.Index)})
+                                   Ui.ClickCell(t.DataGridView1, 2, Ui.RowOf(t.DataGridView1, 2, "دائم"))
                                    t.btn_del.PerformClick()
                                    f.Close()
                                End Sub)
