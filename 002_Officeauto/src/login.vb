@@ -37,25 +37,9 @@ Public Class login
     End Sub
 
     ''' <summary>
-    ''' Writes the file of tbl_update (its first row, the one main compares with lbl_up) to
-    ''' update.exe beside the program, starts it and ends the program.
+    ''' The forms call the update through login; main.update_soft does it.
     ''' </summary>
     Public Sub update_soft()
-        Try
-            Dim con As New SqlConnection(connectiondb.con_str)
-            Dim cmd As New SqlCommand("SELECT file_up From tbl_update", con)
-            con.Open()
-            Dim bytes As Byte() = cmd.ExecuteScalar()
-            con.Close()
-            IO.File.WriteAllBytes(My.Application.Info.DirectoryPath & "\update.exe", bytes)
-
-            MessageBox.Show("فایل آپدیت دریافت شد ", msg_str.title_msg_info)
-
-            Process.Start(My.Application.Info.DirectoryPath & "\update.exe", 3)
-
-            Me.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, msg_str.title_msg_buzz)
-        End Try
+        main.update_soft()
     End Sub
 End Class

@@ -374,7 +374,7 @@ Partial Public Class main
             up.Text = ds3.Tables(0).Rows(0)(0)
             If up.Text > lbl_up.Text Then
                 MessageBox.Show("به روز رسانی جدیدی برای شما وجود دارد، هم اکنون بصورت خودکار آنرا دریافت خواهید کرد")
-                login.update_soft()
+                update_soft()
             End If
 
         Catch ex As Exception
@@ -387,5 +387,67 @@ Partial Public Class main
         Me.Text = "کارپوشه ی " & lbl_karbar.Text & " - " & lbl_semat.Text
         Me.Cursor = Cursors.Arrow
 
+    End Sub
+
+    Private Shared Function RetrieveFile(ByVal filename As String) As Byte()
+        Dim connection As New SqlClient.SqlConnection(connectiondb.con_str)
+        Dim command As New SqlClient.SqlCommand("SELECT * From tbl_update", connection)
+
+        connection.Open()
+
+        ' Stream the BLOB into a Buffer
+        Dim reader As SqlClient.SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
+
+        reader.Read()
+
+        Dim bytes As Byte()
+
+        Dim stream As New MemoryStream()
+        Const bufferSize As Integer = 256
+        Dim currentIndex As Long = 0
+        Dim byteCount As Long
+
+        While True
+            Dim Buffer(bufferSize - 1) As Byte
+            byteCount = reader.GetBytes(3, currentIndex, Buffer, 0, bufferSize)
+            stream.Write(Buffer, 0, CType(byteCount, Integer))
+
+            currentIndex += byteCount
+
+            If byteCount <> bufferSize Then
+                Exit While
+            End If
+        End While
+        connection.Close()
+
+        bytes = stream.ToArray()
+
+        stream.Dispose()
+
+        Return bytes
+    End Function
+
+    Public Sub update_soft()
+
+        Try
+
+            Timer1.Stop()
+
+            Dim Fs As New FileStream(My.Application.Info.DirectoryPath & "\update.exe", FileMode.Create, FileAccess.Write)
+            Dim Bytes As Byte() = RetrieveFile("update.exe")
+            Fs.Write(Bytes, 0, Bytes.Length)
+            Fs.Flush()
+            Fs.Close()
+
+            MessageBox.Show("فایل آپدیت دریافت شد ", msg_str.title_msg_info)
+
+            Process.Start(My.Application.Info.DirectoryPath & "\update.exe", 3)
+
+            login.Close()
+
+        Catch ex As Exception
+            con.Close()
+            MessageBox.Show(ex.Message, msg_str.title_msg_buzz)
+        End Try
     End Sub
 End Class
