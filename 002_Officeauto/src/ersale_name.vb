@@ -1318,9 +1318,9 @@ Partial Public Class ersale_name
             ' RowCount includes the grid's empty new row, so more than one row means at least one
             ' recipient was entered.
             If DataGridView2.RowCount > 1 Then
-                ' The empty grid row (first after the sort on Windows, last under Mono) is removed
-                ' before referral rows are inserted, so it never receives a DN referral.
-                DataGridView2.Rows.Remove(DataGridView2.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value Is Nothing))
+                ' The first grid row is removed before referral rows are inserted, so it never
+                ' receives a DN referral.
+                DataGridView2.Rows.Remove(DataGridView2.Rows(0))
                 Dim i As Integer
                 For i = 1 To DataGridView2.RowCount
                     Dim x As Integer
