@@ -68,22 +68,9 @@ Friend Module Tsql
                 Dim e = sql.IndexOf("*/", i + 2, StringComparison.Ordinal)
                 i = If(e < 0, n, e + 2)
                 res.Add(New Tok(TK.Ws, " "))
-            ElseIf c = "'"c Then
-                i += 1
-                While i < n
-                    If sql(i) = "'"c Then
-                        If i + 1 < n AndAlso sql(i + 1) = "'"c Then
-                            i += 2
-                            Continue While
-                        End If
-                        i += 1
-                        Exit While
-                    End If
-                    i += 1
-                End While
-                res.Add(New Tok(TK.Str, sql.Substring(st, i - st)))
-            ElseIf c = "["c OrElse c = """"c Then
-                Dim close = If(c = "["c, "]"c, """"c)
+            ElseIf c = "'"c OrElse c = "["c OrElse c = """"c Then
+                ' A string or a quoted name: up to its closing mark, a doubled one standing for itself.
+                Dim close = If(c = "["c, "]"c, c)
                 i += 1
                 While i < n
                     If sql(i) = close Then
@@ -96,7 +83,7 @@ Friend Module Tsql
                     End If
                     i += 1
                 End While
-                res.Add(New Tok(TK.QId, sql.Substring(st, i - st)))
+                res.Add(New Tok(If(c = "'"c, TK.Str, TK.QId), sql.Substring(st, i - st)))
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso i + 1 < n AndAlso Char.IsDigit(sql(i + 1))) Then
                 While i < n AndAlso (Char.IsDigit(sql(i)) OrElse sql(i) = "."c) : i += 1 : End While
                 res.Add(New Tok(TK.Num, sql.Substring(st, i - st)))
