@@ -41,6 +41,17 @@ Public Class LetterTests
         Forms.ersale_name.btn_load_olgoo.PerformClick()
     End Sub
 
+    ''' <summary>The letter's row double-clicked in main's work folder, then open_work's «ویرایش نامه» pressed.</summary>
+    Private Shared Sub Reopen(id As String)
+        Ui.CloseAll()
+        Ui.Run(Sub()
+                   Forms.main.load_data()
+                   Dim g = Forms.main.DataGridView1
+                   Ui.ClickCell(g, 5, Ui.RowOf(g, 3, id), "OnCellDoubleClick")
+                   Forms.open_work.btn_edit.PerformClick()
+               End Sub)
+    End Sub
+
     ''' <summary>main's "new letter", the A4 template filled, the draft saved; returns the letter id.</summary>
     Private Shared Function Draft(subject As String) As String
         Ui.Run(Sub()
@@ -228,7 +239,7 @@ Public Class LetterTests
     End Sub
 
     <Fact>
-    Public Sub Letter_from_a_saved_template_goes_to_the_sender_for_approval()
+    Public Sub Letter_from_a_saved_template_goes_to_the_sender_for_approval_who_edits_the_draft()
         Dim sender = Db.NewUser("کاوه", "k")
         Dim a4 = File.ReadAllBytes(Path.Combine(Application.Info.DirectoryPath, "patterns", "A4.docx"))
         Db.Exec("insert into tbl_olgoo (olgoo_name,File_sanad) values (N'الگوی ذخیره',@p0)", a4)
@@ -242,6 +253,7 @@ Public Class LetterTests
         Assert.Equal(a4, File.ReadAllBytes(Path.Combine(Application.Info.DirectoryPath, "temp", tid & ".docx")))
         Ui.Run(Sub() Forms.ersale_name.btn_pishnevis.PerformClick())
         Dim id = Ui.Get(Function() Forms.ersale_name.lbl_id.Text)
+        Reopen(id) ' the reopened draft keeps its sender
         Assert.True(Ui.Get(Function() Forms.ersale_name.btn_ersal_be_karpooshe.Enabled AndAlso Not Forms.ersale_name.btn_sabt_nahaey.Enabled), Ui.TakeMessages())
         Ui.Run(Sub() Forms.ersale_name.btn_ersal_be_karpooshe.PerformClick())
         Assert.Contains("برای تایید", Ui.TakeMessages())
@@ -249,6 +261,17 @@ Public Class LetterTests
         Dim doc = Docx(DirectCast(Db.Scalar("select File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", id), Byte()))
         Assert.Contains("تمدید قرارداد", doc)
         Assert.Contains("کاوه آزمون", doc)
+        ' The sender reopens the draft, edits its text and saves the change.
+        Session.SignIn(sender, "k")
+        Reopen(id)
+        Assert.True(Ui.Get(Function() Forms.ersale_name.btn_edit.Enabled AndAlso Forms.ersale_name.btn_sabt_nahaey.Enabled AndAlso Not Forms.ersale_name.btn_load_olgoo.Enabled), Ui.TakeMessages())
+        Using z As New ZipArchive(File.Open(Path.Combine(Application.Info.DirectoryPath, "temp", id & ".docx"), FileMode.Open), ZipArchiveMode.Update), part = z.GetEntry("word/document.xml").Open()
+            Dim xml = Text.Encoding.UTF8.GetBytes(New StreamReader(part).ReadToEnd().Replace("تمدید قرارداد", "تمدید قرارداد سالانه"))
+            part.SetLength(0)
+            part.Write(xml, 0, xml.Length)
+        End Using
+        Ui.Run(Sub() Forms.ersale_name.btn_edit.PerformClick())
+        Assert.Contains("تمدید قرارداد سالانه", Docx(DirectCast(Db.Scalar("select File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", id), Byte())))
     End Sub
 
     <Fact>

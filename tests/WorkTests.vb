@@ -150,6 +150,15 @@ Public Class WorkTests
         Ui.Run(Sub() Forms.open_work.btn_baygani.PerformClick())
         Assert.Equal("BA", Db.Scalar("select vaziyat from tbl_name_erja where id=@p0", erja))
         Assert.False(Ui.Get(Function() Application.OpenForms("open_work") IsNot Nothing))
+        ' Opened through another user's referral, as the quick search can: archiving leaves that referral alone.
+        Dim others = Seed(Db.NewUser("ژاله", "j"))
+        Ui.Run(Sub()
+                   Forms.open_work.lbl_id.Text = others
+                   Forms.open_work.btn_baygani.Enabled = True
+                   Forms.open_work.Show()
+                   Forms.open_work.btn_baygani.PerformClick()
+               End Sub)
+        Assert.Equal("DN", Db.Scalar("select vaziyat from tbl_name_erja where id=@p0", others))
     End Sub
 
     <Fact>

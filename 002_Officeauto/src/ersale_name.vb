@@ -883,7 +883,6 @@ Partial Public Class ersale_name
                 main.load_data()
                 MessageBox.Show("نامه ثبت و در پیشنویس ها ذخیره شد", title_msg_info)
 
-                GroupBox1.Enabled = True
                 Dim ds2 As New DataSet
                 Dim command2 As New SqlCommand
                 Dim da2 As New SqlClient.SqlDataAdapter
@@ -915,20 +914,7 @@ Partial Public Class ersale_name
                 lbl_id.DataBindings.Clear()
                 lbl_id.DataBindings.Add("text", BindingSource1, "ID")
 
-                btn_load_olgoo.Enabled = False
-                btn_pishnevis.Enabled = False
-                btn_edit.Enabled = True
-                btn_add_peyvast.Enabled = True
-
-                ' The sender numbers the letter directly; anyone else must use
-                ' btn_ersal_be_karpooshe first.
-                If lbl_ferestande_id.Text = login.txt_user.Text Then
-                    btn_sabt_nahaey.Enabled = True
-                Else
-                    btn_ersal_be_karpooshe.Enabled = True
-                    btn_ersal_be_karpooshe.Visible = True
-                End If
-                btn_darj_emza.Enabled = True
+                draft_saved()
 
                 ' Overwrites: a saved template of the same id may have been written there by olgoo.
                 System.IO.File.Copy(My.Application.Info.DirectoryPath & "\temp\word2.docx", My.Application.Info.DirectoryPath & "\temp\" & lbl_id.Text & ".docx", True)
@@ -994,6 +980,26 @@ Partial Public Class ersale_name
             End Try
         End If
 
+    End Sub
+    ''' <summary>
+    ''' The state of a saved draft: after its first save here, and when open_work reopens it.
+    ''' </summary>
+    Public Sub draft_saved()
+        GroupBox1.Enabled = True
+        btn_load_olgoo.Enabled = False
+        btn_pishnevis.Enabled = False
+        btn_edit.Enabled = True
+        btn_add_peyvast.Enabled = True
+
+        ' The sender numbers the letter directly; anyone else must use
+        ' btn_ersal_be_karpooshe first.
+        If lbl_ferestande_id.Text = login.txt_user.Text Then
+            btn_sabt_nahaey.Enabled = True
+        Else
+            btn_ersal_be_karpooshe.Enabled = True
+            btn_ersal_be_karpooshe.Visible = True
+        End If
+        btn_darj_emza.Enabled = True
     End Sub
     ''' <summary>
     ''' Unprotects the draft first so the following save and copy work on an editable file. It then

@@ -146,9 +146,11 @@ Public Class open_work
     Private Sub btn_baygani_Click(sender As Object, e As EventArgs) Handles btn_baygani.Click
         Try
             Dim cmd As New SqlCommand
-            cmd.CommandText = "update tbl_name_erja set vaziyat=@vaziyat where id=@id"
+            ' Only the signed-in user's own referral: a letter found by search may be open through another's.
+            cmd.CommandText = "update tbl_name_erja set vaziyat=@vaziyat where id=@id and tbl_karbar_id=@tbl_karbar_id"
             cmd.Parameters.AddWithValue("@vaziyat", "BA")
             cmd.Parameters.AddWithValue("@id", lbl_id.Text)
+            cmd.Parameters.AddWithValue("@tbl_karbar_id", login.txt_user.Text)
             connect()
             cmd.Connection = con
             con.Open()
@@ -184,6 +186,7 @@ Public Class open_work
         Try
             Dim id As String = lbl_moshakhasat_id.Text
             Dim mozoo As String = lbl_name_name.Text
+            Dim ferestande As String = lbl_ferestande.Text
             ' ersale_name works on temp\<id>.docx of the draft.
             write_name(My.Application.Info.DirectoryPath & "\temp\" & id & ".docx")
             Dim ds As New DataSet
@@ -204,6 +207,10 @@ Public Class open_work
             ersale_name.txt_girande.Text = ds.Tables(0).Rows(0)(0).ToString
             ersale_name.txt_onvan.Text = ds.Tables(0).Rows(0)(1).ToString
             ersale_name.Show()
+            ' The draft's own sender (Load put the user there), then the buttons of a saved draft.
+            ersale_name.lbl_ferestande.Text = ferestande
+            ersale_name.LOAD_ferestande()
+            ersale_name.draft_saved()
         Catch ex As Exception
             con.Close()
             MessageBox.Show(msg_str.error_msg + Environment.NewLine + ex.Message, msg_str.title_msg_info)
