@@ -130,6 +130,7 @@ Public Class MessageTests
         Dim idOf = Function(text As String) CStr(Db.Scalar("select id from tbl_peygiri where cast(tozihate_peygiri as nvarchar(100))=@p0", text))
         Dim vazOf = Function(id As String) CStr(Db.Scalar("select vaziyat from tbl_peygiri where id=@p0", id))
         Dim answered = idOf("پاسخ داده شده"), overdue = idOf("سررسید امروز"), pending = idOf("در انتظار")
+        Db.Exec("update tbl_peygiri set pasokh_tozihat=NULL where id=@p0", overdue) ' ended below without an answer
         Session.SignIn(u, "p")
         Ui.CloseAll()
         Dim saved = IO.Path.Combine(IO.Path.GetTempPath(), "answer21.txt")

@@ -43,12 +43,13 @@ Public Class notification
             Dim a As Byte()
             ' The temp folder under the application directory must exist, otherwise this throws
             ' and the box keeps its current content.
-            Dim st As New FileStream(My.Application.Info.DirectoryPath & "\temp\rtf.rtf", FileMode.Create, FileAccess.Write)
+            ' Using closes the file also when a new database's empty notice (Nothing) throws in Write.
+            Using st As New FileStream(My.Application.Info.DirectoryPath & "\temp\rtf.rtf", FileMode.Create, FileAccess.Write)
 
-            a = Retrieve_file("rtf.rtf")
-            st.Write(a, 0, a.Length)
-            st.Flush()
-            st.Close()
+                a = Retrieve_file("rtf.rtf")
+                st.Write(a, 0, a.Length)
+                st.Flush()
+            End Using
             RichTextBox1.LoadFile(My.Application.Info.DirectoryPath & "\temp\rtf.rtf")
         Catch ex As Exception
         End Try

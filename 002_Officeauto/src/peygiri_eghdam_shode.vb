@@ -84,8 +84,8 @@ Public Class peygiri_eghdam_shode
         Try
             Dim i As Int32
             i = DataGridView1.CurrentRow.Index
-            RichTextBox1.Text = DataGridView1.Item(6, i).Value
-            RichTextBox2.Text = DataGridView1.Item(7, i).Value
+            RichTextBox1.Text = DataGridView1.Item(6, i).Value & ""
+            RichTextBox2.Text = DataGridView1.Item(7, i).Value & ""
             ' Column 0 and column 1 of the row are handed to main. The letter, attachment and
             ' follow-up buttons read them there, so they are enabled only after a row click.
             main.lbl_peygiri_id.Text = DataGridView1.Item(0, i).Value
