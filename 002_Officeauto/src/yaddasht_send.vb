@@ -38,8 +38,8 @@ Public Class yaddasht_send
                     " values (@user_id,@date_sabt,@matn)"
                 com1.Parameters.Clear()
                 com1.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = lbl_ferestande_id.Text
-                ' txt_date is hidden and written only by the picker's ValueChanged handler, so an
-                ' untouched picker saves the box's initial text.
+                ' txt_date is hidden and written only by the picker's ValueChanged handler, which the
+                ' picker raises at start with today's date.
                 com1.Parameters.Add("@date_sabt", SqlDbType.NVarChar).Value = txt_date.Text
                 ' The insert has no sender column, so the sender's name rides inside the text
                 ' after a line break.

@@ -1,5 +1,5 @@
 ' Stands in for FreeControls (the PersianDateTimePicker control of the FreeControls library).
-' A plain stand-in for this project's runs under Mono: three number boxes (year, month, day) in the
+' A plain stand-in for this project's runs under Mono: one box with the date (year/month/day) in the
 ' Persian calendar, converted with System.Globalization.PersianCalendar.
 Imports System.Globalization
 
@@ -47,57 +47,57 @@ Namespace FreeControls
     Public Class PersianDateTimePicker
         Inherits UserControl
 
-        Private ReadOnly _year As New NumericUpDown With {.Minimum = 1300, .Maximum = 1500, .Dock = DockStyle.Fill}
-        Private ReadOnly _month As New NumericUpDown With {.Minimum = 1, .Maximum = 12, .Dock = DockStyle.Fill}
-        Private ReadOnly _day As New NumericUpDown With {.Minimum = 1, .Maximum = 31, .Dock = DockStyle.Fill}
+        ' One box with the whole date (1405/09/24), readable at the forms' sizes; typing a valid date picks it.
+        Private ReadOnly _box As New TextBox With {.Dock = DockStyle.Fill, .RightToLeft = RightToLeft.No, .TextAlign = HorizontalAlignment.Center}
         Private _value As PersianDate = PersianDate.Now
         Private _updating As Boolean
+        Private _today As Boolean
 
         Public Event ValueChanged(ByVal sender As Object, ByVal e As PersianMonthCalendarEventArgs)
 
         Public Sub New()
-            Dim table As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 3, .RowCount = 1, .Margin = Padding.Empty}
-            table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 40))
-            table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 30))
-            table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 30))
-            For Each box As NumericUpDown In New NumericUpDown() {_year, _month, _day}
-                box.Margin = Padding.Empty
-                table.Controls.Add(box)
-                AddHandler box.ValueChanged, AddressOf Box_ValueChanged
-            Next
-            Controls.Add(table)
-            ShowBoxes()
+            Controls.Add(_box)
+            AddHandler _box.TextChanged, AddressOf Box_TextChanged
+            AddHandler _box.Leave, Sub(o, e) ShowDate()
+            ShowDate()
         End Sub
 
-        ' Nothing (as the designer passes when its resources hold no value) keeps the current date.
+        ' Nothing (as the designer passes when its resources hold no value) starts the picker on today, which is
+        ' picked, as a user would, when the form shows it (OnLoad): the form's other controls are set up by then.
         Public Property Value As PersianDate
             Get
                 Return _value
             End Get
             Set(ByVal v As PersianDate)
-                If v Is Nothing Then Return
+                _today = v Is Nothing
+                If _today Then Return
                 _value = v
-                ShowBoxes()
+                ShowDate()
                 RaiseEvent ValueChanged(Me, New PersianMonthCalendarEventArgs)
             End Set
         End Property
 
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            MyBase.OnLoad(e)
+            If _today Then Value = PersianDate.Now
+        End Sub
+
         Public Property ShowTime As Boolean
 
-        Private Sub ShowBoxes()
+        Private Sub ShowDate()
             _updating = True
-            _year.Value = Math.Max(_year.Minimum, Math.Min(_year.Maximum, _value.Year))
-            _month.Value = _value.Month
-            _day.Maximum = PersianDate.DaysInMonth(_value.Year, _value.Month)
-            _day.Value = _value.Day
+            _box.Text = _value.ToString()
             _updating = False
         End Sub
 
-        Private Sub Box_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub Box_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
             If _updating Then Return
-            Dim y = CInt(_year.Value), m = CInt(_month.Value)
-            Dim d = Math.Min(CInt(_day.Value), PersianDate.DaysInMonth(y, m))
-            Value = New PersianDate(y, m, d)
+            Dim parts = _box.Text.Split("/"c)
+            Dim y, m, d As Integer
+            If parts.Length <> 3 OrElse Not Integer.TryParse(parts(0), y) OrElse Not Integer.TryParse(parts(1), m) OrElse Not Integer.TryParse(parts(2), d) Then Return
+            If y < 1300 OrElse y > 1500 OrElse m < 1 OrElse m > 12 OrElse d < 1 OrElse d > PersianDate.DaysInMonth(y, m) Then Return
+            _value = New PersianDate(y, m, d)
+            RaiseEvent ValueChanged(Me, New PersianMonthCalendarEventArgs)
         End Sub
     End Class
 
