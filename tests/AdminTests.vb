@@ -40,6 +40,11 @@ Public Class AdminTests
     <Fact>
     Public Sub J27_users_added_with_permissions_photo_edited_printed_disabled_deleted()
         Session.SignIn()
+        ' A click where the users button is drawn reaches it, not the user's photo beside it.
+        Assert.True(Ui.Get(Function()
+                               Dim m = Forms.main, b = m.BtnUsers1.Bounds, at = New Point(b.X + b.Width \ 2, b.Y + b.Height \ 2)
+                               Return m.TabPage1.GetChildAtPoint(at + CType(m.ToolStrip1.Location, Size)) Is m.ToolStrip1 AndAlso m.ToolStrip1.GetItemAt(at) Is m.BtnUsers1
+                           End Function))
         Ui.TakeMessages()
         Dim id As String = Nothing, printed = 0, edited = ""
         Users(Sub(u)
@@ -87,7 +92,7 @@ Public Class AdminTests
         Session.SignIn()
         Dim user = Db.NewUser("امضا", "e")
         Ui.TakeMessages()
-        Dim sizes As New List(Of Integer)
+        Dim sizes As New List(Of Integer), shown = ""
         Users(Sub(u)
                   u.Button3.PerformClick()
                   Dim s = Forms.sabt_emza
@@ -97,9 +102,13 @@ Public Class AdminTests
                       s.Button1.PerformClick()
                       sizes.Add(Width(Db.Scalar("select pic from tbl_emza where user_id=@p0", user)))
                   Next
+                  s.load_data()
+                  Ui.ClickCell(s.DataGridView1, 0, Ui.RowOf(s.DataGridView1, 0, user))
+                  shown = s.DataGridView1.Columns(4).HeaderText & s.PictureBox1.Image.Width
                   s.Close()
               End Sub)
         Assert.Equal({20, 30}, sizes)
+        Assert.Equal("تصویر امضا30", shown) ' the stored signature is shown
         Assert.Equal(1, CInt(Db.Scalar("select count(*) from tbl_emza where user_id=@p0", user)))
         Assert.Contains(Office_auto.msg_str.edit_msg, Ui.TakeMessages())
     End Sub

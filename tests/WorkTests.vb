@@ -404,9 +404,12 @@ Public Class WorkTests
                        f.Button1.PerformClick()
                    End Sub)
             Assert.Equal("ارسال موفقیت آمیز بود", Ui.Get(Function() Forms.email.RichTextBox1.Text))
+            ' Sent again: the first send closed the attached file.
+            Ui.Run(Sub() Forms.email.Button1.PerformClick())
+            Assert.Equal("ارسال موفقیت آمیز بود", Ui.Get(Function() Forms.email.RichTextBox1.Text))
             Assert.True(Ui.WaitFor(Function()
                                        SyncLock got
-                                           Return got.ToString().Contains("filename=0a.docx")
+                                           Return got.ToString().Split({"filename=0a.docx"}, StringSplitOptions.None).Length = 3
                                        End SyncLock
                                    End Function), got.ToString())
             Assert.Contains("boss@example.com", got.ToString())

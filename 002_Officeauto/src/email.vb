@@ -112,6 +112,11 @@ Public Class email
         Catch ex As InvalidOperationException
             Message.Dispose()
             Return "Sending Email Failed. Check Port Number." & Environment.NewLine & "خطای زیر یافت شد" & ex.Message
+        Finally
+            ' Mono's MailMessage.Dispose leaves the attachments' files open; each is closed here.
+            For Each a As System.Net.Mail.Attachment In Message.Attachments
+                a.Dispose()
+            Next
         End Try
     End Function
 

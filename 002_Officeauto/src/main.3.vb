@@ -347,6 +347,8 @@ Partial Public Class main
         lbl_up.Text = login.lbl_up.Text
 
         Panel_filter.Width = 202
+        ' Mono lays the right-to-left tool strip out from the left, under the user's photo; its buttons start past it.
+        ToolStrip1.Padding = New Padding(PictureBox1.Right, 0, 1, 0)
 
 
 

@@ -30,6 +30,9 @@ Public Class sabt_emza
             con.Close()
             Me.DataGridView1.DataSource = ds
             Me.DataGridView1.DataMember = "tbl_users"
+            ' Mono makes no column for a byte() field: the signature column is put at its place (4) here.
+            If DataGridView1.Columns.Contains("pic") Then DataGridView1.Columns.Remove("pic")
+            DataGridView1.Columns.Insert(4, New DataGridViewImageColumn With {.Name = "pic", .DataPropertyName = "pic"})
 
             With Me.DataGridView1
                 .Columns(0).Width = 70
@@ -54,6 +57,11 @@ Public Class sabt_emza
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub DataGridView1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
+        ' Mono paints a user's missing signature (DBNull) through ImageConverter, which throws: it is shown empty.
+        If e.ColumnIndex = 4 AndAlso IsDBNull(e.Value) Then e.Value = Nothing : e.FormattingApplied = True
     End Sub
 
     Private Sub sabt_emza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
