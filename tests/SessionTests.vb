@@ -89,18 +89,18 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub Newer_version_in_tbl_update_is_written_out_as_update_exe()
-        Session.SignOut()
-        Dim exe = IO.Path.Combine(Office_auto.My.Application.Info.DirectoryPath, "update.exe")
-        IO.File.Delete(exe)
-        Dim bytes = Text.Encoding.ASCII.GetBytes("new version")
-        Db.Exec("update tbl_update set ver='7.3', file_up=@p0", bytes)
+    Public Sub Newer_version_in_tbl_update_is_written_out_and_started_and_the_program_ends()
+        Dim self = GetType(Program).Assembly.Location
+        Dim started = IO.Path.GetTempFileName()
+        Db.Exec("update tbl_update set ver='7.3', file_up=@p0", IO.File.ReadAllBytes(self)) ' this program stands for the updater
+        Dim office As New ProcessStartInfo("mono", """" & self & """") With {.UseShellExecute = False}
+        office.EnvironmentVariables("OFFICEAUTO_UPDATED") = started
+        Dim run = Process.Start(office)
         Try
-            Ui.TakeMessages()
-            Session.SignIn("1", "1")
-            Assert.Contains("به روز رسانی جدیدی", Ui.TakeMessages())
-            Assert.Equal(bytes, IO.File.ReadAllBytes(exe))
+            Assert.True(run.WaitForExit(60000), "the program is still running")
+            Assert.Equal("3", IO.File.ReadAllText(started))
         Finally
+            If Not run.HasExited Then run.Kill()
             Db.Exec("update tbl_update set ver='7.2'")
         End Try
     End Sub

@@ -253,3 +253,41 @@ Public Module Session
         If Not Ui.WaitFor(Function() Office_auto.My.Forms.login.Visible) Then Throw New Exception("sign-out failed: " & Ui.TakeMessages())
     End Sub
 End Module
+
+''' <summary>
+''' This test assembly run on its own (the update test starts it): the office program from its start, signed in as
+''' the admin by a helper thread that answers its message boxes. Started with "3", as update_soft starts update.exe,
+''' it stands for the updater and only writes its argument to the file that $OFFICEAUTO_UPDATED names.
+''' </summary>
+Public Module Program
+    Public Sub Main(args As String())
+        If args.Length = 1 Then
+            IO.File.WriteAllText(Environment.GetEnvironmentVariable("OFFICEAUTO_UPDATED"), args(0))
+        Else
+            Office() ' a method of its own: the updater, started from the program's folder by a backslashed path, finds no other assembly
+        End If
+    End Sub
+
+    Private Sub Office()
+        Dim user As New Thread(Sub()
+                                   Do
+                                       Thread.Sleep(200)
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           Dim l = TryCast(f, Office_auto.login)
+                                           If f.GetType().Name = "MessageBoxForm" Then
+                                               f.BeginInvoke(New MethodInvoker(Sub() f.Controls.OfType(Of Button)().First().PerformClick()))
+                                           ElseIf l IsNot Nothing AndAlso l.Visible AndAlso l.txt_pass.Text = "" Then
+                                               l.BeginInvoke(New MethodInvoker(Sub()
+                                                                                   l.txt_server_address.Text = "."
+                                                                                   l.txt_user.Text = "1"
+                                                                                   l.txt_pass.Text = "1"
+                                                                                   l.Button1.PerformClick()
+                                                                               End Sub))
+                                           End If
+                                       Next
+                                   Loop
+                               End Sub) With {.IsBackground = True}
+        user.Start()
+        Office_auto.My.MyApplication.Main({})
+    End Sub
+End Module

@@ -11,7 +11,7 @@ passed=0; failed=0
 for class in $(grep -ho 'Public Class [A-Za-z]*Tests' tests/*.vb | awk '{print $3}'); do
   bash stubs/sqlserver.sh up 1433 "$(mktemp -d)" >/dev/null
   rm -f "$out/results.xml"
-  HOME=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.dll" \
+  HOME=$(mktemp -d) MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono "$out/xunit.console.exe" "$out/Officeauto.Tests.exe" \
     -noshadow -noappdomain -parallel none -class "Officeauto.Tests.$class" -xml "$out/results.xml" "$@" || true
   bash stubs/sqlserver.sh down
   # Counted from the results file: the runner may die in Mono's finalizers after writing it.

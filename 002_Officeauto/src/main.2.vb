@@ -444,6 +444,9 @@ Partial Public Class main
             Process.Start(My.Application.Info.DirectoryPath & "\update.exe", 3)
 
             login.Close()
+            ' On .NET closing the start form ends the program. Under Mono, closed here (inside main's Load
+            ' or a timer) it leaves main running, so the program is ended here for the updater.
+            End
 
         Catch ex As Exception
             con.Close()
