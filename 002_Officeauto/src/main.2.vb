@@ -444,8 +444,8 @@ Partial Public Class main
             Process.Start(My.Application.Info.DirectoryPath & "\update.exe", 3)
 
             login.Close()
-            ' On .NET closing the start form ends the program. Under Mono, closed here (inside main's Load
-            ' or a timer) it leaves main running, so the program is ended here for the updater.
+            ' On .NET closing the start form ends the program; under Mono main stays open after it (seen when
+            ' main's Load finds the update), so the program is ended here for the updater.
             End
 
         Catch ex As Exception
