@@ -47,7 +47,7 @@ Namespace FreeControls
     Public Class PersianDateTimePicker
         Inherits UserControl
 
-        ' One box with the whole date (1405/09/24), readable at the forms' sizes; typing a valid date picks it.
+        ' One box with the whole date (1405/09/24), readable at the forms' sizes; typing a whole valid date picks it.
         Private ReadOnly _box As New TextBox With {.Dock = DockStyle.Fill, .RightToLeft = RightToLeft.No, .TextAlign = HorizontalAlignment.Center}
         Private _value As PersianDate = PersianDate.Now
         Private _updating As Boolean
@@ -96,7 +96,10 @@ Namespace FreeControls
             Dim y, m, d As Integer
             If parts.Length <> 3 OrElse Not Integer.TryParse(parts(0), y) OrElse Not Integer.TryParse(parts(1), m) OrElse Not Integer.TryParse(parts(2), d) Then Return
             If y < 1300 OrElse y > 1500 OrElse m < 1 OrElse m > 12 OrElse d < 1 OrElse d > PersianDate.DaysInMonth(y, m) Then Return
-            _value = New PersianDate(y, m, d)
+            ' Only a whole date, written as the box shows it: "1405/09/3" on the way to 1405/09/31 is no date yet.
+            Dim typed As New PersianDate(y, m, d)
+            If typed.ToString() <> _box.Text Then Return
+            _value = typed
             RaiseEvent ValueChanged(Me, New PersianMonthCalendarEventArgs)
         End Sub
     End Class
