@@ -45,9 +45,7 @@ Public Class LetterTests
     Private Shared Sub Reopen(id As String)
         Ui.CloseAll()
         Ui.Run(Sub()
-                   Forms.main.load_data()
-                   Dim g = Forms.main.DataGridView1
-                   Ui.ClickCell(g, 5, Ui.RowOf(g, 3, id), "OnCellDoubleClick")
+                   Ui.OpenFromWorkFolder(3, id)
                    Forms.open_work.btn_edit.PerformClick()
                End Sub)
     End Sub

@@ -202,12 +202,8 @@ Public Class MessageTests
         Db.Exec("insert into tbl_barchasb (tbl_users_id,barchasb) values (1,N'مهم۲۴')")
         Session.SignIn()
         Ui.CloseAll()
-        Dim open = Sub()
-                       Forms.main.load_data()
-                       Raise(Forms.main.DataGridView1, Ui.RowOf(Forms.main.DataGridView1, 12, e))
-                   End Sub
         Ui.Run(Sub()
-                   open()
+                   Ui.OpenFromWorkFolder(12, e)
                    Dim v = Forms.payam_view
                    Assert.True(v.Visible)
                    Assert.Equal("متن پیام۲۴", v.RichTextBox1.Text)
@@ -233,7 +229,7 @@ Public Class MessageTests
         Assert.Equal("BS", CStr(Db.Scalar("select vaziyat from tbl_name_erja where id=@p0", e)))
         Assert.Equal("مهم۲۴", CStr(Db.Scalar("select barchasb_onvan from tbl_barchasb_sabt where tbl_users_id=1 and tbl_name_moshakhasat_id=@p0", m)))
         Ui.Run(Sub()
-                   open()
+                   Ui.OpenFromWorkFolder(12, e)
                    Forms.payam_view.Button4.PerformClick()
                End Sub)
         Assert.Equal("BA", CStr(Db.Scalar("select vaziyat from tbl_name_erja where id=@p0", e)))

@@ -99,6 +99,13 @@ Public Module Ui
         ClickCell(g, 1, RowOf(g, 1, id), "OnCellDoubleClick")
     End Sub
 
+    ''' <summary>main's work folder reloaded and the row whose cell in column col reads value double-clicked, as a letter is opened.</summary>
+    Public Sub OpenFromWorkFolder(col As Integer, value As String)
+        Office_auto.My.Forms.main.load_data()
+        Dim g = Office_auto.My.Forms.main.DataGridView1
+        ClickCell(g, 5, RowOf(g, col, value), "OnCellDoubleClick")
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick (a label, a picture box), through its Click event.</summary>
     Public Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})

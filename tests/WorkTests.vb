@@ -29,12 +29,7 @@ Public Class WorkTests
         Session.SignIn()
         Ui.Run(Sub()
                    If Application.OpenForms("open_work") IsNot Nothing Then Forms.open_work.Close()
-                   Dim m = Forms.main
-                   m.load_data()
-                   Dim g = m.DataGridView1
-                   Dim row = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(12).Value) = erja)
-                   g.CurrentCell = row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-                   m.GetType().GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {g, New DataGridViewCellEventArgs(5, row.Index)})
+                   Ui.OpenFromWorkFolder(12, erja)
                End Sub)
         Assert.True(Ui.Get(Function() Forms.open_work.Visible))
     End Sub
