@@ -111,7 +111,7 @@ Public Class Form1
         Try
 
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             ' Every table is built the same way: CREATE with only the identity key, then a
@@ -158,6 +158,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_users تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -165,7 +166,7 @@ Public Class Form1
         'tbl_time_date
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -193,6 +194,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_time_date تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -200,7 +202,7 @@ Public Class Form1
         'tbl_peygiri_zamime
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -225,6 +227,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول peygiri_zamime تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -232,7 +235,7 @@ Public Class Form1
         'tbl_peygiri
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -262,6 +265,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_peygiri تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -269,7 +273,7 @@ Public Class Form1
         'tbl_name_zamime
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -293,6 +297,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_name_zamime تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -300,7 +305,7 @@ Public Class Form1
         'tbl_name_moshakhasat
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -334,6 +339,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_name_moshakhasat تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -341,7 +347,7 @@ Public Class Form1
         'tbl_name_erja
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -370,6 +376,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_name_erja تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -377,7 +384,7 @@ Public Class Form1
         'tbl_barchasb_sabt
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -400,6 +407,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_barchasb_sabt تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -407,7 +415,7 @@ Public Class Form1
         'tbl_barchasb
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -430,6 +438,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_barchasb تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -440,7 +449,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -459,6 +468,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_combo_user تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -467,7 +477,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -492,6 +502,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_erjaat تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -501,7 +512,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -531,6 +542,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_karpooshe تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -539,7 +551,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -560,6 +572,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_karpooshe_peygiri تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -568,7 +581,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -592,6 +605,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_payam_ersali تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -600,7 +614,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -623,6 +637,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_peygiri تشکیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -631,7 +646,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -660,6 +675,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_barchasb ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -667,7 +683,7 @@ Public Class Form1
         'tbl_base_data
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -700,6 +716,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_base_data ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -707,7 +724,7 @@ Public Class Form1
         'tbl_girandegan
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -730,6 +747,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_girandegan ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -737,7 +755,7 @@ Public Class Form1
         'tbl_emza
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -761,6 +779,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "امضای الکترونیک ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -768,7 +787,7 @@ Public Class Form1
         'tbl_group
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -817,6 +836,7 @@ Public Class Form1
             ProgressBar1.PerformStep()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "گروه بندی ها تکمیل شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -824,7 +844,7 @@ Public Class Form1
         'tbl_update + view_filter
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -873,6 +893,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول view_filter ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -881,7 +902,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -918,6 +939,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول view_eghdam ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -926,7 +948,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -959,6 +981,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_mortabet ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -966,7 +989,7 @@ Public Class Form1
         'tbl_olgoo
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -982,6 +1005,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_olgoo ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -990,7 +1014,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1013,6 +1037,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_karpooshe ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1020,7 +1045,7 @@ Public Class Form1
         'tbl_user_erja
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1039,6 +1064,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول tbl_user_erja ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1047,7 +1073,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1077,6 +1103,7 @@ Public Class Form1
             sqlconnt.Close()
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول View_erjaat ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1085,7 +1112,7 @@ Public Class Form1
         'tbl_base_data
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1098,6 +1125,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 8.9 ونسخه ی نگاه آپدیت شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1105,7 +1133,7 @@ Public Class Form1
         'tbl_rminder + View_filter
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1139,6 +1167,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & " نرم افزار به نسخه 9 آپدیت شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1146,7 +1175,7 @@ Public Class Form1
         'tbl_phonebook
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1165,6 +1194,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 9.2 آپدیت شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1173,7 +1203,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1194,6 +1224,7 @@ Public Class Form1
             sqlcomdt.ExecuteNonQuery()
             sqlconnt.Close()
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1202,7 +1233,7 @@ Public Class Form1
         'tbl_fax_setting
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1233,6 +1264,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 9.4 آپدیت شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1240,7 +1272,7 @@ Public Class Form1
         'tbl_mail_setting
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1268,6 +1300,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "جدول mail_setting ایجاد شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1276,7 +1309,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1290,6 +1323,7 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 9.5 آپدیت شد"
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1298,7 +1332,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1328,6 +1362,7 @@ Public Class Form1
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 9.7 آپدیت شد"
             ProgressBar1.PerformStep()
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1335,7 +1370,7 @@ Public Class Form1
         'tbl_base_data
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1356,6 +1391,7 @@ Public Class Form1
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 9.8 آپدیت شد"
             ProgressBar1.PerformStep()
 
+            End Using
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
         End Try
@@ -1364,7 +1400,7 @@ Public Class Form1
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1382,13 +1418,14 @@ Public Class Form1
             ' The empty Catch below means a failure in this block adds no line to the error box.
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 10.1 آپدیت شد"
 
+            End Using
         Catch
         End Try
 
         'tbl_janeshin + tbl_erja_matn
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
 
             sqlconnt.ConnectionString = connt
@@ -1422,15 +1459,17 @@ Public Class Form1
 
             txt_amaliyat.Text = txt_amaliyat.Text & Environment.NewLine & "نرم افزار به نسخه 10.2 آپدیت شد"
 
+            End Using
         Catch
         End Try
 
         'server login
+        Dim loginConn As SqlConnection = Nothing
         Try
             ' This connection goes to the local default instance with the Windows account,
             ' whatever connectiondb.con_str points to.
             Dim str As String = "Data Source=(local); Integrated Security=SSPI"
-            Dim loginConn As SqlConnection = New SqlConnection(str)
+            loginConn = New SqlConnection(str)
             Dim loginSql As String
             Dim sqlcmd As SqlCommand
             loginConn.Open()
@@ -1480,14 +1519,19 @@ Public Class Form1
 
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & ex.Message
+        Finally
+            If loginConn IsNot Nothing Then
+                loginConn.Close()
+            End If
         End Try
 
         'database user
+        Dim userConn As SqlConnection = Nothing
         Try
             ' Connects with Initial Catalog set to office_auto, because the user is created inside
             ' that database.
             Dim str As String = "DATA Source=;Initial Catalog=office_auto;Integrated Security = true"
-            Dim userConn As SqlConnection = New SqlConnection(str)
+            userConn = New SqlConnection(str)
             Dim userSql As String
             Dim sqlcmd As SqlCommand
             userConn.Open()
@@ -1503,12 +1547,16 @@ Public Class Form1
 
         Catch ex As Exception
             txt_errore.Text = txt_errore.Text & Environment.NewLine & " ***************************** " & Environment.NewLine & Environment.NewLine & ex.Message
+        Finally
+            If userConn IsNot Nothing Then
+                userConn.Close()
+            End If
         End Try
 
 
         Try
             Dim connt As String = connectiondb.con_str
-            Dim sqlconnt As New SqlConnection
+            Using sqlconnt As New SqlConnection
             Dim sqlcomdt As New SqlCommand
             sqlconnt.ConnectionString = connt
             sqlconnt.Open()
@@ -1531,6 +1579,7 @@ Public Class Form1
             sqlcomdt.ExecuteNonQuery()
             con.Close()
 
+            End Using
         Catch
         End Try
 
