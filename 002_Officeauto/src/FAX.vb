@@ -139,6 +139,9 @@ Public Class FAX
 ErrHandler:
         ' This replaces the whole log rather than prepending to it.
         RichTextBox1.Text = "Error number: " & Hex(Err.Number) & ", " & Err.Description
+        On Error GoTo -1
+        On Error Resume Next
+        o_server.Disconnect()
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -153,24 +156,29 @@ ErrHandler:
         command.Parameters.AddWithValue("@id", FAX.lbl_id.Text)
 
         connection.Open()
-        ' With SequentialAccess, the blob in column 4 is streamed in chunks, and earlier columns
-        ' cannot be read after it.
-        Dim reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
-        reader.Read()
-
+        Dim reader As SqlDataReader = Nothing
         Dim stream As New MemoryStream()
-        Dim currentIndex As Long = 0, bufferSize As Integer = 256
-        Do
-            Dim buffer As Byte() = New Byte(255) {}
-            Dim numBytesRead As Long = reader.GetBytes(4, currentIndex, buffer, 0, bufferSize)
+        Try
+            ' With SequentialAccess, the blob in column 4 is streamed in chunks, and earlier columns
+            ' cannot be read after it.
+            reader = command.ExecuteReader(CommandBehavior.SequentialAccess)
+            reader.Read()
 
-            stream.Write(buffer, 0, CInt(numBytesRead))
-            currentIndex += numBytesRead
-            ' A read shorter than 256 bytes ends the loop. A 600-byte file reads 256, 256 and 88
-            ' bytes. A size that is an exact multiple of 256 ends on a zero-byte read.
-            If numBytesRead <> bufferSize Then Exit Do
-        Loop
-        connection.Close()
+            Dim currentIndex As Long = 0, bufferSize As Integer = 256
+            Do
+                Dim buffer As Byte() = New Byte(255) {}
+                Dim numBytesRead As Long = reader.GetBytes(4, currentIndex, buffer, 0, bufferSize)
+
+                stream.Write(buffer, 0, CInt(numBytesRead))
+                currentIndex += numBytesRead
+                ' A read shorter than 256 bytes ends the loop. A 600-byte file reads 256, 256 and 88
+                ' bytes. A size that is an exact multiple of 256 ends on a zero-byte read.
+                If numBytesRead <> bufferSize Then Exit Do
+            Loop
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            connection.Close()
+        End Try
 
         Dim fileData As Byte() = stream.ToArray()
         stream.Dispose()
@@ -188,7 +196,7 @@ ErrHandler:
 
         For i As Integer = 0 To DataGridView1.RowCount - 1
             If DataGridView1(0, i).Value = True Then
-                Dim file As FileStream
+                Dim file As FileStream = Nothing
                 Dim bytFileData As Byte()
 
                 ' RetrieveFile picks the database row by this label's text, so it must be set
@@ -210,6 +218,8 @@ ErrHandler:
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    If file IsNot Nothing Then file.Close()
                 End Try
 
             End If
