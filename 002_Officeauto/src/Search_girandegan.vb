@@ -54,6 +54,7 @@ Public Class search_girandegan
             End With
         Catch ex As Exception
             con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
