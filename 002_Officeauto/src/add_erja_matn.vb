@@ -28,7 +28,9 @@ Public Class add_erja_matn
                 .Columns(1).HeaderText = "متن"
             End With
         Catch ex As Exception
-
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+        Finally
+            con.Close()
         End Try
     End Sub
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
@@ -76,6 +78,8 @@ Public Class add_erja_matn
 
             Catch ex As Exception
                 MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            Finally
+                con.Close()
             End Try
         End If
     End Sub
@@ -107,6 +111,8 @@ Public Class add_erja_matn
                 btn_save.Enabled = True
             Catch ex As Exception
                 MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            Finally
+                con.Close()
             End Try
         End If
     End Sub
@@ -135,6 +141,8 @@ Public Class add_erja_matn
                 btn_save.Enabled = True
             Catch ex As Exception
                 MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            Finally
+                con.Close()
             End Try
         End If
     End Sub
