@@ -36,7 +36,14 @@ Public Class add_olgoo
         Catch ex As Exception
         End Try
         ' Placeholders are replaced in this copy, so the file the user picked is never changed.
-        System.IO.File.Copy(lbl_path.Text, My.Application.Info.DirectoryPath & "\tempolgoo.docx")
+        Try
+            System.IO.File.Copy(lbl_path.Text, My.Application.Info.DirectoryPath & "\tempolgoo.docx")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            objWord.Application.Quit()
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            Exit Sub
+        End Try
         Try
             'set the active document to the newly opened file.
             objDom = objWord.Documents.Open(My.Application.Info.DirectoryPath & "\tempolgoo.docx")
@@ -121,11 +128,14 @@ Public Class add_olgoo
         Try
             Dim s As String = TextBox1.Text
             Dim val As String = lbl_path.Text
-            Dim fs As New System.IO.FileStream(val, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim br As New System.IO.BinaryReader(fs)
-            ' The whole file is read into memory. Convert.ToInt32 throws for files over
-            ' Int32.MaxValue bytes, and that error ends up in the catch below.
-            Dim bytes As Byte() = br.ReadBytes(Convert.ToInt32(fs.Length))
+            Dim bytes As Byte()
+            Using fs As New System.IO.FileStream(val, IO.FileMode.Open, IO.FileAccess.Read)
+                Using br As New System.IO.BinaryReader(fs)
+                    ' The whole file is read into memory. Convert.ToInt32 throws for files over
+                    ' Int32.MaxValue bytes, and that error ends up in the catch below.
+                    bytes = br.ReadBytes(Convert.ToInt32(fs.Length))
+                End Using
+            End Using
             Dim dataset As New DataSet
             Dim cmd As New SqlCommand
             Dim da As New SqlDataAdapter
@@ -162,8 +172,7 @@ Public Class add_olgoo
             da1.SelectCommand = cmd
             da1.SelectCommand.Connection = CON
             CON.Open()
-            ' Any error leaves the grid with its previous contents, because the catch below does
-            ' nothing.
+            ' Any error leaves the grid with its previous contents, and the catch below reports it.
             da1.Fill(data1set, "tbl_olgoo")
             CON.Close()
             DataGridView1.DataSource = data1set
@@ -175,6 +184,7 @@ Public Class add_olgoo
                 .Columns(1).Width = 550
             End With
         Catch ex As Exception
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
 
     End Sub
@@ -226,22 +236,22 @@ Public Class add_olgoo
     ''' so this depends on the column order of tbl_olgoo.
     ''' </summary>
     Private Shared Function RetrieveFile(ByVal filename As String, ByVal ID As String) As Byte()
-        Dim connection As New SqlConnection(con_str)
+        Dim stream As New MemoryStream
+        Using connection As New SqlConnection(con_str)
         Dim command As New SqlCommand("SELECT * From tbl_olgoo where id=@id", connection)
         command.Parameters.AddWithValue("@id", ID)
         connection.Open()
         ' SequentialAccess streams the column instead of buffering the whole row, so the column
         ' must be read with GetBytes in order, chunk by chunk.
-        Dim reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
+        Using reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
 
-        reader.Read()
+        If Not reader.Read() Then Return Nothing
         ' ---IMPORTANT--- Sequential access lets you read a buffer at a time
         ' ---otherwise, your application is limited to available RAM
         Const bufferSize As Integer = 256
 
         ' ---read bytes from the file column (index 2), starting at position 0 of the field
 
-        Dim stream As New MemoryStream
         Dim retval As Long
         Dim startIndex As Long = 0
         ' The loop stops on the first chunk shorter than bufferSize. For example, a 600-byte file
@@ -259,8 +269,10 @@ Public Class add_olgoo
             ' ---increase the starting position; read the next chunk next time
             startIndex += retval
         Loop While retval = bufferSize
+        End Using
 
         connection.Close()
+        End Using
 
         Dim fileData() As Byte = stream.ToArray()
         stream.Dispose()
@@ -270,6 +282,7 @@ Public Class add_olgoo
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim fileData() As Byte
         Dim ID As Integer
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim rowIndex As Integer = DataGridView1.CurrentRow.Index
         Dim saveFileName As String
         With SaveFileDialog1
@@ -278,19 +291,22 @@ Public Class add_olgoo
             .Filter = "Microsoft Word Format (*.docx)|*.docx"
             ' Cell 1 holds the template name and is offered as the default file name.
             .FileName = DataGridView1.CurrentRow.Cells(1).Value
-            .ShowDialog()
+            If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         End With
         saveFileName = SaveFileDialog1.FileName
         ID = DataGridView1.Item(0, rowIndex).Value
-        Dim saveFile As New System.IO.FileStream(saveFileName, IO.FileMode.Create, IO.FileAccess.Write)
-        ' The FileStream above has already created or truncated the target file before the bytes
-        ' are fetched.
+        ' The bytes are fetched before the FileStream below creates or truncates the target file.
         fileData = RetrieveFile(saveFileName, DataGridView1.CurrentRow.Cells(0).Value)
+        If fileData Is Nothing Then
+            MessageBox.Show(msg_str.error_msg, msg_str.title_msg_info)
+            Exit Sub
+        End If
 
-
-        saveFile.Write(fileData, 0, fileData.Length)
-        saveFile.Flush()
-        saveFile.Close()
+        Using saveFile As New System.IO.FileStream(saveFileName, IO.FileMode.Create, IO.FileAccess.Write)
+            saveFile.Write(fileData, 0, fileData.Length)
+            saveFile.Flush()
+            saveFile.Close()
+        End Using
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
