@@ -166,7 +166,8 @@ Public Class barchasb
 
             Next
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
@@ -249,7 +250,8 @@ Public Class barchasb
 
             Next
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
