@@ -277,7 +277,7 @@ Public Class WorkTests
                                            listed = Cells(b.DataGridView1, 0)
                                            Dim row = b.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value.ToString() = m)
                                            b.DataGridView1.CurrentCell = row.Cells(1)
-                                           b.DataGridView1_CelldoubleClick(b.DataGridView1, Nothing)
+                                           b.DataGridView1_CelldoubleClick(b.DataGridView1, New DataGridViewCellMouseEventArgs(1, row.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
                                            If f.Visible Then f.Close()
                                        End Sub)
         Ui.Run(Sub() Forms.main.لیستنامههایفاقدبرچسبToolStripMenuItem.PerformClick())

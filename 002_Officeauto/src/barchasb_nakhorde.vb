@@ -3,6 +3,7 @@ Imports System.Windows.Forms
 
 Public Class barchasb_nakhorde
     Dim con As New SqlConnection
+    Dim sa_font As Font
     Private Sub connect()
         con.ConnectionString = connectiondb.con_str
     End Sub
@@ -34,9 +35,12 @@ Public Class barchasb_nakhorde
 
         da.SelectCommand = comm
         da.SelectCommand.Connection = con
-        con.Open()
-        da.Fill(dt, "tbl_name_moshakhasat")
-        con.Close()
+        Try
+            con.Open()
+            da.Fill(dt, "tbl_name_moshakhasat")
+        Finally
+            con.Close()
+        End Try
 
         DataGridView1.DataSource = dt
         DataGridView1.DataMember = "tbl_name_moshakhasat"
@@ -75,9 +79,9 @@ Public Class barchasb_nakhorde
             For i As Integer = 0 To DataGridView1.Rows.Count - 1
                 If DataGridView1.Rows(i).Cells(11).Value = "SA" Then
                     DataGridView1.Rows(i).DefaultCellStyle.BackColor = main.Panel2.BackColor
-                    Dim font As New Font(DataGridView1.DefaultCellStyle.Font.Name, DataGridView1.DefaultCellStyle.Font. _
+                    If sa_font Is Nothing Then sa_font = New Font(DataGridView1.DefaultCellStyle.Font.Name, DataGridView1.DefaultCellStyle.Font. _
 Size, FontStyle.Italic)
-                    DataGridView1.Rows(i).DefaultCellStyle.Font = font
+                    DataGridView1.Rows(i).DefaultCellStyle.Font = sa_font
                 End If
                 If DataGridView1.Rows(i).Cells(11).Value = "VA" Then
                     DataGridView1.Rows(i).DefaultCellStyle.BackColor = Color.LemonChiffon
@@ -105,6 +109,7 @@ Size, FontStyle.Italic)
         Timer1.Start()
     End Sub
     Public Sub DataGridView1_CelldoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim k As Integer
         k = DataGridView1.CurrentRow.Index
         OPENWORK()
