@@ -23,8 +23,8 @@ Public Class base_data
     End Sub
 
     ''' <summary>
-    ''' Reads tbl_base_data and binds both text boxes to its current row. Any error is swallowed
-    ''' without a message.
+    ''' Reads tbl_base_data and binds both text boxes to its current row. Any error is shown
+    ''' in a message.
     ''' </summary>
     Private Sub load_data()
         Try
@@ -49,6 +49,9 @@ Public Class base_data
             txt_f_sh_name.DataBindings.Add("text", BindingSource1, "f_sh_name")
             txt_name.DataBindings.Add("text", BindingSource1, "name_sherkat")
         Catch ex As Exception
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -71,6 +74,8 @@ Public Class base_data
             MessageBox.Show(msg_str.edit_msg, msg_str.title_msg_info)
         Catch ex As Exception
             MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+        Finally
+            con.Close()
         End Try
     End Sub
 
