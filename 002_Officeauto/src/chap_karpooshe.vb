@@ -34,6 +34,7 @@ Public Class chap_karpooshe
 
         Catch ex As Exception
             con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
         MySettingsBindingSource.DataSource = My.Settings
