@@ -80,13 +80,13 @@ Public Class chat
             da.Fill(ds, "tbl_users")
             con.Close()
             Dim ro As String = 0
-            ' Rows(0) and the Byte() cast throw when the id has no row or no picture. Because the
-            ' name is set after the image, it then keeps its previous value.
+            ' Rows(0) throws when the id has no row, and the name then keeps its previous value.
+            ' The name is set before the image, so a missing picture does not leave the old name.
+            ' This label is also the prefix that load_chat uses for incoming messages.
+            lbl_user_name.Text = ds.Tables(0).Rows(0).Item(1) & " " & ds.Tables(0).Rows(0).Item(2)
             Dim bm() As Byte = CType(ds.Tables(0).Rows(0).Item("picture"), Byte())
             Dim ms As MemoryStream = New MemoryStream(bm)
             Me.PictureBox1.BackgroundImage = Image.FromStream(ms)
-            ' This label is also the prefix that load_chat uses for incoming messages.
-            lbl_user_name.Text = ds.Tables(0).Rows(0).Item(1) & " " & ds.Tables(0).Rows(0).Item(2)
         Catch ex As Exception
             con.Close()
             MessageBox.Show("2" & ex.Message)
@@ -169,8 +169,8 @@ Public Class chat
     End Sub
 
     ''' <summary>
-    ''' A single click already changes the id that Timer1 polls and sends to. The name and photo
-    ''' change only on double click, so incoming messages carry whatever name lbl_user_name holds.
+    ''' A single click already changes the id that Timer1 polls and sends to. When the id changes,
+    ''' the transcript is cleared and the name and photo are loaded for the new contact.
     ''' </summary>
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
@@ -178,7 +178,12 @@ Public Class chat
             DataGridView1.Rows(i).DefaultCellStyle.ForeColor = Color.Black
         Next
         DataGridView1.CurrentRow.DefaultCellStyle.ForeColor = Color.Sienna
-        Me.lbl_user_id.Text = DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
+        If Me.lbl_user_id.Text <> DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value.ToString Then
+            Me.lbl_chat_id.Text = 0
+            Me.txt_conversation.Text = ""
+            Me.lbl_user_id.Text = DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
+            load_image()
+        End If
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
@@ -326,7 +331,7 @@ Public Class chat
 
                 ds.Clear()
                 cmd.Parameters.Clear()
-                cmd.CommandText = "SELECT dbo.tbl_chat.gi, dbo.tbl_chat.fer, dbo.tbl_users.name + N' ' + dbo.tbl_users.family AS Expr1, dbo.tbl_chat.matn FROM dbo.tbl_chat INNER JOIN dbo.tbl_users ON dbo.tbl_chat.fer = dbo.tbl_users.ID WHERE (dbo.tbl_chat.gi = @gi) AND (dbo.tbl_chat.fer = @fe) "
+                cmd.CommandText = "SELECT dbo.tbl_chat.gi, dbo.tbl_chat.fer, dbo.tbl_users.name + N' ' + dbo.tbl_users.family AS Expr1, dbo.tbl_chat.matn FROM dbo.tbl_chat INNER JOIN dbo.tbl_users ON dbo.tbl_chat.fer = dbo.tbl_users.ID WHERE ((dbo.tbl_chat.gi = @gi) AND (dbo.tbl_chat.fer = @fe)) OR ((dbo.tbl_chat.gi = @fe) AND (dbo.tbl_chat.fer = @gi)) ORDER BY dbo.tbl_chat.ID"
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@gi", SqlDbType.NVarChar).Value = login.txt_user.Text.ToString
                 cmd.Parameters.Add("@fe", SqlDbType.NVarChar).Value = lbl_user_id.Text.ToString
@@ -357,7 +362,9 @@ Public Class chat
             Catch ex As Exception
 
                 con.Close()
-
+                Me.Label2.Text = "مشاهده تاریخچه گفتگو"
+                DataGridView2.Visible = False
+                MessageBox.Show(ex.Message)
             End Try
         Else
             Me.Label2.Text = "مشاهده تاریخچه گفتگو"
