@@ -3,7 +3,11 @@ Module connectiondb
     Dim user As String = My.Settings.userid
     Dim pass As String = My.Settings.pass
     ''' <summary>
-    ''' Built once on first module use, so later changes to the login server box are ignored.
+    ''' Built on each use from the current text of the login server box.
     ''' </summary>
-    Public con_str As String = "DATA Source=" & login.txt_server_address.Text & ";Initial Catalog=" & db & ";user id=" & user & ";password=" & pass & ";"
+    Public ReadOnly Property con_str As String
+        Get
+            Return "DATA Source=" & login.txt_server_address.Text & ";Initial Catalog=" & db & ";user id=" & user & ";password=" & pass & ";"
+        End Get
+    End Property
 End Module
