@@ -33,7 +33,7 @@ Public Class eghdamat
             Exit Sub
         End If
         '-------------------------------------------------------------------------------
-        If TextBox1.TextLength < 3 Then
+        If TextBox1.TextLength < 3 OrElse Not CheckBox1.Checked Then
 
             Try
                 '--------------------------------------------------------------------------------------------
@@ -66,9 +66,12 @@ Public Class eghdamat
                 Dim adp As New SqlDataAdapter
                 Dim FileName As String = TextBox2.Text
                 Dim New_Name = TextBox1.Text
-                Dim fStream As New FileStream(New_Name, FileMode.Open, FileAccess.Read)
-                Dim bRead As New BinaryReader(fStream)
-                Dim tempBytes As Byte() = bRead.ReadBytes(Convert.ToInt32(fStream.Length))
+                Dim tempBytes As Byte()
+                Using fStream As New FileStream(New_Name, FileMode.Open, FileAccess.Read)
+                    Using bRead As New BinaryReader(fStream)
+                        tempBytes = bRead.ReadBytes(Convert.ToInt32(fStream.Length))
+                    End Using
+                End Using
 
                 MyCommand.CommandText = "INSERT into tbl_eghdamat ( moshakhasat_id, karbar_id, edate, matn_eghdam, files, file_name) values (@moshakhasat_id,@karbar_id,@edate,@matn_eghdam,@files,@file_name)"
                 MyCommand.Parameters.Clear()
@@ -123,6 +126,15 @@ Public Class eghdamat
             con.Close()
             DataGridView1.DataSource = dt
             DataGridView1.DataMember = ("tbl_name_moshakhasat")
+
+            Dim btnCol As DataGridViewColumn = Nothing
+            For Each col As DataGridViewColumn In DataGridView1.Columns
+                If TypeOf col Is DataGridViewButtonColumn Then btnCol = col
+            Next
+            If btnCol IsNot Nothing Then
+                DataGridView1.Columns.Remove(btnCol)
+                DataGridView1.Columns.Add(btnCol)
+            End If
 
             With DataGridView1
                 .Columns(3).Visible = False
@@ -218,25 +230,27 @@ Public Class eghdamat
         Dim cmd As New SqlCommand("SELECT * From tbl_eghdamat where id=@id", cnn)
         cmd.Parameters.AddWithValue("@id", xxx)
 
-        cnn.Open()
-        Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.SequentialAccess)
-        reader.Read()
-
         Dim ms As New MemoryStream()
-        Const chunkSize As Integer = 256
-        Dim fieldOffset As Long = 0
-        While True
-            Dim outbytes As Byte() = New Byte(chunkSize - 1) {}
-            Dim bytesRead As Long = reader.GetBytes(5, fieldOffset, outbytes, 0, chunkSize)
-            ms.Write(outbytes, 0, CInt(bytesRead))
-            fieldOffset += bytesRead
+        cnn.Open()
+        Try
+            Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.SequentialAccess)
+            reader.Read()
 
-            If bytesRead <> chunkSize Then
-                Exit While
-            End If
-        End While
+            Const chunkSize As Integer = 256
+            Dim fieldOffset As Long = 0
+            While True
+                Dim outbytes As Byte() = New Byte(chunkSize - 1) {}
+                Dim bytesRead As Long = reader.GetBytes(5, fieldOffset, outbytes, 0, chunkSize)
+                ms.Write(outbytes, 0, CInt(bytesRead))
+                fieldOffset += bytesRead
 
-        cnn.Close()
+                If bytesRead <> chunkSize Then
+                    Exit While
+                End If
+            End While
+        Finally
+            cnn.Close()
+        End Try
 
         Dim res As Byte() = ms.ToArray()
         ms.Dispose()
@@ -252,13 +266,14 @@ Public Class eghdamat
             Dim id As Integer = CType(DataGridView1.Item(10, row).Value, Integer)
             Dim attachName As String = Path.GetFileName(Convert.ToString(DataGridView1.Item(9, row).Value))
             Dim tempPath As String = My.Application.Info.DirectoryPath & "\temp\" & id & attachName
-            Dim fs As New FileStream(tempPath, FileMode.Create, FileAccess.Write)
-            Dim imgBytes() As Byte
-            imgBytes = RetrieveFile(id & DataGridView1.Item(9, row).Value)
+            Using fs As New FileStream(tempPath, FileMode.Create, FileAccess.Write)
+                Dim imgBytes() As Byte
+                imgBytes = RetrieveFile(id & DataGridView1.Item(9, row).Value)
 
-            fs.Write(imgBytes, 0, imgBytes.Length)
-            fs.Flush()
-            fs.Close()
+                fs.Write(imgBytes, 0, imgBytes.Length)
+                fs.Flush()
+                fs.Close()
+            End Using
             Process.Start(tempPath)
         Catch ex As Exception
             MessageBox.Show("برنامه قادر به فراخوانی فایل ضمیمه نیست شاید فایلی ضمیمه نشده است" & Environment.NewLine & ex.Message)
@@ -276,7 +291,7 @@ Public Class eghdamat
     End Sub
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
-        If (e.ColumnIndex = 11) Then
+        If (e.ColumnIndex = 11) AndAlso DataGridView1.CurrentRow IsNot Nothing Then
             Dim row As Integer = DataGridView1.CurrentRow.Index
             If login.txt_user.Text <> "1" Then
                 MessageBox.Show("صرفا کاربر شماره 1 ، قادر به حذف اقدامات می باشد")
@@ -305,6 +320,7 @@ Public Class eghdamat
                     load_data()
                 Catch ex As Exception
                     MessageBox.Show(msg_str.error_msg & System.Environment.NewLine & ex.Message, msg_str.title_msg_info)
+                    con.Close()
 
                 End Try
             End If
