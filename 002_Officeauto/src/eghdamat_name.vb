@@ -40,6 +40,7 @@ Public Class eghdamat_name
 
         Catch ex As Exception
             con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
         MySettingsBindingSource.DataSource = My.Settings
