@@ -21,9 +21,16 @@ Partial Public Class erja_name
     Private Sub btn_erja_Click(sender As Object, e As EventArgs) Handles btn_erja.Click
         Try
 
-            ' The first grid row is removed before saving and never inserted; on an empty grid
-            ' this throws and the catch shows the error.
-            DataGridView1.Rows.Remove(DataGridView1.Rows(0))
+            ' The first grid row, the empty pick slot, is removed before saving and never inserted;
+            ' on a retry after a rolled-back failure it is already gone. On an empty grid this
+            ' throws and the catch shows the error.
+            If Convert.ToString(DataGridView1.Item(0, 0).Value) = "" Then
+                DataGridView1.Rows.Remove(DataGridView1.Rows(0))
+            End If
+
+            connect()
+            con.Open()
+            Dim tr As SqlTransaction = con.BeginTransaction()
 
             ' RowCount is read once at loop start; h is the zero-based row, so three rows give h =
             ' 0, 1, 2.
@@ -69,20 +76,22 @@ Partial Public Class erja_name
 
                     .Parameters.Add("@erja_dahande_id", SqlDbType.NVarChar).Value = Erja_dahande_id.ToString
 
-                    ' Each row is a separate insert with no transaction, so rows saved before a
-                    ' failure stay saved.
-                    connect()
+                    ' All rows share one transaction, so a failure leaves none of them
+                    ' saved.
                     .Connection = con
-                    con.Open()
+                    .Transaction = tr
                     .ExecuteNonQuery()
-                    con.Close()
                 End With
             Next
+            tr.Commit()
+            con.Close()
 
             MessageBox.Show("همه ارجاعات با موفقیت ارسال شد", msg_str.title_msg_info)
             Me.Close()
         Catch ex As Exception
             MessageBox.Show(msg_str.error_msg + Environment.NewLine + "توضیحات ارجاع را وارد نمایید و مجددا تلاش نمایید" + Environment.NewLine + "در صورتیکه توضیحاتی وجود ندارد خط تیره گذاشته شود", msg_str.title_msg_info)
+        Finally
+            con.Close()
         End Try
     End Sub
 End Class
