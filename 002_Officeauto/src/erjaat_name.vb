@@ -40,7 +40,9 @@ Public Class erjaat_name
 
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & System.Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            Exit Sub
         End Try
         ' Each status code gets the same colour as its legend checkbox in the header, for example
         ' DN is maroon and BS is blue. Codes not listed keep the default style.
@@ -153,7 +155,7 @@ Public Class erjaat_name
             Next
             ' With no follow-ups, the lower grid is collapsed and its 165 px go to the upper grid,
             ' so 279 px becomes 444 px.
-            If DataGridView2.RowCount = 0 Then
+            If DataGridView2.RowCount = 0 AndAlso DataGridView2.Height <> 0 Then
 
                 DataGridView2.Height = 0
                 DataGridView1.Height = DataGridView1.Height + 165
@@ -161,7 +163,8 @@ Public Class erjaat_name
             End If
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & System.Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
     End Sub
 
@@ -181,7 +184,8 @@ Public Class erjaat_name
         ' Deletion is allowed only when column 6 (erja_dahande) contains the current user's label
         ' text as a substring, since Like with "*" on both sides matches anywhere, and column 3 is
         ' "DN", the unseen status.
-        Dim n As Integer = DataGridView1.CurrentRow.Index
+        Dim n As Integer = e.RowIndex
+        If n < 0 Then Exit Sub
         If DataGridView1.Item(6, n).Value Like ("*" & main.lbl_karbar.Text & "*") And _
             DataGridView1.Rows(n).Cells(3).Value = "DN" Then
             Dim msg_ As Integer
