@@ -48,8 +48,9 @@ Public Class erjaat_name_print
             Me.View_erjaatBindingSource.DataMember = "View_erjaat"
 
         Catch ex As Exception
-            ' Errors are not shown; the report below still renders, empty if the fill failed.
+            ' Errors are shown to the user; the report below still renders, empty if the fill failed.
             con.Close()
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Me.MySettingsBindingSource.DataSource = My.MySettings.Default
