@@ -28,6 +28,7 @@ Public Class ersal_payam
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim new_id As Object = Nothing
 
         Try
             Dim k As String = login.txt_user.Text
@@ -50,7 +51,7 @@ Public Class ersal_payam
             cmd = New SqlCommand
             dadap = New SqlDataAdapter
             '-----------------------------------
-            cmd.CommandText = "INSERT into tbl_name_moshakhasat (user_id,mozoo,ferestande,ferestande_id,ferestande_onvan,girande,girande_onvan,noe_name) values (@user_id,@mozoo,@ferestande,@ferestande_id,@ferestande_onvan,@girande,@girande_onvan,@noe_name)"
+            cmd.CommandText = "INSERT into tbl_name_moshakhasat (user_id,mozoo,ferestande,ferestande_id,ferestande_onvan,girande,girande_onvan,noe_name) values (@user_id,@mozoo,@ferestande,@ferestande_id,@ferestande_onvan,@girande,@girande_onvan,@noe_name); SELECT SCOPE_IDENTITY()"
             cmd.Parameters.Clear()
 
             cmd.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = k.ToString()
@@ -64,9 +65,12 @@ Public Class ersal_payam
             connect()
             cmd.Connection = con
             con.Open()
-            cmd.ExecuteNonQuery()
+            new_id = cmd.ExecuteScalar()
             con.Close()
         Catch ex As Exception
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            con.Close()
+            Exit Sub
         End Try
 
 
@@ -84,13 +88,11 @@ Public Class ersal_payam
             connect()
             ds_su.Clear()
             cmd_su.Parameters.Clear()
-            ' The new message's id is taken as the newest row in tbl_name_moshakhasat for this
-            ' user, so it matches the insert above only if that insert succeeded and the same user
-            ' saved nothing in between. Because the first Try swallows errors, a failed insert
-            ' leaves this picking up an older message's id.
-            cmd_su.CommandText = "SELECT top 1 id,user_id,sh_dabir_khane From tbl_name_moshakhasat where user_id=@user_id order by id DESC"
+            ' The new message's row is looked up by the id returned from the insert above.
+            cmd_su.CommandText = "SELECT top 1 id,user_id,sh_dabir_khane From tbl_name_moshakhasat where id=@id and user_id=@user_id order by id DESC"
             cmd_su.Parameters.Clear()
             cmd_su.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = user_id_su.ToString()
+            cmd_su.Parameters.Add("@id", SqlDbType.NVarChar).Value = Convert.ToString(new_id)
             cmd_su.Connection = con
             da_su.SelectCommand = cmd_su
             da_su.SelectCommand.Connection = con
@@ -110,6 +112,9 @@ Public Class ersal_payam
             Button6.Enabled = True
 
         Catch ex As Exception
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            con.Close()
+            Exit Sub
         End Try
         '--------------------------------
         '----------------------------------
@@ -133,10 +138,9 @@ Public Class ersal_payam
             If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
                 Dim F_Size As New IO.FileInfo(OpenFileDialog1.FileName)
-                ' CLng rounds to the nearest whole megabyte, with ties going to the even number.
-                ' For example, 2,400,000 bytes gives 2 and 3,500,000 bytes gives 4, so a file up
-                ' to about half a megabyte over the limit still passes.
-                Dim F2 As Long = CLng(F_Size.Length / 1000000)
+                ' Math.Ceiling rounds up to the next whole megabyte, so any file over the limit
+                ' fails the check below.
+                Dim F2 As Long = CLng(Math.Ceiling(F_Size.Length / 1000000))
                 ' The label text is converted to a number for this comparison. If the text is not
                 ' numeric, an exception is raised and handled by the Catch below.
                 If F2 > main.lbl_file_size.Text Then
