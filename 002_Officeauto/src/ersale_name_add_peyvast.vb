@@ -17,6 +17,8 @@ Public Class ersale_name_add_peyvast
     End Sub
     Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         Try
+            ' A header click has no row to delete.
+            If e.RowIndex < 0 Then Exit Sub
             Dim i As Integer = DataGridView2.CurrentRow.Index
             ' Column 0 is the id, given by the column order of the SELECT in load_data.
             lbl_peyvast_id.Text = DataGridView2.Item(0, i).Value
@@ -42,6 +44,8 @@ Public Class ersale_name_add_peyvast
                 Me.load_data()
             End If
         Catch ex As Exception
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -83,7 +87,8 @@ Public Class ersale_name_add_peyvast
                 .Columns(3).Width = 550
             End With
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -100,9 +105,9 @@ Public Class ersale_name_add_peyvast
             End With
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 myfilesize = New System.IO.FileInfo(OpenFileDialog1.FileName)
-                ' The Double quotient is rounded into a Long: 2,600,000 bytes gives 3, and 400,000
-                ' bytes gives 0.
-                mySize = myfilesize.Length / 1000000
+                ' The Double quotient is rounded up into a Long: 2,600,000 bytes gives 3, and 400,000
+                ' bytes gives 1.
+                mySize = Math.Ceiling(myfilesize.Length / 1000000)
 
                 If mySize > main.lbl_file_size.Text Then
                     MessageBox.Show("حجم فایل انتخاب شده بیش از محدودیت تعیین شده توسط مدیر است، حد اکثر حجم مجاز فایل: " & main.lbl_file_size.Text & "MB" & Environment.NewLine & "حجم فایل شما: " & mySize & "MB")
@@ -112,11 +117,13 @@ Public Class ersale_name_add_peyvast
                     Dim noe_sanad As String = "فایل ضمیمه"
                     Dim name_sanad As String = Path.GetFileName(OpenFileDialog1.FileName)
                     Dim file_path As String = OpenFileDialog1.FileName
-                    Dim fs As New FileStream(file_path, FileMode.Open, FileAccess.Read)
-                    Dim br As New BinaryReader(fs)
-                    ' Files longer than Int32.MaxValue bytes make Convert.ToInt32 throw, which the
-                    ' Catch below reports.
-                    Dim file As Byte() = br.ReadBytes(Convert.ToInt32((fs.Length)))
+                    Dim file As Byte()
+                    Using fs As New FileStream(file_path, FileMode.Open, FileAccess.Read)
+                        Dim br As New BinaryReader(fs)
+                        ' Files longer than Int32.MaxValue bytes make Convert.ToInt32 throw, which the
+                        ' Catch below reports.
+                        file = br.ReadBytes(Convert.ToInt32((fs.Length)))
+                    End Using
                     ProgressBar1.PerformStep()
                     Dim dtst As New DataSet
                     Dim cmd As New SqlCommand
