@@ -9,7 +9,7 @@ Public Class girandegan
         con.ConnectionString = connectiondb.con_str
     End Sub
     Sub load_data()
-        ' Any failure here is swallowed: the grid keeps its previous rows and no message is shown.
+        ' On failure the connection is closed and the error is shown; the grid keeps its previous rows.
         Try
             Dim ds As New DataSet
             Dim cmd As New SqlCommand
@@ -43,6 +43,8 @@ Public Class girandegan
 
             End With
         Catch ex As Exception
+            con.Close()
+            MessageBox.Show(msg_str.error_msg + Environment.NewLine + ex.Message, msg_str.title_msg_info)
 
         End Try
        
