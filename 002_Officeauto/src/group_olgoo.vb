@@ -21,7 +21,7 @@ Public Class group_olgoo
         Icon = main.Icon
         Try
             Dim create_db As String = connectiondb.con_str
-            Dim con_create_db As New SqlConnection
+            Using con_create_db As New SqlConnection
             Dim cmd_create_db As New SqlCommand
             'اتصال به پایگاه داده جاری برای ایجاد جدول در صورت نبود
             con_create_db.ConnectionString = create_db
@@ -32,6 +32,7 @@ Public Class group_olgoo
             cmd_create_db.CommandText = "CREATE table [dbo].[tbl_grp_olgoo]([ID] [int] IDENTITY(1,1) NOT NULL,[grp] [int] NULL,[olgoo] [int] NULL)"
             cmd_create_db.ExecuteNonQuery()
             con_create_db.Close()
+            End Using
             MessageBox.Show("پایگاه داده آپدیت شد", "توجه نمایید")
         Catch ex As Exception
 
