@@ -51,14 +51,15 @@ Public Class group_post
                 ' Saved to settings because the report header reads it through
                 ' MySettingsBindingSource.
                 My.Settings.rep_header = "فاقد گروه بندی"
-                ' Not wrapped in commas, so the filter becomes LIKE '%0%'.
-                grp_id = 0
+                ' A user in no group has grp '0' exactly, so the pattern has no wildcards; grouped
+                ' users' lists (",10,") are not matched.
+                grp_id = "0"
             Else
                 My.Settings.rep_header = ComboBox2.Text
                 ' Commas bound the id inside grp's comma list: for id 5 the pattern '%,5,%'
                 ' matches ",3,5," but not ",15,". With nothing selected SelectedValue is Nothing
-                ' and the empty Catch leaves the report unchanged.
-                grp_id = "," & ComboBox2.SelectedValue.ToString & ","
+                ' and the Catch reports it.
+                grp_id = "%," & ComboBox2.SelectedValue.ToString & ",%"
             End If
 
             My.Settings.Save()
@@ -67,7 +68,7 @@ Public Class group_post
             ds.Clear()
             ' Grouping on every selected column drops duplicate rows; HAVING acts as a WHERE on
             ' grp.
-            cmd.CommandText = ("SELECT  semat AS سمت, name AS نام, family, grp AS گروه FROM  dbo.tbl_users GROUP BY semat, name, family, grp HAVING (grp like '%' + @grp + '%')")
+            cmd.CommandText = ("SELECT  semat AS سمت, name AS نام, family, grp AS گروه FROM  dbo.tbl_users GROUP BY semat, name, family, grp HAVING (grp like @grp)")
             cmd.Parameters.Clear()
             cmd.Parameters.Add("@grp", SqlDbType.VarChar).Value = grp_id
             cmd.Connection = con
@@ -86,7 +87,8 @@ Public Class group_post
             Me.ReportViewer1.ZoomMode = Microsoft.Reporting.WinForms.ZoomMode.PageWidth
             Me.ReportViewer1.RefreshReport()
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
