@@ -41,7 +41,9 @@ Public Class groups
             DataGridView1.DataMember = ("tbl_group")
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            Exit Sub
         End Try
 
         ' Runs outside the Try, so the grid must already have at least four columns, in the order
