@@ -50,7 +50,8 @@ Public Class janeshin
 
             End With
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg + Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
     End Sub
 
@@ -83,6 +84,7 @@ Public Class janeshin
                 ' Reloading shows the new substitute, since the grid is bound to a fresh DataSet.
                 load_data()
                 lbl_ferestande.Text = ""
+                lbl_ferestande_id.Text = "----"
 
 
             Catch ex As Exception
