@@ -23,7 +23,7 @@ Public Class karkard
             ' Dates are compared as text, so BETWEEN is only correct while stored values and mask
             ' output share the zero-padded yyyy/mm/dd form. Rows group per user and noe_name,
             ' giving one count per letter direction.
-            cmd.CommandText = "SELECT TOP (100000) dbo.tbl_name_moshakhasat.user_id, dbo.tbl_name_moshakhasat.noe_name, dbo.tbl_users.name, dbo.tbl_users.family, dbo.tbl_users.semat, COUNT(dbo.tbl_users.permission) AS jam FROM dbo.tbl_name_moshakhasat INNER JOIN dbo.tbl_users ON dbo.tbl_name_moshakhasat.user_id = dbo.tbl_users.ID WHERE (dbo.tbl_name_moshakhasat.date_name BETWEEN @date1 AND @date2) GROUP BY dbo.tbl_name_moshakhasat.user_id, dbo.tbl_name_moshakhasat.noe_name, dbo.tbl_users.name, dbo.tbl_users.family, dbo.tbl_users.semat ORDER BY dbo.tbl_users.family, dbo.tbl_users.name, dbo.tbl_name_moshakhasat.noe_name"
+            cmd.CommandText = "SELECT TOP (100000) dbo.tbl_name_moshakhasat.user_id, dbo.tbl_name_moshakhasat.noe_name, dbo.tbl_users.name, dbo.tbl_users.family, dbo.tbl_users.semat, COUNT(*) AS jam FROM dbo.tbl_name_moshakhasat INNER JOIN dbo.tbl_users ON dbo.tbl_name_moshakhasat.user_id = dbo.tbl_users.ID WHERE (dbo.tbl_name_moshakhasat.date_name BETWEEN @date1 AND @date2) GROUP BY dbo.tbl_name_moshakhasat.user_id, dbo.tbl_name_moshakhasat.noe_name, dbo.tbl_users.name, dbo.tbl_users.family, dbo.tbl_users.semat ORDER BY dbo.tbl_users.family, dbo.tbl_users.name, dbo.tbl_name_moshakhasat.noe_name"
             cmd.Parameters.Clear()
             cmd.Parameters.Add("@date1", SqlDbType.NVarChar).Value = Me.MaskedTextBox1.Text.ToString
             cmd.Parameters.Add("@date2", SqlDbType.NVarChar).Value = Me.MaskedTextBox2.Text.ToString
@@ -58,7 +58,7 @@ Public Class karkard
 
             For i = 0 To Me.DataGridView1.Rows.Count - 1
                 ' Any value other than "SA", including null, is labelled incoming.
-                If Me.DataGridView1.Rows(i).Cells(1).Value = "SA" Then
+                If Convert.ToString(Me.DataGridView1.Rows(i).Cells(1).Value) = "SA" Then
                     Me.DataGridView1.Rows(i).DefaultCellStyle.BackColor = main.Panel2.BackColor
                     Me.DataGridView1(6, i).Value = "نامه صادره"
                 Else
