@@ -7,10 +7,15 @@ Public Class link
     Private Sub link_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = main.Icon
         load_combo()
-        load_data()
+        Try
+            load_data()
+        Catch ex As Exception
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+        End Try
     End Sub
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-        Dim idx As Integer = DataGridView1.CurrentRow.Index
+        If e.RowIndex < 0 Then Exit Sub
+        Dim idx As Integer = e.RowIndex
         ' Column 0 is the hidden row id that the delete below uses.
         lbl_id.Text = DataGridView1.Item(0, idx).Value
         Dim msg = MsgBox(msg_str.del_msg, MsgBoxStyle.OkCancel, msg_str.title_msg_buzz)
@@ -37,6 +42,8 @@ Public Class link
 
             Catch ex As Exception
                 MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            Finally
+                con.Close()
             End Try
         End If
     End Sub
@@ -59,8 +66,11 @@ Public Class link
         sda.SelectCommand = cmd
         sda.SelectCommand.Connection = con
         con.Open()
-        sda.Fill(ds, "tbl_barchasb_sabt")
-        con.Close()
+        Try
+            sda.Fill(ds, "tbl_barchasb_sabt")
+        Finally
+            con.Close()
+        End Try
         DataGridView1.DataSource = ds
         DataGridView1.DataMember = "tbl_barchasb_sabt" 'ترتیب جدول های شما از 0 شروع میشه و میتوانید آنرا به نام جدول تغییر دهید
         With DataGridView1
@@ -122,6 +132,8 @@ Public Class link
 
         Catch ex As Exception
 
+        Finally
+            con.Close()
         End Try
 
     End Sub
@@ -157,6 +169,8 @@ Public Class link
             End If
         Catch ex As Exception
             MessageBox.Show(msg_str.error_msg, msg_str.title_msg_info)
+        Finally
+            con.Close()
         End Try
     End Sub
 
