@@ -29,12 +29,13 @@ Public Class mail_setting
             con.Close()
             ' Setting txt_mail fires the auto-fill handler, so smtp must be loaded after it for
             ' the stored value to win.
-            txt_mail.Text = ds.Tables(0).Rows(0).Item(1)
-            txt_pass.Text = ds.Tables(0).Rows(0).Item(2)
-            txt_smtp.Text = ds.Tables(0).Rows(0).Item(3)
-            txt_port.Text = ds.Tables(0).Rows(0).Item(4)
+            txt_mail.Text = Convert.ToString(ds.Tables(0).Rows(0).Item(1))
+            txt_pass.Text = Convert.ToString(ds.Tables(0).Rows(0).Item(2))
+            txt_smtp.Text = Convert.ToString(ds.Tables(0).Rows(0).Item(3))
+            txt_port.Text = Convert.ToString(ds.Tables(0).Rows(0).Item(4))
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
     End Sub
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles txt_mail.TextChanged
