@@ -226,9 +226,11 @@ Partial Public Class main
             lbl_karbar.Text = lbl_name.Text & " " & lbl_family.Text
 
             Dim index As String = 0
-            Dim bytes As Byte() = CType(ds.Tables(0).Rows(0)("picture"), Byte())
-            Dim ms As New MemoryStream(bytes)
-            PictureBox1.BackgroundImage = System.Drawing.Image.FromStream(ms)
+            If Not IsDBNull(ds.Tables(0).Rows(0)("picture")) Then
+                Dim bytes As Byte() = CType(ds.Tables(0).Rows(0)("picture"), Byte())
+                Dim ms As New MemoryStream(bytes)
+                PictureBox1.BackgroundImage = System.Drawing.Image.FromStream(ms)
+            End If
 
             lbl_permission.Text = lbl_permission.Text & "000"
 
@@ -239,6 +241,7 @@ Partial Public Class main
             MessageBox.Show("2" & ex.Message)
             login.update_soft()
             Me.Close()
+            Return
         End Try
 
         Try
@@ -372,7 +375,7 @@ Partial Public Class main
             da3.Fill(ds3, "tbl_update")
             con.Close()
             up.Text = ds3.Tables(0).Rows(0)(0)
-            If up.Text > lbl_up.Text Then
+            If Val(up.Text) > Val(lbl_up.Text) Then
                 MessageBox.Show("به روز رسانی جدیدی برای شما وجود دارد، هم اکنون بصورت خودکار آنرا دریافت خواهید کرد")
                 update_soft()
             End If
@@ -394,9 +397,11 @@ Partial Public Class main
         Dim command As New SqlClient.SqlCommand("SELECT * From tbl_update", connection)
 
         connection.Open()
+        Try
 
         ' Stream the BLOB into a Buffer
         Dim reader As SqlClient.SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
+        Try
 
         reader.Read()
 
@@ -425,6 +430,12 @@ Partial Public Class main
         stream.Dispose()
 
         Return bytes
+        Finally
+            reader.Close()
+        End Try
+        Finally
+            connection.Close()
+        End Try
     End Function
 
     Public Sub update_soft()
@@ -433,8 +444,8 @@ Partial Public Class main
 
             Timer1.Stop()
 
-            Dim Fs As New FileStream(My.Application.Info.DirectoryPath & "\update.exe", FileMode.Create, FileAccess.Write)
             Dim Bytes As Byte() = RetrieveFile("update.exe")
+            Dim Fs As New FileStream(My.Application.Info.DirectoryPath & "\update.exe", FileMode.Create, FileAccess.Write)
             Fs.Write(Bytes, 0, Bytes.Length)
             Fs.Flush()
             Fs.Close()
