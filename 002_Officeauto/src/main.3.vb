@@ -46,6 +46,7 @@ Partial Public Class main
             ' "PA" and state "BS" first gets the "PA" style, then its colour and icon are replaced
             ' by the combined case. The same holds for "VA" or "SA" with "BS".
             For i = 0 To DataGridView1.Rows.Count - 1
+                Try
 
                 ' Column 2 holds the state code and column 4 the kind code. A row whose state
                 ' matches none of the codes keeps the grid's default style.
@@ -121,11 +122,14 @@ Partial Public Class main
 
                 End If
 
+                Catch exRow As Exception
+
+                End Try
             Next
 
         Catch ex As Exception
-            ' A bad column index or cell value ends colouring for the rest of the rows without
-            ' showing an error.
+            ' A bad column index ends colouring without showing an error; a bad cell value only
+            ' skips the rest of that row.
             con.Close()
         End Try
 
@@ -246,6 +250,7 @@ Partial Public Class main
             con_check.ConnectionString = con_str
 
             con_check.Open()
+            con_check.Close()
 
             ' Each session writes two rows. The sign-in row puts the date and time in vorood and
             ' the machine address in khorooj. The sign-out row puts "0" in vorood and the time in
@@ -282,6 +287,7 @@ Partial Public Class main
             con_check.ConnectionString = con_str
 
             con_check.Open()
+            con_check.Close()
 
             query1.CommandText = "insert into tbl_user_log (user_id,vorood,khorooj) values(@user_id,@vorood,@khorooj) "
             query1.Parameters.Clear()
@@ -424,6 +430,7 @@ Partial Public Class main
             login.update_soft()
         End Try
 
+        Try
         With DataGridView3
             ' Columns 0 to 2 are hidden. Column 3 holds the reminder text.
             .Columns(0).Visible = False
@@ -431,6 +438,9 @@ Partial Public Class main
             .Columns(2).Visible = False
             .Columns(3).HeaderText = "یادداشتها و یاد آوری های امروز "
         End With
+        Catch exCols As Exception
+
+        End Try
 
         ' When there are no reminders, the binding is dropped and one unbound column with a single
         ' message row is shown instead.
