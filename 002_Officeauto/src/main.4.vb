@@ -18,10 +18,10 @@ Partial Public Class main
 
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Panel_filter.Show()
-        ' The first 7 characters of the date label plus "01" give the first day of its month. For
+        ' The first 8 characters of the date label plus "01" give the first day of its month. For
         ' example, "YYYY/MM/17" becomes "YYYY/MM/01", so the default range runs from the start of
         ' the month to today.
-        txt_filter_date1.Text = Mid(lbl_date.Text, 1, 7) + "01"
+        txt_filter_date1.Text = Mid(lbl_date.Text, 1, 8) + "01"
         txt_filter_date2.Text = lbl_date.Text
         Try
             Dim ds As DataSet = New DataSet
