@@ -178,11 +178,12 @@ Public Class mortabet
                 Dim da As New SqlDataAdapter
 
 
-                ' The match is on mortabet_id alone, so every row in tbl_mortabet that points at
-                ' the chosen letter is removed, whichever letter it was linked from.
-                cmd.CommandText = "delete from tbl_mortabet where mortabet_id=@id"
+                ' The match is on mortabet_id and the current letter, so only this letter's link
+                ' to the chosen letter is removed.
+                cmd.CommandText = "delete from tbl_mortabet where mortabet_id=@id and moshakhasat_id=@moshakhasat_id"
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@ID", SqlDbType.NVarChar).Value = ID.ToString
+                cmd.Parameters.Add("@moshakhasat_id", SqlDbType.NVarChar).Value = Me.lbl_name_asli_id.Text.ToString
 
                 Me.connect()
                 cmd.Connection = Me.con
