@@ -168,12 +168,12 @@ Public Class name_varede
         ' The registry number is computed before validation, so sh_nam is refreshed even when
         ' registration is refused.
         make_sh_name()
-        ' Registration is refused only when the subject is empty and no recipient has been picked
-        ' at the same time.
-        If txt_mozoo.Text = "" And lbl_girande_id.Text = "000" Then
+        ' Registration is refused when the subject is empty.
+        If txt_mozoo.Text = "" Then
             MessageBox.Show("لطفا اطلاعات را بصورت کامل وارد نمایید", msg_str.title_msg_buzz)
             Exit Sub
         End If
+        Dim new_id As Object = Nothing
         Try
             Dim moddir_id As String = login.txt_user.Text
             ' txt_date is hidden, but its text is the letter date that gets stored and checked for
@@ -193,7 +193,7 @@ Public Class name_varede
             Dim cmd As New SqlClient.SqlCommand
             Dim da As New SqlClient.SqlDataAdapter
 
-            cmd.CommandText = "INSERT into tbl_name_moshakhasat (user_id,mozoo,ferestande,ferestande_id,ferestande_onvan,girande,girande_onvan,sh_name,date_name,sh_dabir_khane,date_dabir_khane,noe_name) values (@user_id,@mozoo,@ferestande,@ferestande_id,@ferestande_onvan,@girande,@girande_onvan,@sh_name,@date_name,@sh_dabir_khane,@date_dabir_khane,@noe_name)"
+            cmd.CommandText = "INSERT into tbl_name_moshakhasat (user_id,mozoo,ferestande,ferestande_id,ferestande_onvan,girande,girande_onvan,sh_name,date_name,sh_dabir_khane,date_dabir_khane,noe_name) values (@user_id,@mozoo,@ferestande,@ferestande_id,@ferestande_onvan,@girande,@girande_onvan,@sh_name,@date_name,@sh_dabir_khane,@date_dabir_khane,@noe_name); SELECT SCOPE_IDENTITY()"
             cmd.Parameters.Clear()
             cmd.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = moddir_id.ToString
             cmd.Parameters.Add("@mozoo", SqlDbType.NVarChar).Value = mozoo.ToString
@@ -210,12 +210,13 @@ Public Class name_varede
             connect()
             cmd.Connection = CON
             CON.Open()
-            cmd.ExecuteNonQuery()
+            new_id = cmd.ExecuteScalar()
             CON.Close()
         Catch ex As Exception
             MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
             MessageBox.Show(ex.Message)
             CON.Close()
+            Exit Sub
         End Try
         Try
             Dim ds As New DataSet
@@ -225,11 +226,12 @@ Public Class name_varede
             connect()
             ds.Clear()
             cmd.Parameters.Clear()
-            ' The newest row for this user is taken as the one just inserted. Its id becomes
+            ' The row is looked up by the id returned from the insert above. Its id becomes
             ' lbl_moshakhasat_id, which attachments and referrals use from here on.
-            cmd.CommandText = "SELECT top 1 id,user_id,sh_dabir_khane From tbl_name_moshakhasat where user_id=@user_id order by id DESC"
+            cmd.CommandText = "SELECT top 1 id,user_id,sh_dabir_khane From tbl_name_moshakhasat where id=@id and user_id=@user_id order by id DESC"
             cmd.Parameters.Clear()
             cmd.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = moddir_id.ToString
+            cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = Convert.ToString(new_id)
             cmd.Connection = CON
             da.SelectCommand = cmd
             da.SelectCommand.Connection = CON
@@ -467,11 +469,10 @@ Public Class name_varede
             End With
             If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim big As New IO.FileInfo(OpenFileDialog1.FileName)
-                ' Dividing with / gives a Double, and storing it in a Long rounds to the nearest
-                ' even number on a tie. For example, 2,600,000 bytes becomes 3, 2,500,000 becomes
-                ' 2 and 1,500,000 becomes 2. A file can therefore be up to half a megabyte over
-                ' the limit and still pass.
-                Dim big_size As Long = big.Length / 1000000
+                ' Dividing with / gives a Double, which is rounded up to the next whole megabyte
+                ' before it is stored in a Long. For example, 2,600,000 bytes becomes 3, 2,500,000
+                ' becomes 3 and 1,500,000 becomes 2. A file over the limit therefore never passes.
+                Dim big_size As Long = Math.Ceiling(big.Length / 1000000)
                 ' The limit is read from a label's text and converted to a number for the
                 ' comparison. If the text is not numeric, the conversion throws and the catch
                 ' below reports it.
@@ -487,6 +488,7 @@ Public Class name_varede
                     Dim rd As New IO.BinaryReader(file)
                     ' Convert.ToInt32 throws OverflowException for files of 2 GB or more.
                     Dim File_sanad As Byte() = rd.ReadBytes(Convert.ToInt32(file.Length))
+                    rd.Close()
                     ProgressBar1.PerformStep()
                     Dim ds As New DataSet
                     Dim cmd As New SqlClient.SqlCommand
