@@ -55,6 +55,7 @@ Public Class olgoo
             Dim Sql_failed As New SqlConnection
             Dim Com_failed = New SqlCommand
             Sql_failed.ConnectionString = con_str
+            Try
             Sql_failed.Open()
             Com_failed.Connection = Sql_failed
             Com_failed.CommandText = "CREATE table [dbo].[tbl_grp_olgoo](" _
@@ -65,6 +66,10 @@ Public Class olgoo
             Com_failed.ExecuteNonQuery()
             Sql_failed.Close()
             MessageBox.Show("پایگاه داده آپدیت شد", "توجه نمایید")
+            Catch ex_create As Exception
+                Sql_failed.Close()
+                MessageBox.Show(ex_create.Message)
+            End Try
             CON.Close()
 
         End Try
@@ -122,6 +127,7 @@ Public Class olgoo
         ' the row.
         command.Parameters.AddWithValue("@id", olgoo.txt_id.Text)
 
+        Try
         connection.Open()
         Dim reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
 
@@ -143,9 +149,11 @@ Public Class olgoo
                 Exit Do
             End If
         Loop
-        connection.Close()
         RetrieveFile = stream.ToArray()
         stream.Dispose()
+        Finally
+        connection.Close()
+        End Try
     End Function
 
     Enum MSApplications
@@ -164,7 +172,7 @@ Public Class olgoo
         ' The test is whether the key exists under HKEY_CLASSES_ROOT; Word is not started.
         Dim regKey As RegistryKey
         regKey = Registry.ClassesRoot
-        regKey = regKey.OpenSubKey("Word.Application")
+        regKey = regKey.OpenSubKey(P)
         Return Not (regKey Is Nothing)
     End Function
 
@@ -207,6 +215,7 @@ Public Class olgoo
     End Sub
 
     Private Sub load_file_word(file_path As String)
+        Dim word_before() As Process = Process.GetProcessesByName("winword")
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -216,7 +225,7 @@ Public Class olgoo
             ' every run overwrites the previous copy.
             copyfile(file_path, My.Application.Info.DirectoryPath + "\temp\word.docx")
 
-            ' Errors from here on are swallowed. Only failures to create Word or copy the file
+            ' Errors from here on are reported here. Only failures to create Word or copy the file
             ' reach the outer handler.
             Try
 
@@ -267,6 +276,10 @@ Public Class olgoo
 
 
             Catch ex As Exception
+                app.Quit(False)
+                MessageBox.Show(ex.Message, "خطای زیر وجود دارد")
+                Me.Close()
+                ersale_name.btn_load_olgoo.Enabled = True
             End Try
 
 
@@ -276,12 +289,12 @@ Public Class olgoo
             Try
                 Dim k As Integer
                 For k = 0 To 8
-                    ' This ends every running winword process, including ones this dialog did not
-                    ' start. The pass is repeated nine times.
+                    ' This ends the winword processes that were not running before this dialog
+                    ' started Word. The pass is repeated nine times.
                     Dim myProcs() As Process = Process.GetProcessesByName("winword")
 
                     For Each myProc As Process In myProcs
-                        myProc.Kill()
+                        If Not Array.Exists(word_before, Function(p) p.Id = myProc.Id) Then myProc.Kill()
                     Next
                 Next
                 Me.Close()
@@ -356,8 +369,8 @@ Public Class olgoo
             Dim id As Integer = DataGridView1(0, currentRow).Value
             ' This must be set before RetrieveFile below, which reads the id from this label.
             txt_id.Text = DataGridView1(0, currentRow).Value
-            Dim stream2 As FileStream = New FileStream(My.Application.Info.DirectoryPath + "\temp\" & id & ".docx", FileMode.Create, FileAccess.Write)
             Dim buffer2 As Byte() = RetrieveFile(id & ".docx")
+            Dim stream2 As FileStream = New FileStream(My.Application.Info.DirectoryPath + "\temp\" & id & ".docx", FileMode.Create, FileAccess.Write)
             stream2.Write(buffer2, 0, buffer2.Length)
             stream2.Flush()
 
@@ -368,6 +381,8 @@ Public Class olgoo
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            Me.Show()
             MessageBox.Show(ex.Message)
         End Try
     End Sub
@@ -418,9 +433,10 @@ Public Class olgoo
 
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
-        ' This pass runs even when the group query above failed silently. With no nodes, it adds
+        ' This pass runs even when the group query above failed. With no nodes, it adds
         ' nothing.
         Try
             Dim i As Integer
@@ -473,7 +489,7 @@ Public Class olgoo
     Private Sub TreeView1_DoubleClick(sender As Object, e As EventArgs) Handles TreeView1.DoubleClick
         Try
             ' Nodes with children are groups and are not opened.
-            If TreeView1.SelectedNode.Nodes.Count > 0 Then
+            If TreeView1.SelectedNode.Nodes.Count > 0 OrElse TreeView1.SelectedNode.Parent Is Nothing Then
             Else
                 Me.Cursor = Cursors.WaitCursor
                 Me.Hide()
@@ -481,8 +497,8 @@ Public Class olgoo
                 Dim id As Integer = TreeView1.SelectedNode.Name
                 ' This must be set before RetrieveFile below, which reads the id from this label.
                 txt_id.Text = TreeView1.SelectedNode.Name
-                Dim stream2 As FileStream = New FileStream(My.Application.Info.DirectoryPath + "\temp\" & id & ".docx", FileMode.Create, FileAccess.Write)
                 Dim buffer2 As Byte() = RetrieveFile(id & ".docx")
+                Dim stream2 As FileStream = New FileStream(My.Application.Info.DirectoryPath + "\temp\" & id & ".docx", FileMode.Create, FileAccess.Write)
                 stream2.Write(buffer2, 0, buffer2.Length)
                 stream2.Flush()
 
@@ -494,6 +510,8 @@ Public Class olgoo
                 Me.Cursor = Cursors.Arrow
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            Me.Show()
             MessageBox.Show(ex.Message)
         End Try
     End Sub

@@ -49,8 +49,8 @@ Namespace Microsoft.Office.Interop.Word
         ''' <summary>The window's top edge; there is no window, so it is only kept.</summary>
         Public Property Top As Integer
 
-        ''' <summary>Closes every document without saving, as Word does when told to quit.</summary>
-        Public Sub Quit()
+        ''' <summary>Closes every document without saving, as Word does when told to quit without saving changes.</summary>
+        Public Sub Quit(Optional SaveChanges As Object = Nothing)
             _documents.Close()
         End Sub
     End Class
