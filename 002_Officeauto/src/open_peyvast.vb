@@ -45,7 +45,7 @@ Public Class open_peyvast
             dbcommand.Parameters.Clear()
             dbcommand.CommandText = "SELECT * From tbl_name_zamime where tbl_name_moshakhasat_id=@tbl_name_moshakhasat_id"
             ' The label text is converted to Int only when the command runs. Non-numeric text
-            ' makes Fill fail, and that failure is swallowed.
+            ' makes Fill fail, and that failure is reported by the Catch.
             dbcommand.Parameters.Add("@tbl_name_moshakhasat_id", SqlDbType.Int).Value() = str_moshakh_id.ToString
             dbcommand.Connection = CON
             dbdataadapter.SelectCommand = dbcommand
@@ -56,10 +56,13 @@ Public Class open_peyvast
             BindingSource1.DataSource = dbDataSet
             BindingSource1.DataMember = "tbl_name_zamime"
             lbl_sum_peyvast.Text = "پیوست 1 از " & BindingSource1.Count
+            If BindingSource1.Count = 0 Then
+                lbl_sum_peyvast.Text = "پیوست 0 از 0"
+                Exit Sub
+            End If
 
             str_peyvast_id = 0
-            ' If the letter has no attachments, Rows(0) throws and the empty Catch hides it. The
-            ' picture stays blank and the label reads "1 of 0".
+            ' If the letter has no attachments, the label reads "0 of 0" and no picture is loaded.
             Dim str_peyvast As Byte() = dbDataSet.Tables(0).Rows(0).Item("File_sanad")
             ' The stream is left open because Image.FromStream needs its source stream for as long
             ' as the image is used.
@@ -67,6 +70,8 @@ Public Class open_peyvast
             PictureBox1.Image = Image.FromStream(stream)
             set_scrool()
         Catch ex As Exception
+            CON.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub set_scrool()
@@ -125,6 +130,8 @@ Public Class open_peyvast
             set_scrool()
 
         Catch ex As Exception
+            CON.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -149,8 +156,8 @@ Public Class open_peyvast
             BindingSource1.DataSource = dbDataSet
             BindingSource1.DataMember = "tbl_name_zamime"
             Dim max_Row As Integer = BindingSource1.Count - 1
-            ' On the first image row becomes -1 while row_min stays 0, so row 0 is shown again.
-            row = row_min - 1
+            ' row follows row_min back one step, and stays at 0 on the first image.
+            row = Math.Max(row_min - 1, 0)
             If row_min = 0 Then
                 MessageBox.Show("اولین تصویر نامه")
             Else
