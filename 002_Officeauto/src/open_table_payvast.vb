@@ -80,7 +80,7 @@ Public Class open_table_payvast
     ''' </summary>
     Private Shared Function RetrieveFile(ByVal filename As String) As Byte()
         Dim connectionString As String = connectiondb.con_str
-        Dim connection As New SqlConnection(connectionString)
+        Using connection As New SqlConnection(connectionString)
         Dim command As New SqlCommand("SELECT * From tbl_name_zamime where id=@id", connection)
         command.Parameters.AddWithValue("@id", open_table_payvast.lbl_id.Text)
         command.CommandTimeout = 420 'will wait for 7 minutes
@@ -89,7 +89,7 @@ Public Class open_table_payvast
         open_table_payvast.ProgressBar1.PerformStep()
         ' SequentialAccess streams the row, so column 4 of SELECT * (the stored file) must be read
         ' with rising offsets, as the loop does.
-        Dim reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
+        Using reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
         reader.Read()
         Dim data() As Byte
         Dim ms As New MemoryStream()
@@ -112,6 +112,8 @@ Public Class open_table_payvast
         Dim filedata() As Byte = ms.ToArray()
         ms.Dispose()
         Return filedata
+        End Using
+        End Using
     End Function
     Private Sub DataGridView1_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDoubleClick
         Try
@@ -130,11 +132,12 @@ Public Class open_table_payvast
             If Not tempFile.StartsWith(tempDir, StringComparison.OrdinalIgnoreCase) Then
                 Throw New UnauthorizedAccessException()
             End If
-            Dim fs As New FileStream(tempFile, FileMode.Create, FileAccess.Write)
+            Using fs As New FileStream(tempFile, FileMode.Create, FileAccess.Write)
             Dim data() As Byte = RetrieveFile(lbl_id.Text & DataGridView1.Item(3, selected).Value)
             fs.Write(data, 0, data.Length)
             fs.Flush()
             fs.Close()
+            End Using
             ProgressBar1.PerformStep()
             Process.Start(tempFile)
             ProgressBar1.PerformStep()
@@ -156,11 +159,12 @@ Public Class open_table_payvast
             ProgressBar1.PerformStep()
             ' Cancelling skips the download and leaves the bar at two steps.
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim fs As New FileStream(SaveFileDialog1.FileName, FileMode.Create, FileAccess.Write)
+                Using fs As New FileStream(SaveFileDialog1.FileName, FileMode.Create, FileAccess.Write)
                 Dim data() As Byte = RetrieveFile(lbl_id.Text & DataGridView1.Item(3, selected).Value)
                 fs.Write(data, 0, data.Length)
                 fs.Flush()
                 fs.Close()
+                End Using
                 ProgressBar1.PerformStep()
                 Process.Start(SaveFileDialog1.FileName)
             End If
