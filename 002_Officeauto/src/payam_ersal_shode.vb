@@ -43,7 +43,10 @@ Public Class payam_ersal_shode
         Catch ex As Exception
 
             MessageBox.Show("4" & ex.Message)
+            Return
 
+        Finally
+            con.Close()
         End Try
 
         ' Column indexes follow the column order of tbl_name_moshakhasat, so a schema change
@@ -123,6 +126,8 @@ Public Class payam_ersal_shode
             ' Column 0 is the record id that keys the recipients, the attachments and the forward
             ' screen.
             lbl_moshakhasat_id.Text = DataGridView1.Item(0, index).Value
+            Button1.Enabled = False
+            Button2.Enabled = False
             load_data()
             ' Subject and text repeat on every recipient row, so the first row is read. With no
             ' rows this throws, the empty Catch swallows it, and both buttons stay disabled.
