@@ -69,6 +69,7 @@ Public Class payam_view
                 main.load_data()
                 Me.Close()
             Catch ex As Exception
+                con.Close()
                 MessageBox.Show(msg_str.error_msg + Environment.NewLine + ex.Message, msg_str.title_msg_info)
 
             End Try
@@ -148,8 +149,9 @@ Public Class payam_view
             con.Close()
             main.load_data()
             Me.Close()
-        Catch
-            MessageBox.Show("99020")
+        Catch ex As Exception
+            con.Close()
+            MessageBox.Show("99020" + Environment.NewLine + ex.Message)
         End Try
 
     End Sub
