@@ -42,7 +42,8 @@ Public Class peygiri_eghdam_shode
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "View_peygiri"
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
 
         Try
@@ -116,10 +117,9 @@ Public Class peygiri_eghdam_shode
 
             txt_tozihate_peygiri = InputBox("درخواست را وارد نمایید", "متن درخواست پیگیری", "")
 
-        Else
-
-
-            Me.TopMost = True
+        End If
+        Me.TopMost = True
+        If txt_tozihate_peygiri <> "" Then
             Try
 
                 Dim ds As New DataSet
@@ -155,7 +155,8 @@ Public Class peygiri_eghdam_shode
                 Button2.Enabled = False
                 Button4.Enabled = False
             Catch ex As Exception
-
+                con.Close()
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
@@ -165,6 +166,7 @@ Public Class peygiri_eghdam_shode
         Dim cmd As New SqlCommand("SELECT * From tbl_name_zamime where tbl_name_moshakhasat_id=@tbl_name_moshakhasat_id", con)
         cmd.Parameters.AddWithValue("@tbl_name_moshakhasat_id", main.lbl_moshakhasat_id.Text)
         con.Open()
+        Try
 
         ' With SequentialAccess the row is streamed, so columns must be read in increasing ordinal
         ' order.
@@ -173,7 +175,9 @@ Public Class peygiri_eghdam_shode
         Dim file As Byte()
 
         ' Only the first row for this moshakhasat id is read.
-        reader.Read()
+        If Not reader.Read() Then
+            Throw New InvalidOperationException("No attachment row exists for this id.")
+        End If
 
 
         Dim stream As New MemoryStream()
@@ -202,6 +206,9 @@ Public Class peygiri_eghdam_shode
         stream.Dispose()
 
         Return file
+        Finally
+            con.Close()
+        End Try
 
     End Function
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -217,14 +224,15 @@ Public Class peygiri_eghdam_shode
                 Me.TopMost = False
                 ' The file name is the moshakhasat id plus "22.doc", so FileMode.Create replaces
                 ' the previous copy for the same letter. The temp folder must already exist.
-                Dim fs As New FileStream(My.Application.Info.DirectoryPath & "\temp\" & main.lbl_moshakhasat_id.Text & "22.doc", FileMode.Create, FileAccess.Write)
+                Using fs As New FileStream(My.Application.Info.DirectoryPath & "\temp\" & main.lbl_moshakhasat_id.Text & "22.doc", FileMode.Create, FileAccess.Write)
                 Dim b As Byte() = RetrieveFile("word.doc")
                 fs.Write(b, 0, b.Length)
                 fs.Flush()
                 fs.Close()
+                End Using
                 System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\temp\" & main.lbl_moshakhasat_id.Text & "22.doc")
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End If
 
