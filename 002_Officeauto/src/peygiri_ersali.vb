@@ -115,6 +115,7 @@ Public Class peygiri_ersali
         ' The column setup assumes View_peygiri returns at least 14 columns in a fixed order.
         ' Column 0 is the follow-up id and column 1 is the letter id, and the click handlers read
         ' both by index.
+        If DataGridView1.Columns.Count > 13 Then
         With DataGridView1
             .Columns(0).Visible = False
             .Columns(1).Visible = False
@@ -140,7 +141,9 @@ Public Class peygiri_ersali
             .Columns(11).HeaderText = "موضوع نامه"
             .Columns(12).HeaderText = "شماره نامه"
         End With
+        End If
 
+        If DataGridView2.Columns.Count > 13 Then
         With DataGridView2
             .Columns(0).Visible = False
             .Columns(1).Visible = False
@@ -166,6 +169,8 @@ Public Class peygiri_ersali
             .Columns(11).HeaderText = "موضوع نامه"
             .Columns(12).HeaderText = "شماره نامه"
         End With
+        End If
+        If DataGridView3.Columns.Count > 13 Then
         With DataGridView3
             .Columns(0).Visible = False
             .Columns(1).Visible = False
@@ -191,6 +196,7 @@ Public Class peygiri_ersali
             .Columns(11).HeaderText = "موضوع نامه"
             .Columns(12).HeaderText = "شماره نامه"
         End With
+        End If
 
     End Sub
     Private Sub peygiri_ersali_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -290,7 +296,8 @@ Public Class peygiri_ersali
             Button4.Enabled = False
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -301,7 +308,8 @@ Public Class peygiri_ersali
         If Textinput = "" Then
             MessageBox.Show("متن درخواست پیگیری را وارد نمایید")
             Textinput = InputBox("درخواست را وارد نمایید", "متن درخواست پیگیری", "")
-        Else
+        End If
+        If Textinput <> "" Then
             Me.TopMost = True
             Try
                 Dim peygiri_id As String = main.lbl_peygiri_id.Text
@@ -330,7 +338,8 @@ Public Class peygiri_ersali
                 Button4.Enabled = False
 
             Catch ex As Exception
-
+                con.Close()
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
