@@ -23,7 +23,7 @@ Public Class peygiri_pasokh
                 .Filter = "picture files (*.jpg)|*.jpg"
                 .Multiselect = False
             End With
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
 
             ' Attachments are keyed to the record selected in main at the moment of the click.
@@ -38,6 +38,7 @@ Public Class peygiri_pasokh
             Dim br As BinaryReader = New BinaryReader(fs)
             ' Files of 2 GB or more overflow Convert.ToInt32; the Catch below shows the error.
             Dim bytes As Byte() = br.ReadBytes(Convert.ToInt32(fs.Length))
+            br.Close()
             '**************************************************************************************
 
             Dim ds As New DataSet
@@ -61,6 +62,7 @@ Public Class peygiri_pasokh
             MessageBox.Show("پیوست ارسال شد", msg_str.title_msg_info)
 
         Catch ex As Exception
+            con.Close()
 
             MessageBox.Show(msg_str.error_msg & Environment.NewLine & "ممکن است نام فایل طولانی باشد", msg_str.title_msg_info)
             MessageBox.Show(ex.Message)
@@ -182,7 +184,8 @@ Public Class peygiri_pasokh
             Me.btn_peyvast.Enabled = True
             btn_sabt.Enabled = False
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
     End Sub
 
