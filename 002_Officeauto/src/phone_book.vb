@@ -29,9 +29,12 @@ Public Class phone_book
             cmd.Connection = con
             adpt.SelectCommand = cmd
             adpt.SelectCommand.Connection = con
-            con.Open()
-            adpt.Fill(dst, "tbl_phonebook")
-            con.Close()
+            Try
+                con.Open()
+                adpt.Fill(dst, "tbl_phonebook")
+            Finally
+                con.Close()
+            End Try
             DataGridView1.DataSource = dst
             DataGridView1.DataMember = "tbl_phonebook"
             With DataGridView1
@@ -92,9 +95,12 @@ Public Class phone_book
             cmd.Parameters.Add("@mobile", SqlDbType.NVarChar).Value = txt_mobile.Text
             connect()
             cmd.Connection = con
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             MessageBox.Show(msg_str.save_msg, msg_str.title_msg_info)
             load_data()
             ' Each of these clears fires TextChanged, so the grid reloads once per box.
@@ -124,9 +130,12 @@ Public Class phone_book
             cmd.Parameters.Add("@mobile", SqlDbType.NVarChar).Value = txt_mobile.Text
             connect()
             cmd.Connection = con
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             MessageBox.Show(msg_str.edit_msg, msg_str.title_msg_info)
             load_data()
             txt_name.Text = ""
@@ -151,9 +160,12 @@ Public Class phone_book
             cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = lbl_id.Text
             connect()
             cmd.Connection = con
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
             MessageBox.Show(msg_str.del_ok, msg_str.title_msg_info)
             load_data()
             txt_name.Text = ""
@@ -177,10 +189,14 @@ Public Class phone_book
                 MessageBox.Show("شما مجوز لازم برای تغییر در این شماره را ندارید، با مدیر سیستم صحبت کنید", "کنترل دسترسی", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 lbl_id.Text = DataGridView1(0, i).Value
-                txt_name.Text = DataGridView1(2, i).Value
-                txt_phone.Text = DataGridView1(3, i).Value
-                txt_fax.Text = DataGridView1(4, i).Value
-                txt_mobile.Text = DataGridView1(5, i).Value
+                Dim name_v As Object = DataGridView1(2, i).Value
+                Dim phone_v As Object = DataGridView1(3, i).Value
+                Dim fax_v As Object = DataGridView1(4, i).Value
+                Dim mobile_v As Object = DataGridView1(5, i).Value
+                txt_name.Text = name_v
+                txt_phone.Text = phone_v
+                txt_fax.Text = fax_v
+                txt_mobile.Text = mobile_v
                 btn_del.Enabled = True
                 btn_edit.Enabled = True
                 ' Save stays disabled while a row is loaded, so an edit cannot also insert a copy.
