@@ -55,7 +55,8 @@ Public Class sabt_emza
                 CType(Me.DataGridView1.Rows(i).Cells(4), DataGridViewImageCell).ImageLayout = DataGridViewImageCellLayout.Zoom
             Next i
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
     End Sub
 
@@ -108,6 +109,11 @@ Public Class sabt_emza
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim selrow As Integer = Me.Label2.Text
+        Dim FS As FileStream = Nothing
+        If selrow = 0 Then
+            MessageBox.Show(msg_str.error_msg, msg_str.title_msg_info)
+            Exit Sub
+        End If
 
         Try
             Dim ds As New DataSet
@@ -135,7 +141,7 @@ Public Class sabt_emza
             ' No existing row means insert. Otherwise update every row for this user_id.
             If bs.Count = 0 Then
                 'insert
-                Dim FS As New FileStream("temp.png", FileMode.Create)
+                FS = New FileStream("temp.png", FileMode.Create)
 
                 ' The image is re-encoded as PNG through temp.png in the working directory, which
                 ' every save overwrites. If no image is chosen, Save throws and the catch closes
@@ -170,7 +176,7 @@ Public Class sabt_emza
             Else
 
                 'update
-                Dim FS As New FileStream("temp.png", FileMode.Create)
+                FS = New FileStream("temp.png", FileMode.Create)
 
                 Me.PictureBox1.Image.Save(FS, System.Drawing.Imaging.ImageFormat.Png)
 
@@ -202,6 +208,7 @@ Public Class sabt_emza
         Catch ex As Exception
             ' Any failure while saving closes the form.
             MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
+            If FS IsNot Nothing Then FS.Close()
             con.Close()
             Me.Close()
         End Try
