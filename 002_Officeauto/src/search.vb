@@ -53,6 +53,7 @@ Public Class search
                 main.lbl_ferestande.Text = DataGridView1.Item(5, indexes).Value
                 main.lbl_onvan.Text = DataGridView1.Item(8, indexes).Value
 
+                open_work.Close()
                 ' Cells(1) holds the referral status (vaziyat). Buttons are only switched on here.
                 ' The one exception is btn_peygiri for VI.
                 If DataGridView1.Rows(indexes).Cells(1).Value = "DN" Then
@@ -121,7 +122,7 @@ Public Class search
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -159,8 +160,11 @@ Public Class search
 
                 da.SelectCommand.Connection = con
                 con.Open()
-                da.Fill(ds, "tbl_name_erja")
-                con.Close()
+                Try
+                    da.Fill(ds, "tbl_name_erja")
+                Finally
+                    con.Close()
+                End Try
 
                 BindingSource1.DataSource = ds
                 BindingSource1.DataMember = "tbl_name_erja"
@@ -189,7 +193,7 @@ Public Class search
                     .Columns(13).HeaderText = "توضیحات"
                     .Columns(14).HeaderText = "ارجاع دهنده"
                     .Columns(16).HeaderText = "تاریخ نامه"
-                    .Columns(17).HeaderText = "شماره نامه"
+                    .Columns(15).HeaderText = "شماره نامه"
                     .Columns(18).HeaderText = "تاریخ دبیرخانه"
                     .Columns(17).HeaderText = "شماره دبیرخانه"
                 End With
@@ -269,8 +273,11 @@ Public Class search
 
                 da.SelectCommand.Connection = con
                 con.Open()
-                da.Fill(ds, "tbl_name_moshakhasat")
-                con.Close()
+                Try
+                    da.Fill(ds, "tbl_name_moshakhasat")
+                Finally
+                    con.Close()
+                End Try
 
                 DataGridView1.DataSource = ds
                 DataGridView1.DataMember = "tbl_name_moshakhasat"
@@ -320,8 +327,11 @@ Public Class search
 
                 da.SelectCommand.Connection = con
                 con.Open()
-                da.Fill(ds, "tbl_name_moshakhasat")
-                con.Close()
+                Try
+                    da.Fill(ds, "tbl_name_moshakhasat")
+                Finally
+                    con.Close()
+                End Try
 
                 DataGridView1.DataSource = ds
                 DataGridView1.DataMember = "tbl_name_moshakhasat"
