@@ -74,7 +74,8 @@ Public Class set_links
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "tbl_barchasb"
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(error_msg & Environment.NewLine & ex.Message, title_msg_info)
         End Try
         ' This runs even if loading failed. The grid then has no columns, so this block throws and
         ' the error is discarded.
