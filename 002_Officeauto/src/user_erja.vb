@@ -51,7 +51,7 @@ Public Class user_erja
                 .Columns(6).HeaderText = "ردیف"
             End With
         Catch ex As Exception
-
+            con.Close()
         End Try
     End Sub
 
