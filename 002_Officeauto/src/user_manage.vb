@@ -60,7 +60,8 @@ Public Class user_manage
             Next
 
         Catch ex As Exception
-
+            con.Close()
+            MessageBox.Show(msg_str.error_msg & System.Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
 
         Try
@@ -89,6 +90,7 @@ Public Class user_manage
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         Dim r As Integer
         r = DataGridView1.CurrentRow.Index
+        If DataGridView1.CurrentRow.IsNewRow Then Exit Sub
         lbl_id.Text = DataGridView1.Item(0, r).Value
         txt_name.Text = DataGridView1.Item(1, r).Value
         txt_family.Text = DataGridView1.Item(2, r).Value
@@ -97,10 +99,14 @@ Public Class user_manage
 
         txt_ramz.Text = DataGridView1.Item(6, r).Value
         lbl_permission.Text = DataGridView1.Item(7, r).Value & "000"
-        Dim map As Byte() = DirectCast(DataGridView1.Item(5, r).Value, Byte())
-        Dim mstream = New System.IO.MemoryStream(map)
+        If TypeOf DataGridView1.Item(5, r).Value Is Byte() Then
+            Dim map As Byte() = DirectCast(DataGridView1.Item(5, r).Value, Byte())
+            Dim mstream = New System.IO.MemoryStream(map)
 
-        PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
+            PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
+        Else
+            PictureBox1.Image = Nothing
+        End If
         If Mid(lbl_permission.Text, 1, 1) = 1 Then
             CheckBox1.Checked = True
         Else
@@ -387,6 +393,7 @@ Public Class user_manage
             OldImg = PictureBox1.Image
             NewImg = New System.Drawing.Bitmap(OldImg, 232, 280)
             PictureBox1.Image = NewImg
+            OldImg.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -395,7 +402,7 @@ Public Class user_manage
 
     Private Sub Btn_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_save.Click
 
-        If txt_family.Text = "" And txt_name.Text = "" And txt_ramz.Text = "" And txt_semat.Text = "" And lbl_mafogh_id.Text = "000" Then
+        If txt_family.Text = "" Or txt_name.Text = "" Or txt_ramz.Text = "" Or txt_semat.Text = "" Then
             MessageBox.Show("لطفا اطلاعات را بصورت کامل وارد نمایید", msg_str.title_msg_buzz)
             Exit Sub
         End If
@@ -406,13 +413,15 @@ Public Class user_manage
             Dim mafogh As String = lbl_mafogh_id.Text
             Dim ramz As String = txt_ramz.Text
             Dim permission As String = Mid(lbl_permission.Text, 1, 45)
-            Dim fs As New FileStream("temp.jpg", FileMode.Create)
-            PictureBox1.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Dim data As Byte()
+            Using fs As New FileStream("temp.jpg", FileMode.Create)
+                PictureBox1.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
 
-            Dim data As Byte() = New Byte(fs.Length - 1) {}
-            fs.Position = 0
-            fs.Read(data, 0, data.Length)
-            fs.Close()
+                data = New Byte(fs.Length - 1) {}
+                fs.Position = 0
+                fs.Read(data, 0, data.Length)
+                fs.Close()
+            End Using
             Dim sdt As New DataSet
             Dim cmd As New SqlCommand
             Dim adp As New SqlDataAdapter
@@ -449,7 +458,7 @@ Public Class user_manage
     End Sub
 
     Private Sub btn_edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_edit.Click
-        If txt_family.Text = "" And txt_name.Text = "" And txt_ramz.Text = "" And txt_semat.Text = "" Then
+        If txt_family.Text = "" Or txt_name.Text = "" Or txt_semat.Text = "" Then
             MessageBox.Show("لطفا اطلاعات را بصورت کامل وارد نمایید", msg_str.title_msg_buzz)
             Exit Sub
         End If
@@ -462,13 +471,15 @@ Public Class user_manage
             Dim ramz As String = txt_ramz.Text
             Dim permission As String = Mid(lbl_permission.Text, 1, 45)
             Dim id As String = lbl_id.Text
-            Dim fs As New FileStream("temp.jpg", FileMode.Create)
-            PictureBox1.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Dim data As Byte()
+            Using fs As New FileStream("temp.jpg", FileMode.Create)
+                PictureBox1.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
 
-            Dim data As Byte() = New Byte(fs.Length - 1) {}
-            fs.Position = 0
-            fs.Read(data, 0, data.Length)
-            fs.Close()
+                data = New Byte(fs.Length - 1) {}
+                fs.Position = 0
+                fs.Read(data, 0, data.Length)
+                fs.Close()
+            End Using
             Dim sdt As New DataSet
             Dim cmd As New SqlCommand
             Dim adp As New SqlDataAdapter
