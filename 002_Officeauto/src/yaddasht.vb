@@ -79,7 +79,7 @@ Public Class yaddasht
             cmd.Parameters.Clear()
             ' date_sabt is compared as text, so later only works while every stored date keeps the
             ' padded form.
-            cmd.CommandText = "SELECT top 5 * from tbl_rminder where date_sabt>@date_sabt and user_id=@user_id"
+            cmd.CommandText = "SELECT top 5 * from tbl_rminder where date_sabt>@date_sabt and user_id=@user_id order by date_sabt"
             cmd.Parameters.Clear()
             cmd.Parameters.Add("@date_sabt", SqlDbType.NVarChar).Value = txt_date.Text.ToString
             cmd.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = login.txt_user.Text.ToString
