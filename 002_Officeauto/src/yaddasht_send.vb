@@ -51,6 +51,8 @@ Public Class yaddasht_send
                                 " به شخص مورد نظر نمایش داده خواهد شد", title_msg_info)
             Catch ex As Exception
                 MessageBox.Show(error_msg + Environment.NewLine + ex.Message, title_msg_info)
+            Finally
+                con.Close()
             End Try
         Else
             con.Close()
