@@ -148,7 +148,8 @@ Friend Module Tsql
 
     ''' <summary>
     ''' The rewrites every statement gets: N'…' → '…', dbo./sys. prefixes dropped, + between strings → ||,
-    ''' parameter names in lower case (they match case-insensitively), TOP n → LIMIT n, TOP (100) PERCENT dropped.
+    ''' parameter names in lower case (they match case-insensitively), TOP n → LIMIT n, TOP (100) PERCENT dropped,
+    ''' SCOPE_IDENTITY() → last_insert_rowid() (the session's last insert).
     ''' </summary>
     Function Common(toks As List(Of Tok)) As List(Of Tok)
         Dim res As New List(Of Tok)
@@ -175,6 +176,11 @@ Friend Module Tsql
             End If
             If t.Kind = TK.Param Then
                 res.Add(New Tok(TK.Param, t.Text.ToLowerInvariant()))
+                i += 1
+                Continue While
+            End If
+            If t.IsWord("SCOPE_IDENTITY") Then
+                res.Add(New Tok(TK.Word, "last_insert_rowid"))
                 i += 1
                 Continue While
             End If
