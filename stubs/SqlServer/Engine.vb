@@ -136,6 +136,31 @@ Friend Class DbSession
         conn = Engine.Open(catalog)
     End Sub
 
+    ''' <summary>The client's local transaction (BeginTransaction … Commit/Rollback), kept open in SQLite across batches.</summary>
+    Sub Begin()
+        SyncLock Engine.Gate
+            Engine.Run(conn, "BEGIN")
+            inTransaction = True
+        End SyncLock
+    End Sub
+
+    Sub Commit()
+        EndTransaction("COMMIT")
+    End Sub
+
+    Sub Rollback()
+        EndTransaction("ROLLBACK")
+    End Sub
+
+    Private inTransaction As Boolean
+
+    Private Sub EndTransaction(verb As String)
+        SyncLock Engine.Gate
+            If inTransaction Then Engine.Run(conn, verb)
+            inTransaction = False
+        End SyncLock
+    End Sub
+
     Sub Close()
         conn?.Dispose()
         conn = Nothing

@@ -116,7 +116,10 @@ Friend Class TdsSession
                     Case &H10 : Send(Login(data))
                     Case 1, 3
                         Dim w As New TokenWriter
-                        If (status And &H18) <> 0 Then EnvChange(w, 18, Nothing, Nothing)   ' reset-connection acknowledged
+                        If (status And &H18) <> 0 Then
+                            EnvChange(w, 18, Nothing, Nothing)   ' reset-connection acknowledged
+                            db?.Rollback()                       ' a pooled connection's open transaction ends with the reset
+                        End If
                         If db Is Nothing Then
                             ErrorToken(w, New DbError(18456, "Login failed for user ''.", 14))
                             DoneToken(w, &HFD, 2, 0, 0)
@@ -129,6 +132,11 @@ Friend Class TdsSession
                     Case 6
                         Dim w As New TokenWriter
                         DoneToken(w, &HFD, &H20, 0, 0)
+                        Send(w.ToArray())
+                    Case 14
+                        Dim w As New TokenWriter
+                        If db IsNot Nothing Then Transaction(w, data)
+                        DoneToken(w, &HFD, 0, 0, 0)
                         Send(w.ToArray())
                     Case Else
                         Dim w As New TokenWriter
@@ -317,6 +325,29 @@ Friend Class TdsSession
         End If
         Return 0
     End Function
+
+    ''' <summary>
+    ''' Transaction manager request: begin (5), commit (7) or rollback (8) of the session's one local transaction,
+    ''' answered with the ENVCHANGE that carries its 8-byte descriptor.
+    ''' </summary>
+    Private Sub Transaction(w As TokenWriter, d As Byte())
+        Dim rd As New MsgReader(d, SkipAllHeaders(d))
+        Dim request = rd.U16()
+        Dim descriptor = BitConverter.GetBytes(1L)
+        Dim b As New TokenWriter
+        Select Case request
+            Case 5
+                db.Begin()
+                b.U8(8) : b.U8(8) : b.Raw(descriptor) : b.U8(0)
+            Case 7, 8
+                If request = 7 Then db.Commit() Else db.Rollback()
+                b.U8(If(request = 7, 9, 10)) : b.U8(0) : b.U8(8) : b.Raw(descriptor)
+            Case Else
+                Return
+        End Select
+        Dim body = b.ToArray()
+        w.U8(&HE3) : w.U16(body.Length) : w.Raw(body)
+    End Sub
 
     Private Sub Batch(w As TokenWriter, d As Byte())
         Dim skip = SkipAllHeaders(d)
