@@ -68,7 +68,7 @@ Public Class email
                 txt_smtp.Text = dts_setting.Tables(0).Rows().Item(0).Item(3)
                 txt_port.Text = dts_setting.Tables(0).Rows().Item(0).Item(4)
             Catch ex As Exception
-
+                con.Close()
             End Try
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -149,8 +149,8 @@ Public Class email
                     ' The row index is put before the file name so that two rows with the same
                     ' name get different temp files. For example, row 2 with "a.pdf" becomes
                     ' temp\2a.pdf. The temp folder must already exist.
-                    fsx = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\temp\" & "" & i & Me.DataGridView1.Item(4, i).Value & "", System.IO.FileMode.Create, System.IO.FileAccess.Write)
                     byt = RetrieveFile(i & DataGridView1.Item(4, i).Value)
+                    fsx = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\temp\" & "" & i & Me.DataGridView1.Item(4, i).Value & "", System.IO.FileMode.Create, System.IO.FileAccess.Write)
                     fsx.Write(byt, 0, byt.Length)
                     fsx.Flush()
                     fsx.Close()
@@ -183,9 +183,10 @@ Public Class email
         Dim sqlcmd As New SqlCommand("SELECT * From tbl_name_zamime where id=@id", sqlcon)
         sqlcmd.Parameters.AddWithValue("@id", email.lbl_id.Text)
         sqlcon.Open()
+        Dim ms As New System.IO.MemoryStream()
+        Try
         Dim sqlread As SqlDataReader = sqlcmd.ExecuteReader(CommandBehavior.SequentialAccess)
         sqlread.Read()
-        Dim ms As New System.IO.MemoryStream()
         Dim chunkSize As Long = 0
         Dim ChunkReceived As Long
         Dim ChunkBytes As Byte()
@@ -199,7 +200,9 @@ Public Class email
             chunkSize += ChunkReceived
             If ChunkReceived <> 256 Then Exit Do
         Loop
-        sqlcon.Close()
+        Finally
+            sqlcon.Close()
+        End Try
         Dim file As Byte() = ms.ToArray()
         ms.Dispose()
         Return file
