@@ -59,8 +59,8 @@ Public Class notification
     Private Shared Function Retrieve_file(ByVal filename As String) As Byte()
         ' On any failure, including an empty table, this returns Nothing, and the error that
         ' follows in load_data is swallowed there.
+        Dim conWork As New SqlConnection(con_str)
         Try
-            Dim conWork As New SqlConnection(con_str)
             Dim sqlCmd As New SqlCommand("SELECT * From tbl_notification", conWork)
             conWork.Open()
             'using sequentialaccess to Get data in chunks
@@ -92,6 +92,8 @@ Public Class notification
             stream.Dispose()
             Return returnBytes
         Catch
+        Finally
+            conWork.Close()
         End Try
     End Function
 

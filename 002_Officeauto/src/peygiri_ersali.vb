@@ -389,10 +389,11 @@ Public Class peygiri_ersali
 
 
         con.Open()
+        Dim stream As New IO.MemoryStream()
+        Try
         Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.SequentialAccess)
         reader.Read()
 
-        Dim stream As New IO.MemoryStream()
         Dim startIndex As Long = 0
         Dim chunkSize As Long = 256
 
@@ -407,8 +408,9 @@ Public Class peygiri_ersali
                 Exit Do
             End If
         Loop
-
-        con.Close()
+        Finally
+            con.Close()
+        End Try
 
         RetrieveFile = stream.ToArray()
         stream.Dispose()

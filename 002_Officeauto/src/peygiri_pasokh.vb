@@ -87,14 +87,15 @@ Public Class peygiri_pasokh
         Dim dataReader As SqlDataReader
 
         sqlConnection.Open()
+        Dim mstream As MemoryStream = New MemoryStream()
+        Try
 
         dataReader = command.ExecuteReader(CommandBehavior.SequentialAccess)
 
         ' Only the first matching row is read.
         dataReader.Read()
 
-        ' Create a stream out to hold memory
-        Dim mstream As MemoryStream = New MemoryStream()
+        ' The stream that holds the file in memory is made before the Try above.
 
         ' get the file data in chunks
         '------------------------------------
@@ -127,8 +128,10 @@ Public Class peygiri_pasokh
 
         '------------------------------------
 
-        ' Close the connection as data is now in the stream
-        sqlConnection.Close()
+        ' Close the connection as data is now in the stream, or the read failed
+        Finally
+            sqlConnection.Close()
+        End Try
 
         Dim imageData As Byte() = mstream.ToArray()
 
