@@ -96,6 +96,8 @@ Public Class add_picture
             Dim BR As New IO.BinaryReader(FS)
             ' BinaryReader objesi oluşturup FS nin içeriğini okutuyoruz
             Dim arrRes As Byte() = BR.ReadBytes(Convert.ToInt32(FS.Length))
+            FS.Close()
+            BR.Close()
             ' byte tipinde arrRes dizisine BR değerini aktarıyoruz
             Dim DS As New DataSet
             Dim CMD As New SqlClient.SqlCommand
@@ -111,8 +113,6 @@ Public Class add_picture
             CON.Open()
             CMD.ExecuteNonQuery()
             CON.Close()
-            FS.Close()
-            BR.Close()
             Me.Close()
             name_varede.load_data()
 

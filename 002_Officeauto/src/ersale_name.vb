@@ -1265,6 +1265,8 @@ Partial Public Class ersale_name
             Dim FS1 As FileStream = New FileStream(filename, FileMode.Open, FileAccess.Read)
             Dim BR1 As BinaryReader = New BinaryReader(FS1)
             Dim file_sanad() As Byte = BR1.ReadBytes(Convert.ToInt32(FS1.Length))
+            BR1.Close()
+            FS1.Close()
 
 
             ' This row is matched by noe_sanad. btn_edit and the sender-approval path match the
