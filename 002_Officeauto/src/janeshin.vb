@@ -97,6 +97,7 @@ Public Class janeshin
     End Sub
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim answer As Integer
         answer = MsgBox(msg_str.del_msg, MsgBoxStyle.OkCancel, msg_str.title_msg_buzz)
         ' MsgBox returns MsgBoxResult, where 1 is OK; Cancel returns 2 and nothing is deleted.

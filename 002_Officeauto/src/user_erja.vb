@@ -69,6 +69,7 @@ Public Class user_erja
 
 
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim i As Integer = Me.DataGridView1.CurrentRow.Index
         Dim res As Integer = MsgBox(msg_str.del_msg, vbOKCancel, msg_str.title_msg_buzz)
         If res = 1 Then

@@ -230,8 +230,8 @@ Public Class user_search
         load_data()
     End Sub
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-        ' The row comes from CurrentRow, not e.RowIndex, so a double-click on a header acts on
-        ' whichever row is current.
+        ' A double-click on a header picks no one; on a cell, that cell's row is the current one.
+        If e.RowIndex < 0 Then Exit Sub
         Dim myrowindex As Integer = DataGridView1.CurrentRow.Index
         Try
 
