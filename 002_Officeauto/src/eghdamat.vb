@@ -260,6 +260,7 @@ Public Class eghdamat
 
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Me.TopMost = False
         Dim row As Integer = DataGridView1.CurrentRow.Index
         Try

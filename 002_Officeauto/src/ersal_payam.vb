@@ -298,6 +298,8 @@ Public Class ersal_payam
 
     Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         Try
+            ' A header click has no row to delete.
+            If e.RowIndex < 0 Then Exit Sub
             Dim soton As Integer
             soton = DataGridView2.CurrentRow.Index
             ' Column 0 is the attachment id because of the column order set in load_data.
