@@ -327,6 +327,7 @@ Partial Public Class ersale_name
         If txt_mozoo.Text = "" Then
             MessageBox.Show("لطفا اطلاعات را بصورت کامل وارد نمایید", title_msg_buzz)
         Else
+            Dim new_id As Object = Nothing
             Try
                 Dim user_id As String = login.txt_user.Text
                 Dim ferstande As String
@@ -348,7 +349,7 @@ Partial Public Class ersale_name
                 Dim command As New SqlCommand
                 Dim da As New SqlClient.SqlDataAdapter
 
-                command.CommandText = "INSERT into tbl_name_moshakhasat (user_id,mozoo,ferestande,ferestande_id,ferestande_onvan,girande,girande_onvan,noe_name) values (@user_id,@mozoo,@ferestande,@ferestande_id,@ferestande_onvan,@girande,@girande_onvan,@noe_name)"
+                command.CommandText = "INSERT into tbl_name_moshakhasat (user_id,mozoo,ferestande,ferestande_id,ferestande_onvan,girande,girande_onvan,noe_name) values (@user_id,@mozoo,@ferestande,@ferestande_id,@ferestande_onvan,@girande,@girande_onvan,@noe_name); SELECT SCOPE_IDENTITY()"
                 command.Parameters.Clear()
                 command.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = user_id.ToString
                 command.Parameters.Add("@mozoo", SqlDbType.NVarChar).Value = mozoo.ToString
@@ -362,7 +363,7 @@ Partial Public Class ersale_name
                 connect()
                 command.Connection = con
                 con.Open()
-                command.ExecuteNonQuery()
+                new_id = command.ExecuteScalar()
                 con.Close()
 
             Catch ex As Exception
@@ -379,11 +380,12 @@ Partial Public Class ersale_name
                 connect()
                 ds1.Clear()
                 command1.Parameters.Clear()
-                ' The new row is taken to be the highest id belonging to this user_id, and lbl_id
+                ' The new row is looked up by the id returned from the insert above, and lbl_id
                 ' is bound to it.
-                command1.CommandText = "SELECT top 1 id,user_id From tbl_name_moshakhasat where user_id=@user_id order by id DESC"
+                command1.CommandText = "SELECT top 1 id,user_id From tbl_name_moshakhasat where id=@id and user_id=@user_id order by id DESC"
                 command1.Parameters.Clear()
                 command1.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = user_id.ToString
+                command1.Parameters.Add("@id", SqlDbType.NVarChar).Value = Convert.ToString(new_id)
                 command1.Connection = con
                 da1.SelectCommand = command1
                 da1.SelectCommand.Connection = con
@@ -890,11 +892,12 @@ Partial Public Class ersale_name
 
                 connect()
                 ds2.Clear()
-                ' Re-reads the newest SA row of this user to rebind lbl_id. The id file copied
-                ' below is named from it.
-                command2.CommandText = "SELECT top 1 * FROM tbl_name_moshakhasat where user_id=@user_id and noe_name ='SA' order by id desc"
+                ' Re-reads the SA row just saved to rebind lbl_id. The id file copied below is
+                ' named from it.
+                command2.CommandText = "SELECT top 1 * FROM tbl_name_moshakhasat where id=@id and user_id=@user_id and noe_name ='SA' order by id desc"
                 command2.Parameters.Clear()
                 command2.Parameters.Add("@user_id", SqlDbType.NVarChar).Value = user_id.ToString
+                command2.Parameters.Add("@id", SqlDbType.NVarChar).Value = lbl_id.Text
                 command2.Connection = con
                 da2.SelectCommand = command2
                 da2.SelectCommand.Connection = con
