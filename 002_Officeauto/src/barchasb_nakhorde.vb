@@ -149,7 +149,7 @@ Size, FontStyle.Italic)
                 main.lbl_ferestande.Text = DataGridView1.Item(6, k).Value
                 main.lbl_onvan.Text = DataGridView1.Item(1, k).Value
 
-
+                open_work.Close()
                 If DataGridView1.Rows(k).Cells(11).Value = "DN" Then
                     open_work.btn_link.Enabled = True
                     open_work.btn_erja.Enabled = True
