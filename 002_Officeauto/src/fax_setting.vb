@@ -35,6 +35,7 @@ Public Class fax_setting
             txt_address.Text = ds.Tables(0).Rows(0).Item(7).ToString
         Catch ex As Exception
             con.Close()
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
     End Sub
 

@@ -169,6 +169,8 @@ Public Class open_peyvast
             PictureBox1.Image = Image.FromStream(stream)
             set_scrool()
         Catch ex As Exception
+            CON.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

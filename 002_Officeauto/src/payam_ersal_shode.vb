@@ -89,6 +89,7 @@ Public Class payam_ersal_shode
             DataGridView2.DataSource = dataset_mozi_data
             DataGridView2.DataMember = "View_payam_ersali"
         Catch ex As Exception
+            con.Close()
             MessageBox.Show("4" & ex.Message)
         End Try
 

@@ -108,6 +108,7 @@ Public Class payam_view
             con.Close()
 
         Catch ex As Exception
+            con.Close()
             MessageBox.Show(msg_str.error_msg + Environment.NewLine + ex.Message, msg_str.title_msg_info)
 
         End Try
