@@ -259,6 +259,8 @@ Public Class AdminTests
         Dim Book = Sub(stepOn As Action(Of Office_auto.phone_book)) Dialog("phone_book", Sub() Ui.Press(Forms.main.BtnPhoneBook), Sub(f) stepOn(DirectCast(f, Office_auto.phone_book)))
         Dim id As String = Nothing
         Book(Sub(p)
+                 p.txt_name.Text = "انبار" : p.txt_phone.Text = "0311" : p.txt_fax.Text = "0312" : p.txt_mobile.Text = "c@d.ir"
+                 p.btn_save.PerformClick() ' listed first, so the entry below is not the grid's first row
                  p.txt_name.Text = "دفتر مرکزی" : p.txt_phone.Text = "0211" : p.txt_fax.Text = "0212" : p.txt_mobile.Text = "a@b.ir"
                  p.btn_save.PerformClick()
                  id = CStr(Db.Scalar("select max(id) from tbl_phonebook"))
@@ -266,7 +268,7 @@ Public Class AdminTests
                  p.txt_phone.Text = "0219"
                  p.btn_edit.PerformClick()
              End Sub)
-        Assert.Equal("1|0219", String.Join("|", Db.Table("select user_id, phone from tbl_phonebook where id=@p0", id).Rows(0).ItemArray))
+        Assert.Equal("1|0219|0212|a@b.ir", String.Join("|", Db.Table("select user_id, phone, fax, mobile from tbl_phonebook where id=@p0", id).Rows(0).ItemArray))
         Dim other = Db.NewUser("همکار", "h", "00000000000000000000")
         Session.SignIn(other, "h")
         Ui.TakeMessages()

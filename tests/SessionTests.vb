@@ -30,6 +30,14 @@ Public Class SessionTests
         Session.SignIn(disabled, "")
         Assert.Contains("غیرفعال", Ui.TakeMessages())
         Assert.False(MainVisible())
+        Ui.Run(Sub() ' a server address with no server behind it fails, and the corrected one is used next
+                   Forms.login.txt_server_address.Text = "127.0.0.1,1"
+                   Forms.login.txt_user.Text = "1" : Forms.login.txt_pass.Text = "1"
+                   Forms.login.Button1.PerformClick()
+               End Sub)
+        Assert.False(MainVisible())
+        Session.SignIn("1", "1")
+        Assert.True(MainVisible(), Ui.TakeMessages())
     End Sub
 
     <Fact>
@@ -56,6 +64,7 @@ Public Class SessionTests
     <Fact>
     Public Sub Sign_out_is_logged_and_a_second_user_signs_in()
         Dim second = Db.NewUser("مریم", "2")
+        Db.Exec("update tbl_users set picture=null where id=@p0", second) ' a user with no picture signs in too
         Session.SignIn("1", "1")
         Session.SignOut()
         Assert.False(MainVisible())

@@ -100,7 +100,7 @@ Public Class WorkTests
 
     <Fact>
     Public Sub Referring_sends_a_DN_referral_with_a_canned_text()
-        Dim user = Db.NewUser("رضا", "3"), second = Db.NewUser("مریم", "4")
+        Dim user = Db.NewUser("رضا", "3"), second = Db.NewUser("مریم", "4"), third = Db.NewUser("سارا", "5")
         Ui.Run(Sub()
                    Forms.add_erja_matn.Show()
                    Forms.add_erja_matn.txt_name.Text = "جهت اقدام فوری"
@@ -117,10 +117,17 @@ Public Class WorkTests
                    Ui.PickUser(user)
                    Forms.erja_name.Button1.PerformClick() ' a second pick adds a row beside the first
                    Ui.PickUser(second)
+                   Forms.erja_name.Button1.PerformClick()
+                   Ui.PickUser(third)
+                   Dim g = Forms.erja_name.DataGridView1
+                   g.Item(3, g.RowCount - 1).Value = Nothing ' the last row has no description: the send fails
+                   Forms.erja_name.btn_erja.PerformClick()
+                   g.Item(3, g.RowCount - 1).Value = "-"
                    Forms.erja_name.btn_erja.PerformClick()
                End Sub)
         Dim shown = Ui.TakeMessages()
-        Assert.True(shown.Contains("همه ارجاعات با موفقیت ارسال شد"), shown)
+        Assert.True(shown.Contains("توضیحات ارجاع را وارد نمایید") AndAlso shown.Contains("همه ارجاعات با موفقیت ارسال شد"), shown)
+        Assert.Equal(3, CInt(Db.Scalar("select count(*) from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id<>'1'", m))) ' each once, after the retry
         Assert.Equal("DN", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", m, second)))
         Dim r2 = Db.Table("select vaziyat,tozih,erja_dahande_id from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", m, user)
         Assert.Equal(1, r2.Rows.Count)
@@ -236,6 +243,14 @@ Public Class WorkTests
                    Forms.mortabet.Button2.PerformClick()
                End Sub)
         Assert.Equal(other, Db.Scalar("select mortabet_id from tbl_mortabet where moshakhasat_id=@p0", m).ToString())
+        Dim third = Letter(Seed()) ' another letter's link to the same letter outlives this letter's removed link
+        Db.Exec("insert into tbl_mortabet (moshakhasat_id,karbar_id,mortabet_id) values (@p0,1,@p1)", third, other)
+        Ui.Run(Sub()
+                   Ui.ClickCell(Forms.mortabet.DataGridView1, 2, Ui.RowOf(Forms.mortabet.DataGridView1, 1, other))
+                   Forms.mortabet.Button3.PerformClick()
+               End Sub)
+        Assert.Equal(0, CInt(Db.Scalar("select count(*) from tbl_mortabet where moshakhasat_id=@p0", m)))
+        Assert.Equal(1, CInt(Db.Scalar("select count(*) from tbl_mortabet where moshakhasat_id=@p0", third)))
         Ui.Run(Sub() Forms.mortabet.Close())
         Ui.TakeMessages()
         Ui.CloseAll()

@@ -114,13 +114,16 @@ Friend Class TdsSession
                 Select Case typ
                     Case &H12 : Send(Prelogin())
                     Case &H10 : Send(Login(data))
-                    Case 1, 3
+                    Case 1, 3, 14
                         Dim w As New TokenWriter
                         If (status And &H18) <> 0 Then
                             EnvChange(w, 18, Nothing, Nothing)   ' reset-connection acknowledged
                             db?.Rollback()                       ' a pooled connection's open transaction ends with the reset
                         End If
-                        If db Is Nothing Then
+                        If typ = 14 Then
+                            If db IsNot Nothing Then Transaction(w, data)
+                            DoneToken(w, &HFD, 0, 0, 0)
+                        ElseIf db Is Nothing Then
                             ErrorToken(w, New DbError(18456, "Login failed for user ''.", 14))
                             DoneToken(w, &HFD, 2, 0, 0)
                         ElseIf typ = 1 Then
@@ -132,11 +135,6 @@ Friend Class TdsSession
                     Case 6
                         Dim w As New TokenWriter
                         DoneToken(w, &HFD, &H20, 0, 0)
-                        Send(w.ToArray())
-                    Case 14
-                        Dim w As New TokenWriter
-                        If db IsNot Nothing Then Transaction(w, data)
-                        DoneToken(w, &HFD, 0, 0, 0)
                         Send(w.ToArray())
                     Case Else
                         Dim w As New TokenWriter
