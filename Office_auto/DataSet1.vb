@@ -1,4 +1,4 @@
-' The tables of DataSet1 (its row classes are in DataSet1.Designer.vb and DataSet1.2.Designer.vb) and the
+' The tables of DataSet1 (its row classes are in DataSet1.Designer.vb and DataSet1.KarpoosheAndErjaatRows.Designer.vb) and the
 ' TableAdapters that the print previews place on their forms. Each preview fills its own DataSet and
 ' rebinds its BindingSource, so the adapters fill nothing.
 Partial Public Class DataSet1
