@@ -1,7 +1,7 @@
 Imports Xunit
 Imports Office_auto.My
 
-''' <summary>J27-J35: users, signatures, groups, referral lists, deputies, settings, contacts, activity lists, backup.</summary>
+''' <summary>Users, signatures, groups, referral lists, deputies, settings, contacts, activity lists, backup.</summary>
 Public Class AdminTests
     Private Shared ReadOnly errors As New List(Of Exception)
 
@@ -38,7 +38,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J27_users_added_with_permissions_photo_edited_printed_disabled_deleted()
+    Public Sub Users_added_with_permissions_photo_edited_printed_disabled_deleted()
         Session.SignIn()
         ' A click where the users button is drawn reaches it, not the user's photo beside it.
         Assert.True(Ui.Get(Function()
@@ -88,7 +88,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J28_signature_saved_then_replaced()
+    Public Sub Signature_saved_then_replaced()
         Session.SignIn()
         Dim user = Db.NewUser("امضا", "e")
         Ui.TakeMessages()
@@ -114,7 +114,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J29_groups_made_users_put_in_and_out_and_listed_by_group()
+    Public Sub Groups_made_users_put_in_and_out_and_listed_by_group()
         Session.SignIn()
         Dim a = Db.NewUser("عضو", "g"), b = Db.NewUser("عضو۲", "g")
         Dim grp As String = Nothing
@@ -157,7 +157,7 @@ Public Class AdminTests
         Assert.Equal(1, rows)
     End Sub
     <Fact>
-    Public Sub J30_allowed_referral_list_and_deputy_set_and_removed()
+    Public Sub Allowed_referral_list_and_deputy_set_and_removed()
         Session.SignIn()
         Dim x = Db.NewUser("محدود", "x"), y = Db.NewUser("مجاز", "y")
         Users(Sub(u)
@@ -190,7 +190,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J31_base_data_mail_and_fax_settings_saved()
+    Public Sub Base_data_mail_and_fax_settings_saved()
         Session.SignIn()
         Dim smtp = ""
         Dialog("base_data", Sub() Ui.Press(Forms.main.BtnBeginInfo),
@@ -219,7 +219,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J32_outside_contacts_added_edited_deleted_and_picked_by_search()
+    Public Sub Outside_contacts_added_edited_deleted_and_picked_by_search()
         Session.SignIn()
         Dim id As String = Nothing, edited = "", picked = ""
         Dialog("base_data", Sub() Ui.Press(Forms.main.BtnBeginInfo),
@@ -254,7 +254,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J33_phone_book_entry_saved_edited_deleted_and_guarded()
+    Public Sub Phone_book_entry_saved_edited_deleted_and_guarded()
         Session.SignIn()
         Dim Book = Sub(stepOn As Action(Of Office_auto.phone_book)) Dialog("phone_book", Sub() Ui.Press(Forms.main.BtnPhoneBook), Sub(f) stepOn(DirectCast(f, Office_auto.phone_book)))
         Dim id As String = Nothing
@@ -285,7 +285,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J34_activity_counts_letters_by_kind_and_login_list_shows_in_and_out()
+    Public Sub Activity_counts_letters_by_kind_and_login_list_shows_in_and_out()
         Dim x = Db.NewUser("کارمند", "k")
         For Each kind In {"SA", "SA", "VA"}
             Db.Exec("insert into tbl_name_moshakhasat (user_id, noe_name, date_name) values (@p0, @p1, '1402/03/05')", x, kind)
@@ -317,7 +317,7 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub J35_backup_is_written_and_restore_brings_the_database_back_to_it()
+    Public Sub Backup_is_written_and_restore_brings_the_database_back_to_it()
         Session.SignIn()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "office_auto_test.bck")
         IO.File.Delete(path)

@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>The setup program (database_creator): C1 prepare the database, C2 online help.</summary>
+''' <summary>The setup program (database_creator): preparing the database, online help.</summary>
 Public Class CreatorTests
 
     <Fact>

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports Xunit
 Imports Office_auto.My
 
-''' <summary>J14 outgoing letter, J15 templates, J16 incoming letter, J18 quick search.</summary>
+''' <summary>Outgoing letter, templates, incoming letter, quick search.</summary>
 Public Class LetterTests
 
     Private Shared Sub Handler(target As Object, name As String, ParamArray args() As Object)

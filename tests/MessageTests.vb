@@ -1,8 +1,8 @@
 Imports Xunit
 Imports Office_auto.My
 
-''' <summary>J21 follow-ups sent and acted on, J23 send a message or set it as a follow-up, J24 read a received message,
-''' J25 sent messages, J26 notes and reminders.</summary>
+''' <summary>Follow-ups sent and acted on, a message sent or set as a follow-up, a received message read,
+''' sent messages, notes and reminders.</summary>
 Public Class MessageTests
 
     ''' <summary>Raises a grid cell event (OnCellClick, OnCellDoubleClick) on the row's first visible cell.</summary>
@@ -46,7 +46,7 @@ Public Class MessageTests
     End Function
 
     <Fact>
-    Public Sub J23_message_with_an_attachment_is_sent_to_the_chosen_recipient()
+    Public Sub Message_with_an_attachment_is_sent_to_the_chosen_recipient()
         Dim r = Db.NewUser("گیرنده۲۳", "r")
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "peyvast23.txt")
         IO.File.WriteAllText(file, "attached")
@@ -78,7 +78,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J23_send_with_no_recipient_picked_shows_the_error_and_sends_nothing()
+    Public Sub Send_with_no_recipient_picked_shows_the_error_and_sends_nothing()
         Session.SignIn()
         Ui.CloseAll()
         Ui.TakeMessages()
@@ -94,7 +94,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J23_message_set_as_a_follow_up_is_stored_open_with_a_padded_deadline()
+    Public Sub Message_set_as_a_follow_up_is_stored_open_with_a_padded_deadline()
         Dim r = Db.NewUser("پیگیرشونده۲۳", "r")
         Session.SignIn()
         Ui.CloseAll()
@@ -117,7 +117,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J21_follow_ups_sent_are_grouped_ended_repeated_printed_and_their_answer_files_saved()
+    Public Sub Follow_ups_sent_are_grouped_ended_repeated_printed_and_their_answer_files_saved()
         Dim u = Db.NewUser("پیگیر۲۱", "p", "00000110001000000000")
         Dim v = Db.NewUser("پاسخگو۲۱", "v")
         Dim m = NewMessage(u, "نامه۲۱", "SA")
@@ -194,7 +194,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J24_received_message_is_read_its_files_listed_tagged_replied_forwarded_and_archived()
+    Public Sub Received_message_is_read_its_files_listed_tagged_replied_forwarded_and_archived()
         Dim s = Db.NewUser("فرستنده۲۴", "s")
         Dim m = NewMessage(s, "پیام۲۴", "PA")
         Dim e = Refer(m, s, "1", "متن پیام۲۴")
@@ -237,7 +237,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J25_sent_message_shows_its_recipients_and_text_and_is_forwarded()
+    Public Sub Sent_message_shows_its_recipients_and_text_and_is_forwarded()
         Dim r1 = Db.NewUser("اول۲۵", "x"), r2 = Db.NewUser("دوم۲۵", "x")
         Dim m = NewMessage("1", "ارسالی۲۵", "PA")
         Refer(m, "1", r1, "متن۲۵")
@@ -261,7 +261,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J26_notes_of_a_day_are_saved_listed_and_deleted_and_later_ones_shown()
+    Public Sub Notes_of_a_day_are_saved_listed_and_deleted_and_later_ones_shown()
         Db.Exec("insert into tbl_rminder (user_id,date_sabt,matn) values ('1','1404/05/20',N'بعدی۲۶')")
         Session.SignIn()
         Ui.CloseAll()
@@ -286,7 +286,7 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub J26_dated_reminder_is_sent_to_the_chosen_person_only_once_one_is_chosen()
+    Public Sub Dated_reminder_is_sent_to_the_chosen_person_only_once_one_is_chosen()
         Dim r = Db.NewUser("یادآور۲۶", "x")
         Session.SignIn()
         Ui.CloseAll()

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports Office_auto.My
 
-''' <summary>J1 sign in, J2 licence gate, J3 sign out and in again, J4 change own password, J5 software update.</summary>
+''' <summary>Sign in, licence gate, sign out and in again, change of own password, software update.</summary>
 Public Class SessionTests
 
     Private Shared Function MainVisible() As Boolean

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Xunit
 Imports Office_auto.My
 
-''' <summary>J17 one letter's window (open_work) and its buttons; J19 tag lists and tag management; J20 referrals I sent.</summary>
+''' <summary>One letter's window (open_work) and its buttons; tag lists and tag management; referrals I sent.</summary>
 Public Class WorkTests
 
     ''' <summary>A letter with its main text (A4.docx) referred unseen (DN) by the admin to user; returns the referral id.</summary>
