@@ -225,10 +225,10 @@ Public Class eghdamat
 
 
     Private Shared Function RetrieveFile(filename As String) As Byte()
-        Dim xxx As Integer = CType(My.Forms.eghdamat.DataGridView1.Item(10, (My.Forms.eghdamat.DataGridView1.CurrentRow.Index)).Value, Integer)
+        Dim eghdam_id As Integer = CType(My.Forms.eghdamat.DataGridView1.Item(10, (My.Forms.eghdamat.DataGridView1.CurrentRow.Index)).Value, Integer)
         Dim cnn As New SqlConnection(connectiondb.con_str)
         Dim cmd As New SqlCommand("SELECT * From tbl_eghdamat where id=@id", cnn)
-        cmd.Parameters.AddWithValue("@id", xxx)
+        cmd.Parameters.AddWithValue("@id", eghdam_id)
 
         Dim ms As New MemoryStream()
         cnn.Open()

@@ -139,16 +139,16 @@ Public Class group_olgoo
             ' A return value of 1 means OK was pressed.
             If msgbox_delsee = 1 Then
                 Try
-                    Dim str_sel_obski As String
+                    Dim str_sel_id As String
                     ' Column 1 holds the tbl_grp_olgoo ID, because the button column sits at index
                     ' 0.
-                    str_sel_obski = DataGridView2.Item(1, DataGridView2.CurrentRow.Index).Value
+                    str_sel_id = DataGridView2.Item(1, DataGridView2.CurrentRow.Index).Value
                     Dim ds_con As New DataSet
                     Dim cmd_db As New SqlClient.SqlCommand
                     Dim da As New SqlClient.SqlDataAdapter
                     cmd_db.CommandText = "delete from tbl_grp_olgoo where id=@id"
                     cmd_db.Parameters.Clear()
-                    cmd_db.Parameters.Add("@ID", SqlDbType.NVarChar).Value = str_sel_obski.ToString
+                    cmd_db.Parameters.Add("@ID", SqlDbType.NVarChar).Value = str_sel_id.ToString
                     connect()
 
                     cmd_db.Connection = con

@@ -315,23 +315,23 @@ Partial Public Class main
     ''' </summary>
     Private Sub notifications_check()
         Try
-            Dim ds_fuck As New DataSet
+            Dim ds_notification As New DataSet
             Dim cmd As New SqlCommand
-            Dim adp_fuck As New SqlDataAdapter
+            Dim adp_notification As New SqlDataAdapter
             connect()
-            ds_fuck.Clear()
+            ds_notification.Clear()
             cmd.Parameters.Clear()
 
             cmd.CommandText = "SELECT vaziyat from tbl_notification"
 
             cmd.Parameters.Clear()
             cmd.Connection = con
-            adp_fuck.SelectCommand = cmd
-            adp_fuck.SelectCommand.Connection = con
+            adp_notification.SelectCommand = cmd
+            adp_notification.SelectCommand.Connection = con
             con.Open()
-            adp_fuck.Fill(ds_fuck, "tbl_notification")
+            adp_notification.Fill(ds_notification, "tbl_notification")
             con.Close()
-            If ds_fuck.Tables(0).Rows(0).Item(0) = 1 Then
+            If ds_notification.Tables(0).Rows(0).Item(0) = 1 Then
                 notification.ShowDialog()
             End If
         Catch ex As Exception
