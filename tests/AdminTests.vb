@@ -47,6 +47,7 @@ Public Class AdminTests
                            End Function))
         Ui.TakeMessages()
         Dim id As String = Nothing, printed = 0, edited = ""
+        Ui.Run(Sub() Forms.user_manage = Nothing) ' a fresh window: its check boxes start as the designer sets them, not as another test left them
         Users(Sub(u)
                   u.txt_name.Text = "رضا" : u.txt_family.Text = "کریمی" : u.txt_semat.Text = "منشی" : u.txt_ramz.Text = "5"
                   Ui.Click(u.CheckBox1)
