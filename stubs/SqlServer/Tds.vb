@@ -221,6 +221,16 @@ Friend Class TdsSession
         w.U8(&HE3) : w.U16(body.Length) : w.Raw(body)
     End Sub
 
+    ''' <summary>An ENVCHANGE whose values are bytes (B_VARBYTE), as the transaction descriptor is.</summary>
+    Private Shared Sub EnvChangeBinary(w As TokenWriter, type As Integer, newValue As Byte(), oldValue As Byte())
+        Dim b As New TokenWriter
+        b.U8(type)
+        b.U8(newValue.Length) : b.Raw(newValue)
+        b.U8(oldValue.Length) : b.Raw(oldValue)
+        Dim body = b.ToArray()
+        w.U8(&HE3) : w.U16(body.Length) : w.Raw(body)
+    End Sub
+
     Private Shared Sub DoneToken(w As TokenWriter, tok As Integer, status As Integer, curCmd As Integer, count As Long)
         w.U8(tok) : w.U16(status) : w.U16(curCmd) : w.I64(count)
     End Sub
@@ -332,19 +342,14 @@ Friend Class TdsSession
         Dim rd As New MsgReader(d, SkipAllHeaders(d))
         Dim request = rd.U16()
         Dim descriptor = BitConverter.GetBytes(1L)
-        Dim b As New TokenWriter
         Select Case request
             Case 5
                 db.Begin()
-                b.U8(8) : b.U8(8) : b.Raw(descriptor) : b.U8(0)
+                EnvChangeBinary(w, 8, descriptor, {})
             Case 7, 8
                 If request = 7 Then db.Commit() Else db.Rollback()
-                b.U8(If(request = 7, 9, 10)) : b.U8(0) : b.U8(8) : b.Raw(descriptor)
-            Case Else
-                Return
+                EnvChangeBinary(w, If(request = 7, 9, 10), {}, descriptor)
         End Select
-        Dim body = b.ToArray()
-        w.U8(&HE3) : w.U16(body.Length) : w.Raw(body)
     End Sub
 
     Private Sub Batch(w As TokenWriter, d As Byte())
