@@ -176,7 +176,7 @@ Public Class peygiri_eghdam_shode
 
         ' Only the first row for this moshakhasat id is read.
         If Not reader.Read() Then
-            Throw New InvalidOperationException("No attachment row exists for this id.")
+            Throw New InvalidOperationException("فایلی برای این نامه یافت نشد")
         End If
 
 
