@@ -568,9 +568,11 @@ Public Class user_search
                 con.Open()
                 data.Fill(ds, "tbl_group")
                 con.Close()
-                ComboBox2.DataSource = ds.Tables(0)
+                ' The members are set first: binding raises SelectedIndexChanged, whose search
+                ' reads SelectedValue.
                 ComboBox2.DisplayMember = "grp"
                 ComboBox2.ValueMember = "ID"
+                ComboBox2.DataSource = ds.Tables(0)
                 ComboBox2.Enabled = True
             Catch ex As Exception
                 con.Close()

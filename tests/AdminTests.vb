@@ -118,7 +118,7 @@ Public Class AdminTests
     Public Sub Groups_made_users_put_in_and_out_and_listed_by_group()
         Session.SignIn()
         Dim a = Db.NewUser("عضو", "g"), b = Db.NewUser("عضو۲", "g")
-        Dim grp As String = Nothing
+        Dim grp As String = Nothing, byGroup As String = Nothing
         errors.Clear()
         Expect("groups", Sub(f)
                              Dim g = DirectCast(f, Office_auto.groups)
@@ -142,11 +142,17 @@ Public Class AdminTests
                   ug.Button2.PerformClick()
                   ug.Button2.PerformClick()
                   ug.Button4.PerformClick()
+                  ug.Button1.PerformClick()
+                  Forms.user_search.CheckBox2.Checked = True ' the first group by name is grp
+                  Dim g = Forms.user_search.DataGridView1
+                  byGroup = String.Join(",", Enumerable.Range(0, g.RowCount).Select(Function(i) CStr(g.Item(1, i).Value)))
+                  Forms.user_search.Close()
                   ug.Close()
               End Sub)
         Assert.Equal("اداری۲", CStr(Db.Scalar("select grp from tbl_group where id=@p0", grp)))
         Assert.Equal("," & grp & ",", CStr(Db.Scalar("select grp from tbl_users where id=@p0", a)))
         Assert.Equal("0", CStr(Db.Scalar("select grp from tbl_users where id=@p0", b)))
+        Assert.Equal(a, byGroup)
         Dim rows = -1
         Dialog("group_post", Sub() Ui.Press(Forms.main.BtnGrups),
                Sub(f)
