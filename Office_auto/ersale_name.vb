@@ -173,18 +173,19 @@ Partial Public Class ersale_name
             Dim noe_name1 As String
 
             sartarikh = Mid(main.lbl_date.Text, 1, 4)
-            ' Characters 3 and 4 of the date are the two-digit year. They match the "_yy" part
-            ' that shomare_name and sabt_nahaey write into the number.
-            noe_name1 = "_" & Mid(main.lbl_date.Text, 3, 2) & Combo_format_name.Text
+            ' Characters 3 and 4 of the date are the two-digit year. With the format text and the
+            ' base data suffix they match the end that shomare_name and sabt_nahaey write into
+            ' the number.
+            noe_name1 = "_" & Mid(main.lbl_date.Text, 3, 2) & Combo_format_name.Text & lbl_format_sh.Text
 
             connect()
             ds.Clear()
             command.Parameters.Clear()
 
             ' Only SA letters are counted, and only those whose date_name contains the four-digit
-            ' year and whose sh_name ends with "_", the two-digit year and the format text. The
-            ' counter is zero-padded, so the descending string sort puts the highest counter
-            ' first.
+            ' year and whose sh_name ends with "_", the two-digit year, the format text and the
+            ' suffix. The counter is zero-padded, so the descending string sort puts the highest
+            ' counter first.
             command.CommandText = "SELECT TOP (100) PERCENT sh_name, date_name, noe_name FROM   dbo.tbl_name_moshakhasat GROUP BY sh_name, date_name, noe_name HAVING (noe_name = N'SA') AND (date_name LIKE N'%' + @date_name + N'%') AND (sh_name LIKE N'%' + @sh_name) ORDER BY sh_name DESC"
             command.Parameters.Clear()
             command.Parameters.Add("@date_name", SqlDbType.NVarChar).Value = sartarikh.ToString

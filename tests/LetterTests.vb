@@ -279,6 +279,9 @@ Public Class LetterTests
         Db.Exec("insert into tbl_emza (user_id,PIC) values (@p0,@p1)", sender, Jpeg())
         Db.Exec("insert into tbl_janeshin (karbar_id,janeshin_id) values (@p0,'1')", sender)
         Session.SignIn("1", "1")
+        Dim yy = Mid(Ui.Get(Function() Forms.main.lbl_date.Text), 3, 2) ' numbers end with the base data suffix
+        Db.Exec("update tbl_base_data set f_sh_name=N'/ف'")
+        Db.Exec("insert into tbl_name_moshakhasat (sh_name,date_name,noe_name) values (@p0,@p1,'SA')", "00041_" & yy & "/ف", Ui.Get(Function() Forms.main.lbl_date.Text))
         Ui.Run(Sub()
                    NewLetterFrom(sender, "پرداخت صورتحساب")
                    Forms.olgoo.btn_A4.PerformClick()
@@ -299,9 +302,10 @@ Public Class LetterTests
                    End Sub)
         Finally
             Ui.Answer = answer
+            Db.Exec("update tbl_base_data set f_sh_name=NULL")
         End Try
         Assert.Contains("امضا با موفقیت", Ui.TakeMessages())
-        Assert.Matches("^\d{5}_", CStr(Db.Scalar("select sh_name from tbl_name_moshakhasat where id=@p0", id)))
+        Assert.Equal("00042_" & yy & "/ف", CStr(Db.Scalar("select sh_name from tbl_name_moshakhasat where id=@p0", id)))
         Dim doc = Docx(DirectCast(Db.Scalar("select File_sanad from tbl_name_zamime where tbl_name_moshakhasat_id=@p0", id), Byte()))
         Assert.Contains("word/media/", doc)
         Assert.Equal("DN", CStr(Db.Scalar("select vaziyat from tbl_name_erja where tbl_name_moshakhasat_id=@p0 and tbl_karbar_id=@p1", id, other)))
