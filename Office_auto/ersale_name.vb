@@ -160,8 +160,8 @@ Partial Public Class ersale_name
     End Sub
     ''' <summary>
     ''' Computes the next five-digit letter counter for the current year and format, and stores it
-    ''' in sh_nam. Any failure is swallowed and leaves sh_nam at its previous value, which
-    ''' shomare_name and sabt_nahaey then use as it is.
+    ''' in sh_nam. A failure is shown and empties sh_nam, so no earlier letter's counter is used
+    ''' again.
     ''' </summary>
     Private Sub make_sh_name()
         Try
@@ -217,7 +217,8 @@ Partial Public Class ersale_name
             sh_nam = return_str
 
         Catch ex As Exception
-
+            sh_nam = Nothing
+            MessageBox.Show("6612" & ex.Message)
         End Try
 
 

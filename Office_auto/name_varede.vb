@@ -14,8 +14,8 @@ Public Class name_varede
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub make_sh_name()
-        ' Any error is swallowed here, so sh_nam keeps its previous value, or Nothing if it was
-        ' never set.
+        ' An error is shown and empties sh_nam, so sabt_name stores no letter with an earlier
+        ' letter's number.
         Try
             Dim ds As New DataSet
             Dim cmd As New SqlClient.SqlCommand
@@ -47,6 +47,8 @@ Public Class name_varede
             Dim str As String = Microsoft.VisualBasic.Mid(max, 2, 5)
             sh_nam = str
         Catch ex As Exception
+            sh_nam = Nothing
+            MessageBox.Show(msg_str.error_msg & Environment.NewLine & ex.Message, msg_str.title_msg_info)
         End Try
 
     End Sub
