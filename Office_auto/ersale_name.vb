@@ -1328,11 +1328,12 @@ Partial Public Class ersale_name
             Dim command As New SqlCommand
             Dim da As New SqlClient.SqlDataAdapter
 
-            ' RowCount includes the grid's empty new row, so more than one row means at least one
-            ' recipient was entered.
+            ' Besides the recipients the grid holds one empty row: the new row before the first
+            ' pick, then the slot that user_search sorts first. So more than one row means at
+            ' least one recipient was picked.
             If DataGridView2.RowCount > 1 Then
-                ' The first grid row is removed before referral rows are inserted, so it never
-                ' receives a DN referral.
+                ' Row 0 is that empty slot. It is removed before the referral rows are inserted,
+                ' and every row left is a recipient.
                 DataGridView2.Rows.Remove(DataGridView2.Rows(0))
                 Dim i As Integer
                 For i = 1 To DataGridView2.RowCount
