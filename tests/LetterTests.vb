@@ -279,9 +279,9 @@ Public Class LetterTests
         Db.Exec("insert into tbl_emza (user_id,PIC) values (@p0,@p1)", sender, Jpeg())
         Db.Exec("insert into tbl_janeshin (karbar_id,janeshin_id) values (@p0,'1')", sender)
         Session.SignIn("1", "1")
-        Dim yy = Mid(Ui.Get(Function() Forms.main.lbl_date.Text), 3, 2) ' numbers end with the base data suffix
+        Dim today = Ui.Get(Function() Forms.main.lbl_date.Text), yy = Mid(today, 3, 2) ' numbers end with the base data suffix
         Db.Exec("update tbl_base_data set f_sh_name=N'/ف'")
-        Db.Exec("insert into tbl_name_moshakhasat (sh_name,date_name,noe_name) values (@p0,@p1,'SA')", "00041_" & yy & "/ف", Ui.Get(Function() Forms.main.lbl_date.Text))
+        Db.Exec("insert into tbl_name_moshakhasat (sh_name,date_name,noe_name) values (@p0,@p1,'SA')", "00041_" & yy & "/ف", today)
         Ui.Run(Sub()
                    NewLetterFrom(sender, "پرداخت صورتحساب")
                    Forms.olgoo.btn_A4.PerformClick()
